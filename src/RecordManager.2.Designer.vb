@@ -1,0 +1,56 @@
+Partial Class RecordManager
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtStaffName As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lblPassportLeftDays As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtPassportNumber As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents dtpStaffJoinDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpIdExpiryDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblIdLeftDays As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtIdCardNumber As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents dtpPassportExpiry As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMessage As System.Windows.Forms.Label
+    Friend WithEvents btnLast As System.Windows.Forms.Button
+    Friend WithEvents btnNext As System.Windows.Forms.Button
+    Friend WithEvents btnPrevious As System.Windows.Forms.Button
+    Friend WithEvents btnFirst As System.Windows.Forms.Button
+    Friend WithEvents btnAddImages As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents btnNewAdd As System.Windows.Forms.Button
+    Friend WithEvents btnEdit As System.Windows.Forms.Button
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents btnSearchRecord As System.Windows.Forms.Button
+    Friend WithEvents lblSerialNumbers As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents TimerLoadForm As System.Windows.Forms.Timer
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents TimerMsgClear As System.Windows.Forms.Timer
+    Friend WithEvents ComboBoxGraded As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxSubGroup As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxPresent As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtAboutUs As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtFingerPrintId As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents PictureBoxEmployeeImg As System.Windows.Forms.PictureBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtRelated As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddresss As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBoxGender As System.Windows.Forms.ComboBox
+End Class
