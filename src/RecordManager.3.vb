@@ -8,7 +8,6 @@ Imports MessagingToolkit.Barcode
 Partial Public Class RecordManager
     Inherits System.Windows.Forms.Form
 
-    Dim AttGroup As String
 
     Public Sub SaveRecord()
         Try

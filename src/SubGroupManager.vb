@@ -16,7 +16,7 @@ Public Class SubGroupManager
             DisConnectOledb()
             DgvSubGroup.DataSource = cmd
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Section Name Load Error Information", MessageBoxButtons.OK, 64)
+            MessageBox.Show(ex.Message, "Section Name Load Error Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
         LoadGroup()
     End Sub
@@ -33,7 +33,7 @@ Public Class SubGroupManager
             DisConnectOledb()
             DgvSubGroup.DataSource = cmd
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Section Name Load Error Information", MessageBoxButtons.OK, 64)
+            MessageBox.Show(ex.Message, "Section Name Load Error Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
     Sub LoadGroup()
@@ -76,7 +76,7 @@ Public Class SubGroupManager
 
             DgvSubGroup.DataSource = cmd
         Catch ex As Exception
-            MessageBox.Show(ex.Message, " Filter Error ", MessageBoxButtons.OK, 64)
+            MessageBox.Show(ex.Message, " Filter Error ", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
 
@@ -89,7 +89,7 @@ Public Class SubGroupManager
             insert.ExecuteNonQuery()
             DisConnectOledb()
 
-            MessageBox.Show(txtSubGroup.Text, "Saved Successfully", MessageBoxButtons.OK, 64)
+            MessageBox.Show(txtSubGroup.Text, "Saved Successfully", MessageBoxButtons.OK, MessageBoxIcon.Information)
             LoadAllRecords()
             ' When no record is being edited or added, the current sub-group text is saved and put
             ' back after LoadSubGroup, so the shown record keeps its value.
@@ -105,7 +105,7 @@ Public Class SubGroupManager
             txtSubGroup.Text = Nothing
             txtSubGroup.Focus()
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Saving Error Found!", MessageBoxButtons.OK, 64)
+            MessageBox.Show(ex.Message, "Saving Error Found!", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
 
@@ -126,7 +126,7 @@ Public Class SubGroupManager
             ' A sub-group still used by any staff record is never deleted. The number of such
             ' records is shown instead.
             If cmd.Rows.Count > 0 Then
-                MessageBox.Show(cmd.Rows.Count & " Records Found!" & vbNewLine & "Please Update/Delete Staff Records First", "SubGroup Name Not Deleted", MessageBoxButtons.OK, 16)
+                MessageBox.Show(cmd.Rows.Count & " Records Found!" & vbNewLine & "Please Update/Delete Staff Records First", "SubGroup Name Not Deleted", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
                 ConnectOledb()
                 Dim dlte As New OleDbCommand
@@ -139,7 +139,7 @@ Public Class SubGroupManager
                 dlte.Parameters.AddWithValue("@Va2", DltStringSubGroup)
                 dlte.ExecuteNonQuery()
                 DisConnectOledb()
-                MessageBox.Show(DltStringSubGroup, "Deleted Successfully", MessageBoxButtons.OK, 64)
+                MessageBox.Show(DltStringSubGroup, "Deleted Successfully", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' The name is cleared only after a delete succeeds. A refused delete leaves it set
                 ' until the next Delete click reads the grid again.
                 DltStringSubGroup = Nothing
@@ -162,7 +162,7 @@ Public Class SubGroupManager
             End If
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Deleting Error Found!", MessageBoxButtons.OK, 64)
+            MessageBox.Show(ex.Message, "Deleting Error Found!", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
 
@@ -187,7 +187,7 @@ Public Class SubGroupManager
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         If txtSubGroup.Text.Length > 0 And ComboBoxGroup.Text.Length > 0 Then
-            Dim dt As String = MessageBox.Show("Do you want to save this record?", "Confirmation", MessageBoxButtons.YesNo, 64)
+            Dim dt As String = MessageBox.Show("Do you want to save this record?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
             If dt = vbYes Then
                 InsertCashierName()
             End If
@@ -235,13 +235,13 @@ Public Class SubGroupManager
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
         If DgvSubGroup.RowCount > 0 Then
             DltStringSubGroup = DgvSubGroup.SelectedCells(1).Value.ToString
-            Dim dt As String = MessageBox.Show("Do you want to Delete this record? " & vbNewLine & DltStringSubGroup, "Confirmation", MessageBoxButtons.YesNo, 64)
+            Dim dt As String = MessageBox.Show("Do you want to Delete this record? " & vbNewLine & DltStringSubGroup, "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
             If dt = vbYes Then
                 If DltStringSubGroup.Length > 0 Then
                     ' The setting is checked only after the user confirms, and before any database
                     ' work.
                     If My.Settings.DeleteRecords = False Then
-                        MessageBox.Show("Not Allowed", "Deleting Section Name?", MessageBoxButtons.OK, 16)
+                        MessageBox.Show("Not Allowed", "Deleting Section Name?", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Sub
                     End If
                     DeleteSubGroup()
