@@ -45,6 +45,9 @@ Public Class AdvanceDeductionForm
 
         CountRecords()
         EditModeFalse()
+        ' ValueChanged fires only when the new value differs from the current one, and it
+        ' starts the record and totals loads.
+        dtpMonthYear.Value = Date.Today
     End Sub
 
     ''' <summary>
@@ -1328,25 +1331,7 @@ Public Class AdvanceDeductionForm
         If Me.Visible = True Then
             Me.Focus()
         Else
-            OldModeCutAdvance = True
-            NewModeCutAdvance = False
-            SearchModeCutAdvance = False
-            EditModeCutAdvance = False
-
-            tblTotalAdvanceTable.Columns.Add("UniqueIds")
-            tblTotalAdvanceTable.Columns.Add("AdvanceAmount")
-            tblTotalAdvanceTable.Columns.Add("PaidBy")
-
-            tblThisMonthCuttingTable.Columns.Add("UniqueIds")
-            tblThisMonthCuttingTable.Columns.Add("CuttingAmount")
-            tblThisMonthCuttingTable.Columns.Add("PaidBy")
-
-            CountRecords()
-            EditModeFalse()
-
-            ' ValueChanged fires only when the new value differs from the current one, and it
-            ' starts the record and totals loads.
-            dtpMonthYear.Value = Date.Today
+            ' Show runs Load, which sets the form up for the current month.
             Me.Show()
         End If
     End Sub

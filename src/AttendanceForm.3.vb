@@ -23,7 +23,7 @@ Partial Public Class AttendanceForm
 
                 If CurrAttTable.Rows.Count > 0 Then
                     For i = 0 To CurrAttTable.Rows.Count - 1
-                        tablename = ImployeeNameTable.Rows(i).Item(0).ToString
+                        tablename = CurrAttTable.Rows(i).Item(0).ToString
 
                         If tablename = CurrentAttTableName Then
                             exsistingStatus = True
@@ -35,7 +35,6 @@ Partial Public Class AttendanceForm
                             lblProcessStatus.Text = "Unpost"
                         End If
                     Next
-                    lblProcessStatus.Text = "Unpost"
                 Else
                     lblProcessStatus.Text = "Unpost"
                 End If

@@ -215,6 +215,7 @@ Partial Class BackupConnectionManager
         Me.Controls.Add(Me.Label3)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
         Me.MaximumSize = New System.Drawing.Size(504, 286)
         Me.MinimumSize = New System.Drawing.Size(504, 286)
         Me.Name = "BackupConnectionManager"

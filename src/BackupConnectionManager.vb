@@ -158,15 +158,19 @@ Public Class BackupConnectionManager
 
     End Sub
 
-    Private Sub BackupConnectionManager_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        ' Escape closes only this window when Home is open, otherwise it exits the application.
-        If e.KeyCode = Keys.Escape Then
-            If Home.Visible = True Then
-                Me.Close()
-            Else
-                ApplicationExit()
-            End If
+    Private Sub btnBackupClose_Click(sender As Object, e As EventArgs) Handles btnBackupClose.Click
+        ' Closes only this window when Home is open, otherwise it exits the application.
+        If Home.Visible = True Then
+            Me.Close()
+        Else
+            ApplicationExit()
+        End If
+    End Sub
 
+    Private Sub BackupConnectionManager_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        ' Escape works as the X button.
+        If e.KeyCode = Keys.Escape Then
+            btnBackupClose_Click(sender, e)
         End If
 
         If e.KeyCode = Keys.F6 Then

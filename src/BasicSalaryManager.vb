@@ -976,8 +976,8 @@ Public Class BasicSalaryManager
             End If
             If pass = AdminDeletePass Then
                 Try
-                    Dim cmd As New OleDbCommand("delete from " & DFBasicSalaryTableName & " where ID=@Va1", conDBM)
-                    cmd.Parameters.Add("@Va1", OleDbType.Integer).Value = DFbasicSalaryLiveId
+                    Dim cmd As New OleDbCommand("delete from " & DFBasicSalaryTableName & " where IdCardNumber=@Va1", conDBM)
+                    cmd.Parameters.Add("@Va1", OleDbType.VarChar).Value = DFbasicSalaryLiveId
                     ConnectOledb() : cmd.ExecuteNonQuery() : DisConnectOledb()
                     System.Media.SystemSounds.Exclamation.Play()
                     CountRecords()

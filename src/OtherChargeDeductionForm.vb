@@ -16,8 +16,8 @@ Public Class OtherChargeDeductionForm
     Dim SearchModeOtherCharge As Boolean
     Dim EditModeOtherCharge As Boolean
     ''' <summary>
-    ''' Sets browse mode and the columns of the two shared tables. The workers write these tables by
-    ''' index, so the four columns must stay in this order.
+    ''' Sets browse mode, the columns of the two shared tables and the current month. The workers
+    ''' write these tables by index, so the four columns must stay in this order.
     ''' </summary>
     Private Sub OtherChargeDeductionForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         OldModeOtherCharge = True
@@ -34,6 +34,7 @@ Public Class OtherChargeDeductionForm
         tblThisMonthCuttingTable.Columns.Add("DeductionAmount")
         CountRecords()
         EditModeFalse()
+        dtpMonthYear.Value = Today
     End Sub
 
     ''' <summary>
@@ -101,15 +102,15 @@ Public Class OtherChargeDeductionForm
                             If oldId = tmpTable3.Rows(R).Item(0).ToString Then
                                 isNew = False
                                 Try
-                                    If Val(dt.Rows(I).Item(3)) > 0.0 Then
-                                        tmpTable3.Rows(R).Item(3) = Val(tmpTable3.Rows(R).Item(3)) + Val(dt.Rows(I).Item(3))
-                                    End If
-                                    ' A row dated in a month before the picked one is added here
-                                    ' whatever its sign. A -30 deduction from an earlier month
-                                    ' therefore lowers the employee's running figure by 30.
+                                    ' A positive row is always added. A negative row is added
+                                    ' only when dated in a month before the picked one, so a
+                                    ' -30 deduction from an earlier month lowers the running
+                                    ' figure by 30.
                                     Dim tmpDate1 As DateTime = Convert.ToDateTime(dt.Rows(I).Item(2))
                                     tmpDate1 = ModuleIds.FirstDayOfMonth(tmpDate1)
-                                    If tmpDate1 < ModuleIds.FirstDayOfMonth(dtpMonthYear.Value.Date) Then
+                                    If Val(dt.Rows(I).Item(3)) > 0.0 Then
+                                        tmpTable3.Rows(R).Item(3) = Val(tmpTable3.Rows(R).Item(3)) + Val(dt.Rows(I).Item(3))
+                                    ElseIf tmpDate1 < ModuleIds.FirstDayOfMonth(dtpMonthYear.Value.Date) Then
                                         tmpTable3.Rows(R).Item(3) = Val(tmpTable3.Rows(R).Item(3)) + Val(dt.Rows(I).Item(3))
                                     End If
                                 Catch ex As Exception
@@ -1371,27 +1372,12 @@ Public Class OtherChargeDeductionForm
     End Sub
 
     ''' <summary>
-    ''' When the form is hidden, the mode and table setup runs again and the form is shown for the
-    ''' current month. When it is visible, it only gets focus.
+    ''' When the form is hidden, it is shown, and Load sets it up for the current month. When it is
+    ''' visible, it only gets focus.
     ''' </summary>
     Private Sub TimerLoadForm_Tick(sender As Object, e As EventArgs) Handles TimerLoadForm.Tick
         TimerLoadForm.Stop()
         If Me.Visible = False Then
-            OldModeOtherCharge = True
-            NewModeOtherCharge = False
-            SearchModeOtherCharge = False
-            EditModeOtherCharge = False
-            tblTotalOtherChargeTable.Columns.Add("UniqueIds")
-            tblTotalOtherChargeTable.Columns.Add("Remark")
-            tblTotalOtherChargeTable.Columns.Add("PaidBy")
-            tblTotalOtherChargeTable.Columns.Add("DeductionAmount")
-            tblThisMonthCuttingTable.Columns.Add("UniqueIds")
-            tblThisMonthCuttingTable.Columns.Add("Remark")
-            tblThisMonthCuttingTable.Columns.Add("PaidBy")
-            tblThisMonthCuttingTable.Columns.Add("DeductionAmount")
-            CountRecords()
-            EditModeFalse()
-            dtpMonthYear.Value = Today
             Me.Show()
         Else
             Me.Focus()

@@ -864,7 +864,7 @@ Public Class OtherChargeEntryForm
         End If
     End Sub
 
-    Private Sub dgvRecordList_MouseDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub dgvRecordList_MouseDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles dgvRecordList.MouseDoubleClick
         If EditModeOtherEntry = False And NewModeOtherEntry = False Then
             If dgvRecordList.RowCount > 0 Then
                 Dim testId As String : testId = dgvRecordList.SelectedRows(0).Cells(0).Value

@@ -491,7 +491,7 @@ Partial Public Class PayrollPreview
         Catch ex As Exception
         End Try
         'Show Advance Balance
-        If doesTableExist(DFAdvanceTableName) = False Then CreateMasterDbOledb()
+        If doesTableExist(DFAdvanceTableName) = False Then CreateNewTableAdvance()
         Try
             Dim _totalAdvanceBalance As Double = 0.0
             For i As Integer = 0 To dgvSlipShow.Rows.Count - 1
@@ -575,7 +575,7 @@ Partial Public Class PayrollPreview
         Catch ex As Exception
         End Try
         'Show Other Charge Balance
-        If doesTableExist(DFOtherChargeTableName) = False Then CreateMasterDbOledb()
+        If doesTableExist(DFOtherChargeTableName) = False Then CreateNewTableOtherCharge()
         Try
             Dim _totalOtherChargeDeductionBalance As Double = 0.0
             For i As Integer = 0 To dgvSlipShow.Rows.Count - 1

@@ -155,8 +155,9 @@ Partial Public Class PayrollPreview
         Try
             Dim CurentMoth = "PayRoll" & MonthName(dtpMonthYear.Value.Month) & dtpMonthYear.Value.Year
             Dim QueryStatementName = "select * from " & DFProsessingTable & " where ProcessDataName=?"
-            Dim dataAdap As New OleDbCommand(QueryStatementName)
+            Dim dataAdap As New OleDbCommand(QueryStatementName, conDBM)
             dataAdap.Parameters.AddWithValue("?", CurentMoth)
+            ConnectOledb()
             Dim rdrA As OleDbDataReader = dataAdap.ExecuteReader
             rdrA.Read()
             If rdrA.HasRows = True Then
@@ -167,7 +168,6 @@ Partial Public Class PayrollPreview
                 btnMonthClose.Visible = True
             End If
 
-            ConnectOledb()
             DisConnectOledb()
         Catch ex As Exception
             ' On any failure the month is treated as posted, and the button's visibility is left
@@ -211,6 +211,21 @@ Partial Public Class PayrollPreview
                             "Attendance does not match with active employees," & vbCrLf & "please check attendance details and deactivate inactive employees", "Payroll Error Found!", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         Else
+            ' Closing records the payroll marker and the month's attendance table name, which
+            ' AttendanceForm.ApprovalStatusChecking reads to show the month as "Posted".
+            Try
+                Dim postCommand As New OleDbCommand("insert into " & DFProsessingTable & " (ProcessDataName) values (?)", conDBM)
+                ConnectOledb()
+                For Each processName In {"PayRoll" & MonthName(dtpMonthYear.Value.Month) & dtpMonthYear.Value.Year, tblAttendanceMontsName}
+                    postCommand.Parameters.Clear()
+                    postCommand.Parameters.AddWithValue("?", processName)
+                    postCommand.ExecuteNonQuery()
+                Next
+                DisConnectOledb()
+            Catch ex As Exception
+                MsgBox(ex.Message)
+            End Try
+            ProssesingChecking()
         End If
 
     End Sub

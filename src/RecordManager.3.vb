@@ -185,7 +185,7 @@ Partial Public Class RecordManager
                 Dim tbl_attPosition As New DataTable()
                 tbl_attPosition.Clear()
 
-                Dim cmd_positions As New OleDbCommand("select * from " & DFPositionTable & " where IdNumber = @Va1 ", conDBM)
+                Dim cmd_positions As New OleDbCommand("select * from " & DFPositionTable & " where IdCardNumber = @Va1 ", conDBM)
                 cmd_positions.Parameters.AddWithValue("@Va1", AttIdNumber)
 
                 ConnectOledb()

@@ -562,6 +562,8 @@ Partial Public Class RecordManager
             End If
         ElseIf NewRecord = False And EditRecord = False And SearchRecord = True And OldRecord = False Then
             ' A cancelled search returns to the last record, as a cancelled new entry does.
+            SearchRecord = False
+            OldRecord = True
             ClearFormDetials()
             CountRecordQty()
             If TotalRecordsQty > 0 Then

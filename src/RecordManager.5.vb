@@ -277,12 +277,12 @@ Partial Public Class RecordManager
                             Idxpt = 0
                             RecordNumb = Nothing
                             For Qty = 0 To LR
-                                ' Column 8 is read by position, so this search depends on the
+                                ' Column 11 (PassportNo) is read by position, so this search depends on the
                                 ' table's column order. A null cell becomes an empty string and
                                 ' cannot match, since empty input returns earlier. The first match
                                 ' in ID order wins, and later rows with the same number are never
                                 ' reached.
-                                RecordNumb = Convert.ToString(Tbl.Rows(Idxpt).Item(8))
+                                RecordNumb = Convert.ToString(Tbl.Rows(Idxpt).Item(11))
                                 If RecordNumb = txtPassportNumber.Text Then
                                     'Found the record in the database
                                     SearchRecord = False

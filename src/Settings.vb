@@ -240,6 +240,8 @@ Public Class Settings
         My.Settings.TblBranchAddress = txtBranchAddress.Text
         My.Settings.TblBranchMobileNumber = txtBranchMobile.Text
         My.Settings.TblBranchGmail = txtBranchGmail.Text
+        My.Settings.TblPassportNearExpDays = txtPassportNearDays.Text
+        My.Settings.TblIdNearExpiryDays = txtIdCardNearDays.Text
 
         If ComboBoxPrintOut.SelectedIndex = 1 Then
             My.Settings.TblPrintOut = True
@@ -351,7 +353,7 @@ Public Class Settings
 
     Private Sub btnManageImageSize_Click(sender As Object, e As EventArgs) Handles btnManageImageSize.Click
         ImagesSizeManager.MdiParent = Home
-        If ImagesSizeManager.Validate = True Then
+        If ImagesSizeManager.Visible = True Then
             ImagesSizeManager.Focus()
         Else
             ImagesSizeManager.Show()

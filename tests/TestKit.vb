@@ -1,0 +1,142 @@
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Test helpers: every test body runs on one UI thread; message boxes are answered and recorded,
+''' other modal windows are handed to the test; a database is made by the program's own subs.
+''' </summary>
+Friend Module Kit
+    Public ReadOnly Messages As New List(Of String)
+    Public Answer As DialogResult = DialogResult.Yes
+    Public OnDialog As Action(Of Form)
+    Private uiThread As Thread
+    Private ReadOnly work As New Concurrent.BlockingCollection(Of Action)
+
+    Public ReadOnly Property Cfg As Employee_Details_Management_System.My.MySettings
+        Get
+            Return Employee_Details_Management_System.My.MySettings.Default
+        End Get
+    End Property
+
+    Public ReadOnly Property Forms As Employee_Details_Management_System.My.MyProject.MyForms
+        Get
+            Return Employee_Details_Management_System.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public Sub Ui(body As Action)
+        If uiThread Is Nothing Then
+            uiThread = New Thread(Sub()
+                                      Do
+                                          work.Take().Invoke()
+                                      Loop
+                                  End Sub) With {.IsBackground = True}
+            uiThread.SetApartmentState(ApartmentState.STA)
+            uiThread.Start()
+        End If
+        Dim err As Exception = Nothing
+        Dim done As New ManualResetEventSlim
+        work.Add(Sub()
+                     Try
+                         Messages.Clear()
+                         Answer = DialogResult.Yes
+                         OnDialog = Nothing
+                         Arm()
+                         body()
+                     Catch ex As Exception
+                         err = ex
+                     Finally
+                         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                             f.Dispose()
+                         Next
+                         done.Set()
+                     End Try
+                 End Sub)
+        done.Wait()
+        If err IsNot Nothing Then ExceptionDispatchInfo.Capture(err).Throw()
+    End Sub
+
+    ' A fresh timer for each tick, so a modal window opened from a tick is answered too.
+    Private Sub Arm()
+        Dim t As New Timer With {.Interval = 40}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               t.Dispose()
+                               Arm()
+                               Watch()
+                           End Sub
+        t.Start()
+    End Sub
+
+    Private Sub Watch()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Visible OrElse Not f.Modal Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                Messages.Add(f.Text & "|" & CStr(text))
+                f.DialogResult = Answer
+                f.Close()
+            ElseIf OnDialog IsNot Nothing Then
+                OnDialog(f)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Pumps the message loop until the condition holds or the time runs out.</summary>
+    Public Function WaitUntil(condition As Func(Of Boolean), Optional ms As Integer = 5000) As Boolean
+        Dim sw = Stopwatch.StartNew()
+        Do
+            Application.DoEvents()
+            If condition() Then Return True
+            Thread.Sleep(10)
+        Loop While sw.ElapsedMilliseconds < ms
+        Return condition()
+    End Function
+
+    Public Sub Pump(Optional ms As Integer = 300)
+        WaitUntil(Function() False, ms)
+    End Sub
+
+    Public Function Said(part As String) As Boolean
+        Return Messages.Any(Function(m) m.Contains(part))
+    End Function
+
+    ''' <summary>
+    ''' A new database file at the settings' path, made by the program's CreateMasterDbOledb and
+    ''' CreateNewTable* subs. The path stays the same for the whole run, as conDBM is built once.
+    ''' </summary>
+    Public Sub NewDatabase()
+        Dim dir = Path.Combine(Path.GetTempPath(), "edms-tests-" & Process.GetCurrentProcess().Id)
+        Directory.CreateDirectory(dir)
+        Cfg.BackupDatabasePath = dir
+        Cfg.BackupDatabaseName = "TestDb"
+        Cfg.BackupDatabasePassword = "pw1234"
+        Cfg.TblCompanyNameTitle = "Acme Trading"
+        Cfg.TblProductExpiryDate = Today.AddDays(30)
+        DisConnectOledb()
+        File.Delete(Path.Combine(dir, "TestDb.mdb"))
+        CreateMasterDbOledb()
+        CreateNewTableAdvance()
+        CreateNewTableOtherCharge()
+        CreateNewTableIncrementSalary()
+        CreateNewTableBasicSalary()
+        CreateNewTableAtmCards()
+        CreateNewTableBankName()
+        Messages.Clear()
+    End Sub
+
+    ''' <summary>Runs SQL with positional parameters on the program's connection.</summary>
+    Public Function Sql(text As String, ParamArray values() As Object) As DataTable
+        Dim cmd As New OleDb.OleDbCommand(text, conDBM)
+        For Each v In values
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        ConnectOledb()
+        Dim dt As New DataTable
+        dt.Load(cmd.ExecuteReader())
+        DisConnectOledb()
+        Return dt
+    End Function
+End Module
