@@ -16,7 +16,7 @@ Public Class StartTests
                                   u.btnSave.PerformClick()
                               End If
                           End Sub
-               Dim closer As New Timer With {.Interval = 100}
+               Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
                AddHandler closer.Tick, Sub()
                                            If Forms.LoginForm.PanelLoginUser.Visible Then
                                                closer.Stop()

@@ -60,7 +60,7 @@ Friend Module Kit
 
     ' A fresh timer for each tick, so a modal window opened from a tick is answered too.
     Private Sub Arm()
-        Dim t As New Timer With {.Interval = 40}
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 40}
         AddHandler t.Tick, Sub()
                                t.Stop()
                                t.Dispose()
@@ -129,7 +129,8 @@ Friend Module Kit
 
     ''' <summary>Runs SQL with positional parameters on the program's connection.</summary>
     Public Function Sql(text As String, ParamArray values() As Object) As DataTable
-        Dim cmd As New OleDb.OleDbCommand(text, conDBM)
+        ' The program's own OleDbCommand (stubs/) by its assembly, as System.Data holds the same name.
+        Dim cmd As Object = Activator.CreateInstance(GetType(LoginForm).Assembly.GetType("System.Data.OleDb.OleDbCommand"), text, conDBM)
         For Each v In values
             cmd.Parameters.AddWithValue("?", v)
         Next
