@@ -151,9 +151,7 @@ Partial Public Class RecordManager
                     txtPassportNumber.Text = CType(RecordDataTable.Rows(position).Item(11), String) 'A
                     If IsDBNull(RecordDataTable.Rows(position).Item(12)) = False Then
                         dtpPassportExpiry.Format = DateTimePickerFormat.Custom : dtpPassportExpiry.CustomFormat = "dd/MMM/yyyy" 'A
-                        ' Setting Text turns the date into a string and parses it back using the
-                        ' current culture.
-                        dtpPassportExpiry.Text = CType(RecordDataTable.Rows(position).Item(12), DateTime) 'A
+                        dtpPassportExpiry.Value = CType(RecordDataTable.Rows(position).Item(12), DateTime) 'A
                     Else
                         dtpPassportExpiry.Format = DateTimePickerFormat.Custom : dtpPassportExpiry.CustomFormat = " "
                     End If
@@ -161,7 +159,7 @@ Partial Public Class RecordManager
 
                     If IsDBNull(RecordDataTable.Rows(position).Item(13)) = False Then
                         dtpStaffJoinDate.Format = DateTimePickerFormat.Custom : dtpStaffJoinDate.CustomFormat = "dd/MMM/yyyy" 'A
-                        dtpStaffJoinDate.Text = CType(RecordDataTable.Rows(position).Item(13), DateTime) 'A
+                        dtpStaffJoinDate.Value = CType(RecordDataTable.Rows(position).Item(13), DateTime) 'A
                     Else
                         dtpStaffJoinDate.Format = DateTimePickerFormat.Custom : dtpStaffJoinDate.CustomFormat = " "
                     End If
@@ -174,7 +172,7 @@ Partial Public Class RecordManager
 
                     If IsDBNull(RecordDataTable.Rows(position).Item(16)) = False Then
                         dtpIdExpiryDate.Format = DateTimePickerFormat.Custom : dtpIdExpiryDate.CustomFormat = "dd/MMM/yyyy" 'A
-                        dtpIdExpiryDate.Text = CType(RecordDataTable.Rows(position).Item(16), DateTime) 'A
+                        dtpIdExpiryDate.Value = CType(RecordDataTable.Rows(position).Item(16), DateTime) 'A
                     Else
                         dtpIdExpiryDate.Format = DateTimePickerFormat.Custom : dtpIdExpiryDate.CustomFormat = " "
                     End If
