@@ -382,6 +382,7 @@ Public Class AllRecords
                     xlSheet.Cells(1, 17) = "IDCard Expiry Date"
                     xlSheet.Cells(1, 18) = "Present"
                     xlSheet.Cells(1, 19) = "About US"
+                    xlSheet.Cells(1, 20) = "Age"
                     xlSheet.Rows("1:1").Font.FontStyle = "Bold"
                     xlSheet.Rows("1:1").Font.Size = 14
 

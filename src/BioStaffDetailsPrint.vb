@@ -1134,6 +1134,8 @@ Public Class BioStaffDetailsPrint
         ' True, which would limit the print to a single sheet.
         Me.PrintOutFail = False
 
+        ' The preview control leaves its controller on the document; this prints to the printer.
+        printDoc.PrintController = New Printing.StandardPrintController
         printDoc.Print()
 
     End Sub

@@ -572,6 +572,8 @@ Public Class PrintIdCardImages
         MyMsgBox = MessageBox.Show("Do you want to " & Val(DgvList.RowCount * txtPaperQty.Value) & " Page print Out?", "Printing ID Card", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If MyMsgBox = DialogResult.No Then Exit Sub
         PrintOutFail = False
+        ' The preview control leaves its controller on the document; this prints to the printer.
+        printDoc.PrintController = New Printing.StandardPrintController
         printDoc.Print()
     End Sub
 

@@ -560,6 +560,8 @@ Public Class PrintPassportImages
         ' This must come after the preview refresh above, because that refresh sets PrintOutFail
         ' back to True.
         PrintOutFail = False
+        ' The preview control leaves its controller on the document; this prints to the printer.
+        printDoc.PrintController = New Printing.StandardPrintController
         printDoc.Print()
 
     End Sub

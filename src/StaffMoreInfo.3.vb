@@ -236,10 +236,6 @@ Partial Public Class StaffMoreInfo
         End If
     End Sub
 
-    Private Sub StaffMoreInfo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        TimerLoadForm.Start()
-
-    End Sub
     Private Sub btnFirst_Click(sender As Object, e As EventArgs) Handles btnFirst.Click
         ' No count refresh is needed: with an empty table ShowReadData only clears the form and
         ' never indexes a row.
