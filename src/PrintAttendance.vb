@@ -524,6 +524,9 @@ Public Class PrintAttendance
             System.Media.SystemSounds.Hand.Play()
             Exit Sub
         End If
+        ' Mono's preview control leaves its preview controller on the document, so the standard
+        ' one is put back for the page to reach the printer.
+        printDoc.PrintController = New Printing.StandardPrintController
         If My.Settings.AttendanceDateEdit = True Then
             Dim displayDate As Integer = DateDiff(DateInterval.Day, dtpStartDate.Value.Date, dtpEndDate.Value.Date)
             If displayDate < 0 Or displayDate > 16 Then
@@ -604,9 +607,10 @@ Public Class PrintAttendance
         Try
 
 
-            ' The form stays disabled through all pages. It is enabled again only after the last
-            ' page or in the Catch.
-            Me.Enabled = False
+            ' While printing, the form stays disabled through all pages. It is enabled again only
+            ' after the last page or in the Catch. The preview is left out: under Mono, enabling
+            ' or disabling the form repaints the preview control at once, which prints again.
+            If Not printDoc.PrintController.IsPreview Then Me.Enabled = False
             Dim TotalRowsNo As Integer = 0
             Dim TotalPrintStaffs As Integer = 0
             LastStaffCode = Nothing
@@ -889,10 +893,9 @@ Public Class PrintAttendance
                         If GLastStaffCode <> NewSGroupCode Then
                             ' A new SubGroup heading needs its own line. If the employee row
                             ' already takes the 18th line there is no room, so nothing more is
-                            ' drawn on this page.
+                            ' drawn on this page and this employee starts the next one.
                             If MaxRowQty = RowNumber Then
                                 PrintRowBoolen = False ''do not write more no page err at last row check
-                                FinishRowsNo = FinishRowsNo + 1
                                 Exit For
                             Else
                                 PrintRowBoolen = True
@@ -1087,7 +1090,8 @@ Public Class PrintAttendance
                             ' DrawString on this page assumes an unrotated Graphics.
                             e.Graphics.RotateTransform(-90)
 
-                            FinishRowsNo = FinishRowsNo + 1
+                            ' The next page goes on after this grid row, past any unticked rows.
+                            FinishRowsNo = H + 1
 
                             Dim RowGap As Integer = 0
                             Try

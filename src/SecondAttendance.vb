@@ -209,6 +209,9 @@ Public Class SecondAttendance
     End Sub
 
     Private Sub btnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
+        ' Mono's preview control leaves its preview controller on the document, so the standard
+        ' one is put back for the pages to reach the printer.
+        printDoc.PrintController = New StandardPrintController
         If My.Settings.AttendanceDateEdit = True Then
             Dim dayDiff As Integer = DateDiff(DateInterval.Day, dtpStartDate.Value.Date, dtpEndDate.Value.Date)
             If dayDiff < 0 Or dayDiff > 31 Then
@@ -519,9 +522,11 @@ Public Class SecondAttendance
                     e.Graphics.DrawString("Approval Signature", fontInfo, Brushes.Green, cenx, 1120, sfCenter)
                 End If
                 ' Setting HasMorePages to True and returning makes the framework call this handler
-                ' again for the next page, with RecordsNo pointing at row r + 1. The reset at the
-                ' end is reached only on the last row or after an error.
-                If RecordsNo >= lastRecord Then
+                ' again for the next page, with RecordsNo pointing at row r + 1. An unticked row
+                ' takes no page, so the page ends only when a later row is ticked. The reset at the
+                ' end is reached only on the last page or after an error.
+                If Not RecordsPrint Then Continue For
+                If r >= lastRecord OrElse Not Enumerable.Range(r, lastRecord - r).Any(Function(x) CBool(DgvList.Rows(x).Cells(0).Value)) Then
                     e.HasMorePages = False
                     Exit For
                 Else
