@@ -11,10 +11,11 @@ Public Class PayRolls
         LoadPrintersName()
         LoadGroup()
         LoadNationalitys()
+        ' Shown first: the Retrieve click that ValueChanged performs acts only on a visible form.
+        Me.Show()
         ' Setting the value fires dtpMonthYear_ValueChanged, which builds the table name and loads
         ' the grid.
         dtpMonthYear.Value = Today.Date
-        Me.Show()
     End Sub
     Public Sub LoadPrintersName()
         Try
@@ -228,6 +229,16 @@ Public Class PayRolls
         lblAdvCutAmt.Text = "0.000"
         lblOthChrCutAmt.Text = "0.000"
         lblCardPaid.Text = "0.000"
+    End Sub
+
+    ''' <summary>
+    ''' Mono's image cells draw neither the stored photo bytes nor DBNull, so the photo cell is
+    ''' formatted as an Image, or as none.
+    ''' </summary>
+    Private Sub dgvSlipShow_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dgvSlipShow.CellFormatting
+        If e.ColumnIndex <> 2 Then Exit Sub
+        e.Value = If(TypeOf e.Value Is Byte(), Image.FromStream(New IO.MemoryStream(CType(e.Value, Byte()))), Nothing)
+        e.FormattingApplied = True
     End Sub
 
     Private Sub btnCopyData_Click(sender As Object, e As EventArgs) Handles btnCopyData.Click

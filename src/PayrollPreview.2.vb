@@ -65,11 +65,12 @@ Partial Public Class PayrollPreview
         Else
             LoadGroup()
             LoadNationalitys()
+            ' Shown first: the Retrieve click that ValueChanged performs acts only on a visible form.
+            Me.Show()
             ' This raises ValueChanged only when the date differs from the current value. That
             ' handler builds the table name and loads the grid.
             dtpMonthYear.Value = Today.Date
             ProssesingChecking()
-            Me.Show()
         End If
 
     End Sub
@@ -200,6 +201,16 @@ Partial Public Class PayrollPreview
         Catch ex As Exception
             MsgBox("Error1 : " & ex.Message)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Mono's image cells cannot draw the photo bytes the worker stores, so the photo cell is
+    ''' formatted as an Image, or as none.
+    ''' </summary>
+    Private Sub dgvSlipShow_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dgvSlipShow.CellFormatting
+        If e.ColumnIndex <> 2 Then Exit Sub
+        e.Value = If(TypeOf e.Value Is Byte(), Drawing.Image.FromStream(New IO.MemoryStream(CType(e.Value, Byte()))), Nothing)
+        e.FormattingApplied = True
     End Sub
 
     Private Sub TimerBgWork_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerBgWork.Tick
