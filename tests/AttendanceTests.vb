@@ -8,14 +8,6 @@ Public Class AttendanceTests
             If(idExpiry = Nothing, CObj(DBNull.Value), idExpiry), If(passport, CObj(DBNull.Value)), If(passportExpiry = Nothing, CObj(DBNull.Value), passportExpiry))
     End Sub
 
-    ' Raises a control's event through its protected On... method, for a link click or a
-    ' double-click, and for the key the program's SendKeys sends: SendKeys goes to the active
-    ' window, which Xvfb without a window manager never has, so the key is handed to the control
-    ' the program focused, as Windows would deliver it.
-    Private Shared Sub Raise(c As Control, method As String, args As EventArgs)
-        c.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {args})
-    End Sub
-
     ' Waits for the PDF that cups-pdf writes for a job sent after the given time and returns the
     ' texts drawn on it, read from its deflated page streams: one text operator after another,
     ' joined by "|", each page's stream after a form feed; pages counts its pages.

@@ -45,22 +45,9 @@ Public Class PayrollTests
         Assert.True(WaitUntil(Function() form().Visible))
     End Sub
 
-    ' Raises a control's protected On<Event> the way a real key press or mouse action would.
-    Private Shared Sub Raise(c As Control, method As String, e As EventArgs)
-        c.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
-    Private Shared Sub Enter(c As Control)
-        Raise(c, "OnKeyDown", New KeyEventArgs(Keys.Enter))
-    End Sub
-
     Private Shared Sub Saw(part As String)
         Assert.True(Said(part), "No message with """ & part & """ among: " & String.Join(" / ", Messages))
     End Sub
-
-    Private Shared Function Find(Of T As Control)(parent As Control) As IEnumerable(Of T)
-        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) If(TypeOf c Is T, {CType(c, T)}, Enumerable.Empty(Of T)).Concat(Find(Of T)(c)))
-    End Function
 
     Private Shared Function Value(table As String, column As String, where As String, ParamArray args() As Object) As Object
         Dim dt = Sql("select " & column & " from " & table & " " & where, args)
@@ -93,7 +80,7 @@ Public Class PayrollTests
                AdminDeletePass = "del42"
                Dim typed = False
                OnDialog = Sub(d)
-                              Dim box = Find(Of TextBox)(d).FirstOrDefault()
+                              Dim box = Descendants(d).OfType(Of TextBox)().FirstOrDefault()
                               If box Is Nothing OrElse typed Then Return
                               typed = True
                               box.Text = "del42"
@@ -214,7 +201,7 @@ Public Class PayrollTests
                Raise(entry.dgvRecordList, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
                ' The handler ends with SendKeys' Enter, which reaches no window here (no window
                ' manager makes one active), so that key is pressed on the ID box it is meant for.
-               Enter(entry.txtIdCardNumber)
+               PressKey(entry.txtIdCardNumber, Keys.Enter)
                Assert.True(WaitUntil(Function() entry.txtOtherEntryAmount.Text = "50.000"))
                Assert.Equal("1001", entry.txtIdCardNumber.Text)
                Assert.Equal("Ali", entry.txtName.Text)
@@ -250,7 +237,7 @@ Public Class PayrollTests
                Menu(Function() Forms.Home.BankListManagerToolStripMenuItem, Function() Forms.BankListManager)
                Dim banks = Forms.BankListManager
                banks.txtBankName.Text = "National Bank"
-               Enter(banks.txtBankName)
+               PressKey(banks.txtBankName, Keys.Enter)
                Assert.Equal("National Bank", Value("BankListTable", "BankName", ""))
                Assert.Equal(1, banks.dgvList.RowCount)
 

@@ -1,9 +1,4 @@
 Public Class SetupTests
-    ' Raises a control's protected On... event method, where no public route (PerformClick) exists.
-    Private Shared Sub Raise(target As Object, method As String, args As EventArgs)
-        target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
-    End Sub
-
     ' Job 2: the login window refuses a wrong password; its connection window tests, saves and then
     ' creates the database with its tables, after which the login window passes.
     <Fact>

@@ -28,7 +28,7 @@ Public Class StaffDocumentTests
 
     ''' <summary>Raises a control's double-click as the mouse would.</summary>
     Private Shared Sub DoubleClick(c As Control)
-        c.GetType().GetMethod("OnMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
+        Raise(c, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
     End Sub
 
     Private Shared Sub CellDoubleClick(g As DataGridView, row As Integer)

@@ -13,7 +13,7 @@ Friend Module StaffSeed
 
     ''' <summary>Calls a control's own key path, as SendKeys reaches no window under Xvfb.</summary>
     Public Sub PressKey(box As Control, key As Keys)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyEventArgs(key)})
+        Raise(box, "OnKeyDown", New KeyEventArgs(key))
     End Sub
 
     Public Function Descendants(c As Control) As IEnumerable(Of Control)

@@ -99,6 +99,14 @@ Friend Module Kit
         WaitUntil(Function() False, ms)
     End Sub
 
+    ''' <summary>
+    ''' Raises a control's protected On... event method, the way a key press or mouse action would: the
+    ''' program's SendKeys reach no window under Xvfb without a window manager.
+    ''' </summary>
+    Public Sub Raise(target As Object, method As String, args As EventArgs)
+        target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
+    End Sub
+
     Public Function Said(part As String) As Boolean
         Return Messages.Any(Function(m) m.Contains(part))
     End Function
