@@ -93,14 +93,8 @@ Public Class AtmListForm
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Mono's image cells draw neither the stored card bytes nor DBNull, so the card cell is
-    ''' formatted as an Image, or as none.
-    ''' </summary>
     Private Sub dgvAtmList_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dgvAtmList.CellFormatting
-        If e.ColumnIndex <> 2 Then Exit Sub
-        e.Value = If(TypeOf e.Value Is Byte(), Drawing.Image.FromStream(New IO.MemoryStream(CType(e.Value, Byte()))), Nothing)
-        e.FormattingApplied = True
+        FormatImageCell(e, 2)
     End Sub
 
     Private Sub btnFilter_Click(sender As Object, e As EventArgs) Handles btnFilter.Click

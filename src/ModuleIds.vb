@@ -119,6 +119,16 @@ Module ModuleIds
     End Sub
 
     ''' <summary>
+    ''' Mono's image cells draw neither stored picture bytes nor DBNull, so a grid's picture column is
+    ''' formatted as an Image, or as none.
+    ''' </summary>
+    Public Sub FormatImageCell(ByVal e As DataGridViewCellFormattingEventArgs, ByVal ImageColumn As Integer)
+        If e.ColumnIndex <> ImageColumn Then Exit Sub
+        e.Value = If(TypeOf e.Value Is Byte(), Image.FromStream(New IO.MemoryStream(CType(e.Value, Byte()))), Nothing)
+        e.FormattingApplied = True
+    End Sub
+
+    ''' <summary>
     ''' Drops the fractional part by cutting the number's text just after the ".". Example: 12.75
     ''' becomes "12." and then 12. Example: -3.7 becomes -3, so negatives move toward zero. Only a
     ''' "." is searched for.

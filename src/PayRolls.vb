@@ -231,14 +231,8 @@ Public Class PayRolls
         lblCardPaid.Text = "0.000"
     End Sub
 
-    ''' <summary>
-    ''' Mono's image cells draw neither the stored photo bytes nor DBNull, so the photo cell is
-    ''' formatted as an Image, or as none.
-    ''' </summary>
     Private Sub dgvSlipShow_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dgvSlipShow.CellFormatting
-        If e.ColumnIndex <> 2 Then Exit Sub
-        e.Value = If(TypeOf e.Value Is Byte(), Image.FromStream(New IO.MemoryStream(CType(e.Value, Byte()))), Nothing)
-        e.FormattingApplied = True
+        FormatImageCell(e, 2)
     End Sub
 
     Private Sub btnCopyData_Click(sender As Object, e As EventArgs) Handles btnCopyData.Click

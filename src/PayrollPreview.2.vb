@@ -203,14 +203,8 @@ Partial Public Class PayrollPreview
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Mono's image cells cannot draw the photo bytes the worker stores, so the photo cell is
-    ''' formatted as an Image, or as none.
-    ''' </summary>
     Private Sub dgvSlipShow_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dgvSlipShow.CellFormatting
-        If e.ColumnIndex <> 2 Then Exit Sub
-        e.Value = If(TypeOf e.Value Is Byte(), Drawing.Image.FromStream(New IO.MemoryStream(CType(e.Value, Byte()))), Nothing)
-        e.FormattingApplied = True
+        FormatImageCell(e, 2)
     End Sub
 
     Private Sub TimerBgWork_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerBgWork.Tick
