@@ -955,7 +955,7 @@ Public Class BasicSalaryManager
     ''' </summary>
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
         If OldModeBasicSalary = True Then
-            If DFbasicSalaryLiveId <= 0 Then
+            If Len(DFbasicSalaryLiveId) <= 0 Then
                 System.Media.SystemSounds.Hand.Play()
                 Exit Sub
             End If

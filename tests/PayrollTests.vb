@@ -60,17 +60,17 @@ Public Class PayrollTests
     Public Sub BasicSalaryIsSavedShownAndDeleted()
         Ui(Sub()
                NewDatabase()
-               Staff("1001", "Ali")
+               Staff("784-1001", "Ali")
                Menu(Function() Forms.Home.BasicSalaryManagerToolStripMenuItem, Function() Forms.BasicSalaryManager)
                Dim f = Forms.BasicSalaryManager
                f.btnNew.PerformClick()
-               f.txtIdCardNumber.Text = "1001"
+               f.txtIdCardNumber.Text = "784-1001"
                f.txtSalary.Text = "3100"
                f.txtHouseRent.Text = "5"
                f.txtApprovedBy.Text = "Boss"
                f.btnSave.PerformClick()
                Saw("Saved Successfully")
-               Assert.Equal(3100.0, CDbl(Value("BasicSalaryTable", "BasicSalary", "where IdCardNumber=?", "1001")))
+               Assert.Equal(3100.0, CDbl(Value("BasicSalaryTable", "BasicSalary", "where IdCardNumber=?", "784-1001")))
                Assert.Equal("3100.000", f.txtSalary.Text)
                Assert.Equal("5.00 %", f.txtHouseRent.Text)
                Assert.Equal("Ali", f.txtName.Text)
