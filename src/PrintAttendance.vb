@@ -502,8 +502,10 @@ Public Class PrintAttendance
             If DesignEditMode = False And dgvSetupSerial.RowCount > 0 Then
                 ' Assigning the document makes the preview control lay out the pages, which runs
                 ' BeginPrint and PrintPage. HideButtons sets it to Nothing on every date or
-                ' section change.
+                ' section change. Mono lays them out only on a repaint and keeps the first pages,
+                ' so the preview is invalidated to draw the document now.
                 PrintPreviewPage.Document = printDoc
+                PrintPreviewPage.InvalidatePreview()
             Else
                 System.Media.SystemSounds.Hand.Play()
                 Exit Sub
@@ -512,6 +514,7 @@ Public Class PrintAttendance
             btnSwithPage.Visible = False
             If DesignEditMode = False And dgvSetupSerial.RowCount > 0 Then
                 PrintPreviewPage.Document = printDoc
+                PrintPreviewPage.InvalidatePreview()
             Else
                 System.Media.SystemSounds.Hand.Play()
                 Exit Sub

@@ -729,6 +729,9 @@ Public Class PrintSetup
     Private Sub btnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
         btnRefreshPreview.PerformClick()
         Me.Focus()
+        ' Mono's preview control leaves its preview controller on the document, so the standard
+        ' one is put back for the page to reach the printer.
+        printDoc.PrintController = New Printing.StandardPrintController
         printDoc.Print()
     End Sub
 

@@ -326,6 +326,8 @@ Public Class AttendanceTests
                Dim design = Sql("select Print, RowSpace from PositionTableAttendance where IdCardNumber=?", "1003")
                Assert.Equal("Yes", design.Rows(0)(0))
 
+               ' The screen is drawn before Preview, as the user sees it.
+               Pump(1000)
                f.btnPreview.PerformClick()
                Assert.True(WaitUntil(Function() f.btnPrint.Visible))
                Dim sent = DateTime.UtcNow, pages = 0

@@ -33,6 +33,9 @@ Public Class HomeTests
                AddStaff("BEN", "ID200", "P200", Today.AddDays(50), "Active")
                AddStaff("CAL", "ID300", "P300", Today.AddDays(60), "Active")
                Forms.Home.Show()
+               ' Both boxes keep their designer width, so there is room to click into and type.
+               Assert.Equal(150, Forms.Home.ToolStriptxtIdCard.Bounds.Width)
+               Assert.Equal(150, Forms.Home.ToolStriptxtPassport.Bounds.Width)
                Forms.Home.ToolStriptxtIdCard.Text = "ID999"
                PressKey(Forms.Home.ToolStriptxtIdCard.TextBox, Keys.Enter)
                Assert.True(Said("No record found for ID999"))

@@ -261,6 +261,8 @@ Public Class SetupTests
                               p.ComboBoxPaperSize.Text = "A5"
                               p.txtPaperQty.Value = 1
                               doc = p.ComboBoxDocumentName.Text
+                              ' The preview is drawn, as the user sees it before pressing Print.
+                              Pump(1000)
                               p.btnPrint.PerformClick()
                               p.Close()
                           End Sub
