@@ -191,6 +191,9 @@ Public Class ImagesRecords
                     End If
                     DisConnectOledb()
                 Catch ex As Exception
+                    ' A failed lookup (no ATM-card table yet) frees the connection too, or
+                    ' TimerConnection never frees the line for the next row.
+                    DisConnectOledb()
                     DgvImg.Rows(ImgIndexNumber).Cells(8).Value = DBNull.Value
                 End Try
             Catch

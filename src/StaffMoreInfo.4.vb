@@ -291,15 +291,15 @@ Partial Public Class StaffMoreInfo
                 DisConnectOledb()
                 If FullAttendTable.Rows.Count > 0 Then
                     ' The last three columns hold the totals: slot 12, ArrayInteger(0) and slot
-                    ' 14. The code relies on their position, not their names.
-                    ArrayDouble(12) = FullAttendTable.Rows(0).Item(FullAttendTable.Columns.Count - 3)
+                    ' 14. The code relies on their position, not their names. AttendanceForm saves
+                    ' the worked days as text such as "26.00 / 31 Days", so Val takes its number.
+                    ArrayDouble(12) = Val(FullAttendTable.Rows(0).Item(FullAttendTable.Columns.Count - 3))
                     ArrayInteger(0) = FullAttendTable.Rows(0).Item(FullAttendTable.Columns.Count - 2)
                     ArrayDouble(14) = FullAttendTable.Rows(0).Item(FullAttendTable.Columns.Count - 1)
-                    ' Every column before the totals counts toward the grouping of three.
-                    Dim ArraySize = FullAttendTable.Columns.Count - 3
-                    ' The / operator returns a Double, which is rounded (not truncated) when
-                    ' stored as Integer. For example, 31 columns give 28 / 3 = 9.33, stored as 9,
-                    ' while 35 columns give 32 / 3 = 10.67, stored as 11.
+                    ' Two leading columns (IdCardNumber, Groups) and the three totals leave three
+                    ' day blocks of equal width, as AttendanceForm reads them: 98 columns give
+                    ' (98 - 5) / 3 = 31 days.
+                    Dim ArraySize = FullAttendTable.Columns.Count - 5
                     ArrayInteger(1) = ArraySize / 3
                 Else
                     ' Slot 14 is not reset on this path or the missing-table path, so it keeps its

@@ -15,23 +15,6 @@ Public Class PayrollTests
             name, "Omani", "Male", "Sales", "Shop", id, "Active")
     End Sub
 
-    ' This month's attendance table as AttendanceForm creates and fills it: 26 days worked, 2
-    ' overtime days at 50.
-    Private Shared Sub Attendance(ParamArray ids() As String)
-        Dim first As New Date(Today.Year, Today.Month, 1)
-        Dim columns = "IdCardNumber varchar(15) CONSTRAINT IdCardNumber UNIQUE,Groups varchar(25)"
-        For Each kind In {" text(1)", "Ot text(1)", "Info text(50)"}
-            For d = 0 To Days - 1
-                columns &= "," & first.AddDays(d).ToString("ddMMM") & kind
-            Next
-        Next
-        Sql("CREATE TABLE Attendance" & ThisMonth & " (" & columns & ",TotalWorkDay text(15),TotalOverTimeDay INT,OtRate DOUBLE )")
-        For Each id In ids
-            Sql("insert into Attendance" & ThisMonth & " (IdCardNumber, Groups, TotalWorkDay, TotalOverTimeDay, OtRate) values (?, ?, ?, ?, ?)",
-                id, "Sales", "26.00 / " & Days & " Days", 2, 50.0)
-        Next
-    End Sub
-
     Private Shared Function Photo() As Byte()
         Using ms As New MemoryStream
             Call New Bitmap(8, 8).Save(ms, Imaging.ImageFormat.Jpeg)

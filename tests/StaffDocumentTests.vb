@@ -121,6 +121,11 @@ Public Class StaffDocumentTests
                Assert.Equal("P1001", all.lblPassportNo.Text)
                Assert.Null(all.PictureBoxIdCardFront.Image)
 
+               ' A second staff with images, on a database whose ATM-card table is not made yet (ATM
+               ' Cards makes it when first opened): both rows load.
+               AddStaff("Bina Roy", "ID1002", "P1002")
+               AddImages("ID1002")
+               Sql("drop table AtmCardsTable")
                Forms.Home.ImagesRecordsToolStripMenuItem.PerformClick()
                Dim byId = Forms.ImagesRecords
                ' Loading pauses when the pointer leaves the form; the leave its showing causes passes first.
@@ -128,7 +133,7 @@ Public Class StaffDocumentTests
                byId.txtIdCardNumber.Text = "ID10"
                byId.btnRetrieve.PerformClick()
                Assert.True(WaitUntil(Function() byId.lblImgStatus.Text = "Loading finished"))
-               Assert.Equal(1, byId.DgvImg.RowCount)
+               Assert.Equal(2, byId.DgvImg.RowCount)
                Assert.Equal("ID1001" & vbNewLine & "Ali Khan", byId.DgvImg.Rows(0).Cells(1).Value)
                Assert.IsAssignableFrom(Of Image)(byId.DgvImg.Rows(0).Cells(2).Value)
            End Sub)
@@ -187,6 +192,7 @@ Public Class StaffDocumentTests
                Sql("insert into BasicSalaryTable (IdCardNumber,BasicSalary) values (?,?)", "ID1002", 300.0)
                Sql("insert into AdvanceTable (IdCardNumber,AdvanceDate,AdvanceAmount,PaidBy) values (?,?,?,?)", "ID1002", Today.AddDays(-20), 500.0, "Cash")
                Sql("insert into AdvanceTable (IdCardNumber,AdvanceDate,AdvanceAmount,PaidBy) values (?,?,?,?)", "ID1002", Today.AddDays(-5), -200.0, "Salary")
+               Attendance("ID1002")
                AdminLogin = True
                Forms.Home.Show()
                Forms.Home.RecordManagerToolStripMenuItem.PerformClick()
@@ -202,6 +208,10 @@ Public Class StaffDocumentTests
                Assert.Equal("300.000", f.lblBasicSalary.Text)
                Assert.Equal("200.000", f.lblPaidAdvanceAmt.Text)
                Assert.Equal("300.000", f.lblHoldAdvance.Text)
+               ' This month's 26 worked days over the month's own length, and the salary spread over it.
+               Dim days = Date.DaysInMonth(Today.Year, Today.Month)
+               Assert.Equal("26.00 / " & days & " Days", f.lblWorkAndTotalDays.Text)
+               Assert.Equal(Format(300 / days, "0.000"), f.lblPerDayCost.Text)
 
                Dim rows = -1, total = ""
                OnDialog = Sub(d)

@@ -135,6 +135,27 @@ Friend Module Kit
         Messages.Clear()
     End Sub
 
+    ''' <summary>
+    ''' This month's attendance table as AttendanceForm creates and fills it: 26 days worked, 2
+    ''' overtime days at 50.
+    ''' </summary>
+    Public Sub Attendance(ParamArray ids() As String)
+        Dim first As New Date(Today.Year, Today.Month, 1)
+        Dim table = "Attendance" & MonthName(Today.Month) & Today.Year
+        Dim days = Date.DaysInMonth(Today.Year, Today.Month)
+        Dim columns = "IdCardNumber varchar(15) CONSTRAINT IdCardNumber UNIQUE,Groups varchar(25)"
+        For Each kind In {" text(1)", "Ot text(1)", "Info text(50)"}
+            For d = 0 To days - 1
+                columns &= "," & first.AddDays(d).ToString("ddMMM") & kind
+            Next
+        Next
+        Sql("CREATE TABLE " & table & " (" & columns & ",TotalWorkDay text(15),TotalOverTimeDay INT,OtRate DOUBLE )")
+        For Each id In ids
+            Sql("insert into " & table & " (IdCardNumber, Groups, TotalWorkDay, TotalOverTimeDay, OtRate) values (?, ?, ?, ?, ?)",
+                id, "Sales", "26.00 / " & days & " Days", 2, 50.0)
+        Next
+    End Sub
+
     ''' <summary>Runs SQL with positional parameters on the program's connection.</summary>
     Public Function Sql(text As String, ParamArray values() As Object) As DataTable
         ' The program's own OleDbCommand (stubs/) by its assembly, as System.Data holds the same name.
