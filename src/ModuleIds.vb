@@ -152,6 +152,30 @@ Module ModuleIds
 
 
     ''' <summary>
+    ''' The age the printouts show for a birth date, e.g. "34 Years , 9 Months Old".
+    ''' </summary>
+    Function AgeText(ByVal BirthDate As Date) As String
+        Dim tempAgeString As String
+        ' DateDiff with DateInterval.Month counts month boundaries crossed and ignores the
+        ' day of the month. A birth date on the last day of a month is one month old on
+        ' the first of the next.
+        Dim CalYear As Integer = RoundDown(DateDiff(DateInterval.Month, BirthDate, Now) / 12)
+        ' CalMonths is whatever CalYear * 12 leaves of the month count. A count of 30
+        ' months with CalYear 2 gives 6 months.
+        Dim CalMonths As Integer = DateDiff(DateInterval.Month, BirthDate, Now) - (CalYear * 12)
+        If CalYear <= 0 Then
+            tempAgeString = CalMonths & " Months Old"
+        Else
+            If CalMonths <= 0 Then
+                tempAgeString = CalYear & " Years Old"
+            Else
+                tempAgeString = CalYear & " Years , " & CalMonths & " Months Old"
+            End If
+        End If
+        Return tempAgeString
+    End Function
+
+    ''' <summary>
     ''' Drops the time part. Example: 15 March 14:30 gives 1 March 00:00.
     ''' </summary>
     Public Function FirstDayOfMonth(ByVal sourceDate As DateTime) As DateTime

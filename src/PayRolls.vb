@@ -350,6 +350,9 @@ Public Class PayRolls
         Else
             Dim DialogResultComfirm1 As DialogResult = New DialogResult
             DialogResultComfirm1 = MessageBox.Show("Do You Want to Preview ?", "Preview Document", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            ' Mono's preview leaves its preview controller on the document, so the standard one is
+            ' put back for a print after a preview to reach the printer.
+            PrintPayRollSlip.SalaryprintDoc.PrintController = New StandardPrintController
             ' Choosing No prints at once without a preview.
             If (DialogResultComfirm1 = DialogResult.No) Then PrintPayRollSlip.SalaryprintDoc.Print() : Exit Sub
             PrintPreviewDialogDetails.Document = PrintPayRollSlip.SalaryprintDoc

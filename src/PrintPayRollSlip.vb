@@ -8,7 +8,13 @@ Module PrintPayRollSlip
 
     Dim PreviewPosition As Boolean = False
     Public WithEvents SalaryprintDoc As New PrintDocument
+    ''' <summary>
+    ''' The row of PayRolls.dgvSlipShow that the next page prints, one slip a page.
+    ''' </summary>
+    Dim SlipRow As Integer = 0
     Private Sub SalaryprintDoc_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles SalaryprintDoc.BeginPrint
+        ' Every print and preview starts again at the first row the screen shows.
+        SlipRow = 0
         ' An empty printer choice cancels the whole job before any page is drawn.
         If PayRolls.ComboBoxPrinterList.Text.Length > 0 Then
             SalaryprintDoc.PrinterSettings.PrinterName = PayRolls.ComboBoxPrinterList.Text
@@ -100,20 +106,50 @@ Module PrintPayRollSlip
 
             Dim ColumSetap As Integer = 18
             Dim Age As String
+            ' Date of birth and age come from the staff record of the slip's ID card number.
+            Dim Slip As DataGridViewRow = PayRolls.dgvSlipShow.Rows(SlipRow)
+            Dim DateOfBirth As String = Nothing
+            Age = Nothing
+            Dim StaffCommand As New OleDb.OleDbCommand("select DateOfBirth from " & DFRecordsTblName & " where IdCardNumber=?", conDBM)
+            StaffCommand.Parameters.AddWithValue("@IdCardNumber", Convert.ToString(Slip.Cells("IdCard").Value))
+            Dim StaffTable As New DataTable
+            ConnectOledb()
+            StaffTable.Load(StaffCommand.ExecuteReader)
+            DisConnectOledb()
+            If StaffTable.Rows.Count > 0 AndAlso Not IsDBNull(StaffTable.Rows(0).Item(0)) Then
+                DateOfBirth = Format(StaffTable.Rows(0).Item(0), "dd/MM/yyyy")
+                Age = AgeText(StaffTable.Rows(0).Item(0))
+            End If
             LabelMarginTop += 5
             e.Graphics.DrawString("Date of Birth ", FontFaceTitleBold, Brushes.Black, LabelMarginRight, LabelMarginTop)
             e.Graphics.DrawString(" : ", FontFaceTitleBold, Brushes.Black, ColunMargenX, LabelMarginTop, TextAlingCenter)
+            e.Graphics.DrawString(DateOfBirth, FontFaceTitle, Brushes.Black, ColunMargenX + ColunTitle, LabelMarginTop, TextAling)
 
             ' The dashed string runs past the page width on purpose, so the printed part spans the
             ' full width.
             e.Graphics.DrawString(LineStyle, FontFaceDescription, Brushes.Green, 0, LabelMarginTop + ColumSetap)
-            Age = Nothing
             LabelMarginTop += Val(FontFaceTitle.Height) + 10
             e.Graphics.DrawString("Age ", FontFaceTitleBold, Brushes.Black, LabelMarginRight, LabelMarginTop)
             e.Graphics.DrawString(" : ", FontFaceTitleBold, Brushes.Black, ColunMargenX, LabelMarginTop, TextAlingCenter)
             e.Graphics.DrawString(Age, FontFaceTitle, Brushes.Black, ColunMargenX + ColunTitle, LabelMarginTop, TextAling)
 
             e.Graphics.DrawString(LineStyle, FontFaceDescription, Brushes.Green, 0, LabelMarginTop + ColumSetap)
+            ' The row's cells follow two to a line, left and right half, each under its column's
+            ' header text as the screen shows it; the photo is left out.
+            Dim CellX As Integer = LabelMiddleX
+            For Each Cell As DataGridViewCell In Slip.Cells
+                If TypeOf Cell Is DataGridViewImageCell Then Continue For
+                If CellX = LabelMiddleX Then
+                    CellX = 0
+                    LabelMarginTop += Val(FontFaceTitle.Height) + 10
+                    e.Graphics.DrawString(LineStyle, FontFaceDescription, Brushes.Green, 0, LabelMarginTop + ColumSetap)
+                Else
+                    CellX = LabelMiddleX
+                End If
+                e.Graphics.DrawString(Cell.OwningColumn.HeaderText & " ", FontFaceTitleBold, Brushes.Black, CellX + LabelMarginRight, LabelMarginTop)
+                e.Graphics.DrawString(" : ", FontFaceTitleBold, Brushes.Black, CellX + ColunMargenX, LabelMarginTop, TextAlingCenter)
+                e.Graphics.DrawString(Convert.ToString(Cell.FormattedValue), FontFaceTitle, Brushes.Black, CellX + ColunMargenX + ColunTitle, LabelMarginTop, TextAling)
+            Next
             ' Moves down 18 + 6 = 24 units, to just below the last dashed separator.
             LabelMarginTop += ColumSetap + 6
             'Draw the line from detail infomation and bank detatil
@@ -125,9 +161,9 @@ Module PrintPayRollSlip
             ' 50 units from the right edge.
             e.Graphics.DrawString("Account Signature", FontFaceSign, Brushes.Black, LabelMiddleX, LabelMarginTop, TextAlingCenter)
             e.Graphics.DrawString("Manager Signature", FontFaceSign, Brushes.Black, PageWidth - Val(LabelMarginRight + BilColunMargenX), LabelMarginTop, TextAlingRight)
-            ' The page count is fixed because HasMorePages is never set, so the slip is always one
-            ' page.
-            e.Graphics.DrawString("Pages: 1 of 1", FontFacePrintDateTime, Brushes.DimGray, LabelMarginRight, PageHeight - 50)
+            e.Graphics.DrawString("Pages: " & SlipRow + 1 & " of " & PayRolls.dgvSlipShow.RowCount, FontFacePrintDateTime, Brushes.DimGray, LabelMarginRight, PageHeight - 50)
+            SlipRow += 1
+            e.HasMorePages = SlipRow < PayRolls.dgvSlipShow.RowCount
         Catch ex As Exception
             ' A drawing error shows a message, and the page still finishes with whatever was
             ' already drawn.

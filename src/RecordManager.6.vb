@@ -99,22 +99,7 @@ Partial Public Class RecordManager
             ' When the picker's text is empty, the age stays blank instead of being worked out
             ' from Value.
             If dtpDob.Text.Length > 0 Then
-                ' DateDiff with DateInterval.Month counts month boundaries crossed and ignores the
-                ' day of the month. A birth date on the last day of a month is one month old on
-                ' the first of the next.
-                Dim CalYear As Integer = RoundDown(DateDiff(DateInterval.Month, Convert.ToDateTime(dtpDob.Value), Now) / 12)
-                ' CalMonths is whatever CalYear * 12 leaves of the month count. A count of 30
-                ' months with CalYear 2 gives 6 months.
-                Dim CalMonths As Integer = DateDiff(DateInterval.Month, Convert.ToDateTime(dtpDob.Value), Now) - (CalYear * 12)
-                If CalYear <= 0 Then
-                    tempAgeString = CalMonths & " Months Old"
-                Else
-                    If CalMonths <= 0 Then
-                        tempAgeString = CalYear & " Years Old"
-                    Else
-                        tempAgeString = CalYear & " Years , " & CalMonths & " Months Old"
-                    End If
-                End If
+                tempAgeString = AgeText(dtpDob.Value)
             Else
                 tempAgeString = ""
             End If

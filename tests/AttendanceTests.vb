@@ -8,36 +8,6 @@ Public Class AttendanceTests
             If(idExpiry = Nothing, CObj(DBNull.Value), idExpiry), If(passport, CObj(DBNull.Value)), If(passportExpiry = Nothing, CObj(DBNull.Value), passportExpiry))
     End Sub
 
-    ' Waits for the PDF that cups-pdf writes for a job sent after the given time and returns the
-    ' texts drawn on it, read from its deflated page streams: one text operator after another,
-    ' joined by "|", each page's stream after a form feed; pages counts its pages.
-    Private Shared Function Printed(since As DateTime, ByRef pages As Integer) As String
-        Dim dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim pdf As FileInfo = Nothing
-        WaitUntil(Function()
-                      pdf = New DirectoryInfo(dir).GetFiles("*.pdf").Where(Function(f) f.LastWriteTimeUtc >= since).OrderBy(Function(f) f.LastWriteTimeUtc).LastOrDefault()
-                      Return pdf IsNot Nothing AndAlso File.ReadAllText(pdf.FullName).Contains("%%EOF")
-                  End Function, 20000)
-        Assert.NotNull(pdf)
-        Dim bytes = File.ReadAllBytes(pdf.FullName)
-        Dim raw = Text.Encoding.GetEncoding(28591).GetString(bytes)
-        pages = Regex.Matches(raw, "/Type\s*/Page[^s]").Count
-        Dim texts As New Text.StringBuilder
-        For Each m As Match In Regex.Matches(raw, "(?<!end)stream\r?\n")
-            Try
-                Using z As New Compression.DeflateStream(New MemoryStream(bytes, m.Index + m.Length + 2, raw.IndexOf("endstream", m.Index) - m.Index - m.Length - 2), Compression.CompressionMode.Decompress), r As New StreamReader(z, Text.Encoding.GetEncoding(28591))
-                    texts.Append(vbFormFeed)
-                    For Each op As Match In Regex.Matches(r.ReadToEnd(), "\[((?:[^\]\\]|\\.)*)\]\s*TJ|(\((?:[^()\\]|\\.)*\))\s*Tj")
-                        texts.Append(String.Concat(Regex.Matches(op.Value, "\(((?:[^()\\]|\\.)*)\)").Cast(Of Match).Select(Function(t) t.Groups(1).Value))).Append("|")
-                    Next
-                End Using
-            Catch ex As IOException ' a stream that is not deflated (Mono's DeflateStream)
-            Catch ex As InvalidDataException ' the same on .NET
-            End Try
-        Next
-        Return texts.ToString()
-    End Function
-
     Private Shared ReadOnly Property MonthTable As String
         Get
             Return "Attendance" & MonthName(Today.Month) & Today.Year

@@ -364,23 +364,40 @@ Public Class PayrollTests
                Saw("The data has been copied successfully")
                Assert.Contains("Badr", Clipboard.GetText())
 
-               ' Yes to print and to preview; the preview's print (its toolbar button prints the
-               ' document) sends the slip to the printer.
-               Dim pdfs = "/root/PDF"
-               Dim start = Date.Now
+               ' The slips are previewed (drawn, as the user sees them), then printed without a
+               ' preview: a page per employee, with the staff record's birth date and age. Mono
+               ' draws the page at 1/72 in. and cuts its foot, so a smaller photo height
+               ' (ImagesSizeManager) brings the last line, the net pay, onto the page.
+               Sql("insert into EmployeeRecordsTable (StaffName, IdCardNumber, DateOfBirth) values (?, ?, ?)", "Ali", "1001", #3/1/1990#)
+               Dim photoHeight = Cfg.StaffImageHeight
+               Cfg.StaffImageHeight = 60
                Dim previewed = False
                OnDialog = Sub(d)
                               Dim preview = TryCast(d, PrintPreviewDialog)
                               If preview Is Nothing OrElse previewed Then Return
                               previewed = True
-                              preview.Document.Print()
+                              Pump(1000)
                               preview.Close()
                           End Sub
                f.ComboBoxPrinterList.SelectedItem = "PDF"
                f.btnPrintOut.PerformClick()
                Assert.True(previewed)
                Saw("Do You Want to Printout 2 Employee Salary Slip ?")
-               Assert.True(WaitUntil(Function() Directory.Exists(pdfs) AndAlso Directory.GetFiles(pdfs, "*.pdf").Any(Function(x) File.GetLastWriteTime(x) >= start AndAlso New FileInfo(x).Length > 0), 20000))
+               Dim sent = DateTime.UtcNow, pages = 0
+               Answers.Enqueue(DialogResult.Yes)
+               Answers.Enqueue(DialogResult.No)
+               f.btnPrintOut.PerformClick()
+               Dim slips = Printed(sent, pages).Split(vbFormFeed).Where(Function(p) p.Contains("Employee Name")).ToList()
+               Cfg.StaffImageHeight = photoHeight
+               Assert.Equal(2, pages)
+               Assert.Equal(2, slips.Count)
+               Assert.Contains("Ali", slips(0))
+               Assert.Contains("01/03/1990", slips(0))
+               Assert.Contains(AgeText(#3/1/1990#), slips(0))
+               Assert.Contains("2655.000", slips(0))
+               Assert.Contains("Badr", slips(1))
+               Assert.Contains("2755.000", slips(1))
+               Assert.DoesNotContain("Ali", slips(1))
            End Sub)
     End Sub
 End Class

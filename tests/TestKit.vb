@@ -1,4 +1,5 @@
 Imports System.Runtime.ExceptionServices
+Imports System.Text.RegularExpressions
 Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -10,6 +11,8 @@ Imports System.Threading
 Friend Module Kit
     Public ReadOnly Messages As New List(Of String)
     Public Answer As DialogResult = DialogResult.Yes
+    ' Answers for the next message boxes in turn, before Answer takes over.
+    Public ReadOnly Answers As New Queue(Of DialogResult)
     Public OnDialog As Action(Of Form)
     Private uiThread As Thread
     Private ReadOnly work As New Concurrent.BlockingCollection(Of Action)
@@ -42,6 +45,7 @@ Friend Module Kit
                      Try
                          Messages.Clear()
                          Answer = DialogResult.Yes
+                         Answers.Clear()
                          OnDialog = Nothing
                          Arm()
                          body()
@@ -76,7 +80,7 @@ Friend Module Kit
             If f.GetType().Name = "MessageBoxForm" Then
                 Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
                 Messages.Add(f.Text & "|" & CStr(text))
-                f.DialogResult = Answer
+                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), Answer)
                 f.Close()
             ElseIf OnDialog IsNot Nothing Then
                 OnDialog(f)
@@ -106,6 +110,36 @@ Friend Module Kit
     Public Sub Raise(target As Object, method As String, args As EventArgs)
         target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
     End Sub
+
+    ' Waits for the PDF that cups-pdf writes for a job sent after the given time and returns the
+    ' texts drawn on it, read from its deflated page streams: one text operator after another,
+    ' joined by "|", each page's stream after a form feed; pages counts its pages.
+    Public Function Printed(since As DateTime, ByRef pages As Integer) As String
+        Dim dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim pdf As FileInfo = Nothing
+        WaitUntil(Function()
+                      pdf = New DirectoryInfo(dir).GetFiles("*.pdf").Where(Function(f) f.LastWriteTimeUtc >= since).OrderBy(Function(f) f.LastWriteTimeUtc).LastOrDefault()
+                      Return pdf IsNot Nothing AndAlso File.ReadAllText(pdf.FullName).Contains("%%EOF")
+                  End Function, 20000)
+        Assert.NotNull(pdf)
+        Dim bytes = File.ReadAllBytes(pdf.FullName)
+        Dim raw = Text.Encoding.GetEncoding(28591).GetString(bytes)
+        pages = Regex.Matches(raw, "/Type\s*/Page[^s]").Count
+        Dim texts As New Text.StringBuilder
+        For Each m As Match In Regex.Matches(raw, "(?<!end)stream\r?\n")
+            Try
+                Using z As New Compression.DeflateStream(New MemoryStream(bytes, m.Index + m.Length + 2, raw.IndexOf("endstream", m.Index) - m.Index - m.Length - 2), Compression.CompressionMode.Decompress), r As New StreamReader(z, Text.Encoding.GetEncoding(28591))
+                    texts.Append(vbFormFeed)
+                    For Each op As Match In Regex.Matches(r.ReadToEnd(), "\[((?:[^\]\\]|\\.)*)\]\s*TJ|(\((?:[^()\\]|\\.)*\))\s*Tj")
+                        texts.Append(String.Concat(Regex.Matches(op.Value, "\(((?:[^()\\]|\\.)*)\)").Cast(Of Match).Select(Function(t) t.Groups(1).Value))).Append("|")
+                    Next
+                End Using
+            Catch ex As IOException ' a stream that is not deflated (Mono's DeflateStream)
+            Catch ex As InvalidDataException ' the same on .NET
+            End Try
+        Next
+        Return texts.ToString()
+    End Function
 
     Public Function Said(part As String) As Boolean
         Return Messages.Any(Function(m) m.Contains(part))
