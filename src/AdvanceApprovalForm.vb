@@ -257,15 +257,15 @@ Public Class AdvanceApprovalForm
 
     'image Load Background worker
     Private Sub BackgroundWorkerStaffImage_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorkerStaffImage.DoWork
+        Dim conSource As OleDbConnection = Nothing
         Try
-            Dim conSource As OleDbConnection
             Dim Command As OleDbCommand
             Dim Reader As OleDbDataReader
             Dim Mstream As System.IO.MemoryStream
             Dim binaryData() As Byte
             Dim userImage As Image
             Rimage = Nothing
-            PictureBoxStaffImage.Image = Nothing
+            Dim IdCard As String = CStr(e.Argument)
             ' Images are read from the backup database through their own connection built from
             ' settings, not through conDBM.
             conSource = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" & _
@@ -274,7 +274,7 @@ Public Class AdvanceApprovalForm
             conSource.Open()
             Command = New OleDbCommand("select [IdCardNumber],[StaffImg] from " & DFImagesTable _
                                         & " where IdCardNumber=@IdCard", conSource)
-            Command.Parameters.AddWithValue("@IdCard", txtIdCardNumber.Text)
+            Command.Parameters.AddWithValue("@IdCard", IdCard)
             Reader = Command.ExecuteReader()
             ' When no row matches, reading the column throws and the catch leaves the picture
             ' empty.
@@ -285,16 +285,23 @@ Public Class AdvanceApprovalForm
             ' is left open.
             userImage = Image.FromStream(Mstream, True)
             Rimage = userImage
+            e.Result = IdCard
             conSource.Close()
         Catch ex As Exception
-            PictureBoxStaffImage.Image = Nothing
+            Rimage = Nothing
+        Finally
+            If conSource IsNot Nothing Then
+                conSource.Close()
+            End If
         End Try
     End Sub
 
     'image clear Background worker
     Private Sub BackgroundWorkerStaffImage_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorkerStaffImage.RunWorkerCompleted
         Try
-            PictureBoxStaffImage.Image = Rimage
+            If txtIdCardNumber.Text.Equals(e.Result) Then
+                PictureBoxStaffImage.Image = Rimage
+            End If
         Catch ex As Exception
             Rimage = Nothing
             PictureBoxStaffImage.Image = Nothing
@@ -916,15 +923,15 @@ Public Class AdvanceApprovalForm
 
     'Doc Image Background workder
     Private Sub BackgroundWorkerDoc_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorkerDoc.DoWork
+        Dim conSource As OleDbConnection = Nothing
         Try
-            Dim conSource As OleDbConnection
             Dim Command As OleDbCommand
             Dim Reader As OleDbDataReader
             Dim Mstream As System.IO.MemoryStream
             Dim binaryData() As Byte
             Dim userImage As Image
             RDocImg = Nothing
-            PictureBoxDocument.Image = Nothing
+            Dim DocKey As Int32 = CInt(e.Argument)
             conSource = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" & _
                                             "Data Source=" & My.Settings.BackupDatabasePath & "\" & My.Settings.BackupDatabaseName & ".mdb; " & _
                                             "Jet OLEDB:Database Password=" & My.Settings.BackupDatabasePassword & ";")
@@ -932,23 +939,30 @@ Public Class AdvanceApprovalForm
             ' The document is looked up by the SerialNo of the record shown when the timer started
             ' the worker.
             Command = New OleDbCommand("select [SerialNo],[DocumentImg] from " & DFAdvanceTableName _
-                                        & " where SerialNo=" & rrRecrordNo & "", conSource)
+                                        & " where SerialNo=" & DocKey & "", conSource)
             Reader = Command.ExecuteReader()
             Reader.Read()
             binaryData = DirectCast(Reader("DocumentImg"), Byte())
             Mstream = New IO.MemoryStream(binaryData)
             userImage = Image.FromStream(Mstream, True)
             RDocImg = userImage
+            e.Result = DocKey
             conSource.Close()
         Catch ex As Exception
-            PictureBoxDocument.Image = Nothing
+            RDocImg = Nothing
+        Finally
+            If conSource IsNot Nothing Then
+                conSource.Close()
+            End If
         End Try
     End Sub
 
     'clear doc image background Worker
     Private Sub BackgroundWorkerDoc_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorkerDoc.RunWorkerCompleted
         Try
-            PictureBoxDocument.Image = RDocImg
+            If rrRecrordNo.Equals(e.Result) And Not NewModeAdvance Then
+                PictureBoxDocument.Image = RDocImg
+            End If
         Catch ex As Exception
             RDocImg = Nothing
             PictureBoxDocument.Image = Nothing
@@ -964,21 +978,25 @@ Public Class AdvanceApprovalForm
         Else
             TimerWait.Stop()
             ImgTime = 10
-            ' A worker still busy from an earlier record is not started again, and its picture box
-            ' is emptied instead.
+            ' No record images are loaded into a new entry.
+            If NewModeAdvance Then
+                Exit Sub
+            End If
+            ' A worker still busy from an earlier record is not started again yet. Its picture
+            ' box is emptied and the timer waits another round before trying again.
             If BackgroundWorkerStaffImage.IsBusy Then
-                BackgroundWorkerStaffImage.Dispose()
+                TimerWait.Start()
                 Rimage = Nothing
                 PictureBoxStaffImage.Image = Nothing
             Else
-                BackgroundWorkerStaffImage.RunWorkerAsync()
+                BackgroundWorkerStaffImage.RunWorkerAsync(txtIdCardNumber.Text)
             End If
             If BackgroundWorkerDoc.IsBusy Then
-                BackgroundWorkerDoc.Dispose()
+                TimerWait.Start()
                 RDocImg = Nothing
                 PictureBoxDocument.Image = Nothing
             Else
-                BackgroundWorkerDoc.RunWorkerAsync()
+                BackgroundWorkerDoc.RunWorkerAsync(rrRecrordNo)
             End If
         End If
     End Sub
