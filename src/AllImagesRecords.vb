@@ -33,12 +33,17 @@ Public Class AllImagesRecords
         End Try
     End Sub
     Sub ClearImages()
-        PictureBoxEmployee.Image = Nothing
-        PictureBoxIdCardFront.Image = Nothing
-        PictureBoxIdCardBack.Image = Nothing
-        PictureBoxPassportFront.Image = Nothing
-        PictureBoxPassportBack.Image = Nothing
-        PictureBoxOther.Image = Nothing
+        ReleaseImage(PictureBoxEmployee)
+        ReleaseImage(PictureBoxIdCardFront)
+        ReleaseImage(PictureBoxIdCardBack)
+        ReleaseImage(PictureBoxPassportFront)
+        ReleaseImage(PictureBoxPassportBack)
+        ReleaseImage(PictureBoxOther)
+    End Sub
+    Private Sub ReleaseImage(Box As PictureBox)
+        Dim OldImage As Image = Box.Image
+        Box.Image = Nothing
+        If OldImage IsNot Nothing Then OldImage.Dispose()
     End Sub
     Sub ShowData(Position As Integer)
 
@@ -67,6 +72,9 @@ Public Class AllImagesRecords
 
         Catch ex As Exception
             ' After any failure the passport label reads "0" and all images are cleared.
+            MessageBox.Show("Record Showing Error Found!" & vbNewLine & ex.Message)
+            lblIdCardNo.Text = Nothing
+            lblIndexDetails.Text = 0
             lblPassportNo.Text = 0
             PictureBoxEmployee.Image = Nothing
             PictureBoxIdCardFront.Image = Nothing
@@ -158,14 +166,14 @@ Public Class AllImagesRecords
         Try
             Dim tblImageRecord As New DataTable()
             tblImageRecord.Clear()
-            Dim cmd As New OleDbCommand("select * from " & ModuleIds.DFImagesTable & " where IdCardNumber like ? ", conDBM)
-            ' The ? parameter is positional, so the name is not used. The "%" makes this a prefix
-            ' match, so "12" also matches "123".
-            cmd.Parameters.AddWithValue("@IdCardNumber", lblIdCardNo.Text & "%")
+            Dim cmd As New OleDbCommand("select * from " & ModuleIds.DFImagesTable & " where IdCardNumber=? ", conDBM)
+            ' The ? parameter is positional, so the name is not used. The match is exact, so "12"
+            ' does not match "123".
+            cmd.Parameters.AddWithValue("@IdCardNumber", lblIdCardNo.Text)
             ConnectOledb()
             tblImageRecord.Load(cmd.ExecuteReader())
             DisConnectOledb()
-            ' Images are shown only when exactly one row matches the prefix. With no match or
+            ' Images are shown only when exactly one row matches the ID. With no match or
             ' several matches, every box stays cleared.
             If tblImageRecord.Rows.Count = 1 Then
                 PictureBoxEmployee.Image = Nothing
@@ -183,7 +191,9 @@ Public Class AllImagesRecords
                     PictureBoxEmployee.Image = Nothing
                 Else
                     Dim MS As New MemoryStream(Emp)
-                    PictureBoxEmployee.Image = Image.FromStream(MS, True)
+                    Using Img = Image.FromStream(MS, True)
+                        PictureBoxEmployee.Image = New Bitmap(Img)
+                    End Using
                     MS.Close()
                 End If
                 Dim Front = DirectCast(tblImageRecord.Rows(0).Item(2), Byte())
@@ -191,7 +201,9 @@ Public Class AllImagesRecords
                     PictureBoxIdCardFront.Image = Nothing
                 Else
                     Dim MSfront As New MemoryStream(Front)
-                    PictureBoxIdCardFront.Image = Image.FromStream(MSfront, True)
+                    Using Img = Image.FromStream(MSfront, True)
+                        PictureBoxIdCardFront.Image = New Bitmap(Img)
+                    End Using
                     MSfront.Close()
                 End If
 
@@ -200,7 +212,9 @@ Public Class AllImagesRecords
                     PictureBoxIdCardBack.Image = Nothing
                 Else
                     Dim MSback As New MemoryStream(Back)
-                    PictureBoxIdCardBack.Image = Image.FromStream(MSback, True)
+                    Using Img = Image.FromStream(MSback, True)
+                        PictureBoxIdCardBack.Image = New Bitmap(Img)
+                    End Using
                     MSback.Close()
                 End If
 
@@ -209,7 +223,9 @@ Public Class AllImagesRecords
                     PictureBoxPassportFront.Image = Nothing
                 Else
                     Dim MSPassportFront As New MemoryStream(PassportFront)
-                    PictureBoxPassportFront.Image = Image.FromStream(MSPassportFront, True)
+                    Using Img = Image.FromStream(MSPassportFront, True)
+                        PictureBoxPassportFront.Image = New Bitmap(Img)
+                    End Using
                     MSPassportFront.Close()
                 End If
 
@@ -218,7 +234,9 @@ Public Class AllImagesRecords
                     PictureBoxPassportBack.Image = Nothing
                 Else
                     Dim MSPassportBack As New MemoryStream(PassportBack)
-                    PictureBoxPassportBack.Image = Image.FromStream(MSPassportBack, True)
+                    Using Img = Image.FromStream(MSPassportBack, True)
+                        PictureBoxPassportBack.Image = New Bitmap(Img)
+                    End Using
                     MSPassportBack.Close()
                 End If
                 Dim Other = DirectCast(tblImageRecord.Rows(0).Item(6), Byte())
@@ -226,7 +244,9 @@ Public Class AllImagesRecords
                     PictureBoxOther.Image = Nothing
                 Else
                     Dim MSOther As New MemoryStream(Other)
-                    PictureBoxOther.Image = Image.FromStream(MSOther, True)
+                    Using Img = Image.FromStream(MSOther, True)
+                        PictureBoxOther.Image = New Bitmap(Img)
+                    End Using
                     MSOther.Close()
                 End If
             End If
@@ -320,8 +340,8 @@ Public Class AllImagesRecords
         Try
             Dim tblImageDelete As New DataTable()
             ConnectOledb()
-            ' Every image row for the exact ID shown is removed. The LIKE prefix used for display
-            ' plays no part here.
+            ' Every image row for the exact ID shown is removed, the same exact match used for
+            ' display.
             Dim cmdStaffDeleteImage As New OleDbCommand("Delete from " & ModuleIds.DFImagesTable & " where IdCardNumber =? ", conDBM)
             cmdStaffDeleteImage.Parameters.AddWithValue("@IdCardNumber", lblIdCardNo.Text)
             tblImageDelete.Clear()
