@@ -25,6 +25,11 @@ Public Class AllRecords
     ''' selection change.
     ''' </summary>
     Private stringinv As String = Nothing
+    ''' <summary>
+    ''' Set when a selection changes while the worker is busy, so the photo is loaded again when
+    ''' the running load completes.
+    ''' </summary>
+    Private ImageLoadPending As Boolean = False
 
     Public Sub LoadGroup()
         Try
@@ -193,17 +198,16 @@ Public Class AllRecords
                     DgvList.Rows(rowIndex).Cells(18).Value = AllRecordsTable.Rows(rowIndex)(18).ToString
                     If ifdbnull = True Then
                         Dim StartDate As DateTime
-                        ' Parses the dd/MM/yyyy text back with the current culture, so this only
-                        ' reads the same date where that culture puts the day first.
-                        StartDate = Convert.ToDateTime(DgvList.Rows(rowIndex).Cells(2).Value)
+                        ' Reads the date from the table, so it does not depend on the current culture.
+                        StartDate = Convert.ToDateTime(AllRecordsTable.Rows(rowIndex)(2))
                         Dim WorkingAge As String = Nothing
-                        ' DateDiff counts calendar boundaries crossed, not completed periods. For
-                        ' a birth date of 01/03/1990 and a today in June 2024, years = 34 and
-                        ' months = 411 Mod 12 = 3, giving "34 Y, 3 M".
-                        Dim TotalYears As Integer = DateDiff(DateInterval.Year, StartDate, Now)
-                        Dim Months As Integer = DateDiff(DateInterval.Month, StartDate, Now) Mod 12
-                        ' A difference of zero or fewer years leaves Age empty.
-                        If TotalYears <= 0 Or TotalYears <= 0 Then
+                        ' Completed months are the month boundaries crossed, less one while this
+                        ' month's day is before the start day. For 01/03/1990 and a today in June
+                        ' 2024 that is 411 months, giving 34 years and 411 Mod 12 = 3, "34 Y, 3 M".
+                        Dim TotalYears As Integer = (DateDiff(DateInterval.Month, StartDate, Now) - If(Now.Day < StartDate.Day, 1, 0)) \ 12
+                        Dim Months As Integer = (DateDiff(DateInterval.Month, StartDate, Now) - If(Now.Day < StartDate.Day, 1, 0)) Mod 12
+                        ' Less than one completed month leaves Age empty.
+                        If TotalYears <= 0 And Months <= 0 Then
                             WorkingAge = Nothing
                         Else
                             WorkingAge = TotalYears & " Y, " & Months & " M"
@@ -226,6 +230,7 @@ Public Class AllRecords
             DgvList.Rows.Clear()
             DgvList.DataSource = Nothing
             PictureBoxStaffImage.Image = Nothing
+            MsgBox("Records Loading Error  : " & vbNewLine & ex.Message)
         End Try
     End Sub
 
@@ -239,9 +244,9 @@ Public Class AllRecords
             DgvList.DataSource = Nothing
             AllRecordsTable.Clear()
             ' Every filter is a prefix match such as 'AB%'. An empty field becomes '%', which
-            ' matches any value that is not null. A row with a null in any of these seven columns
-            ' therefore never appears in filtered results, although LoadRecords shows it.
-            Dim da1 As New OleDbCommand("select * from " & DFRecordsTblName & " where StaffName like ? and  Nationality like ? and Groups like ? and SubGroup like ? and PassportNo like ? and IdCardNumber like ? and Present like ? order by ID", conDBM)
+            ' matches any value that is not null. A null in any of these seven columns is compared
+            ' as empty text, so such a row still matches an empty filter.
+            Dim da1 As New OleDbCommand("select * from " & DFRecordsTblName & " where IIf(IsNull(StaffName), '', StaffName) like ? and  IIf(IsNull(Nationality), '', Nationality) like ? and IIf(IsNull(Groups), '', Groups) like ? and IIf(IsNull(SubGroup), '', SubGroup) like ? and IIf(IsNull(PassportNo), '', PassportNo) like ? and IIf(IsNull(IdCardNumber), '', IdCardNumber) like ? and IIf(IsNull(Present), '', Present) like ? order by ID", conDBM)
             ' OLE DB binds parameters by position, not by name, so these seven calls must stay in
             ' the same order as the ? marks in the query.
             da1.Parameters.AddWithValue("@StaffName", txtEmployeeName.Text & "%")
@@ -396,8 +401,8 @@ Public Class AllRecords
                     ' With alerts off, SaveAs replaces an existing file of the same name without
                     ' asking.
                     xls.DisplayAlerts = False
-                    ' The file name is built from a setting and saved at the root of drive C.
-                    xlBook.SaveAs(("C:\" & My.Settings.TblCompanyNameTitle & " Employee Record List.xlsx"))
+                    ' The file name is built from a setting and saved in the user's Documents folder.
+                    xlBook.SaveAs(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), My.Settings.TblCompanyNameTitle & " Employee Record List.xlsx"))
                     xlBook.Close()
                     xls.Quit()
                     System.Media.SystemSounds.Exclamation.Play()
@@ -495,7 +500,7 @@ Public Class AllRecords
     Private Sub BackgroundWorkerStaffImage_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerStaffImage.DoWork
         Try
             Rimage = Nothing
-            PictureBoxStaffImage.Image = Nothing
+            Me.BeginInvoke(Sub() PictureBoxStaffImage.Image = Nothing)
             Dim stritaffprofile As OleDb.OleDbDataReader
             Dim TempCmd As New OleDbCommand("select [IdCardNumber],[StaffImg] from " & DFImagesTable & " where IdCardNumber=?", conDBM)
             TempCmd.Parameters.AddWithValue("@IdCardNumber", stringinv)
@@ -505,6 +510,7 @@ Public Class AllRecords
             ' and the catch leaves the picture empty.
             stritaffprofile.Read()
             Dim stritaffimges() As Byte = stritaffprofile("StaffImg")
+            stritaffprofile.Close()
             Dim m As New MemoryStream(stritaffimges)
             Dim image As System.Drawing.Image = System.Drawing.Image.FromStream(m, True)
             Dim result As Bitmap = New Bitmap(image.Width, image.Height)
@@ -523,7 +529,11 @@ Public Class AllRecords
 
                 'draw the original image
                 g.DrawImage(image, Point.Empty)
+                rg.Dispose()
+                pth.Dispose()
             End Using
+            image.Dispose()
+            m.Dispose()
             Rimage = result
             DisConnectOledb()
         Catch ex As Exception
@@ -534,6 +544,11 @@ Public Class AllRecords
 
     Private Sub BackgroundWorkerStaffImage_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerStaffImage.RunWorkerCompleted
         Try
+            If ImageLoadPending = True Then
+                ImageLoadPending = False
+                BackgroundWorkerStaffImage.RunWorkerAsync()
+                Exit Sub
+            End If
             ' Runs on the UI thread, so the control can be set here.
             PictureBoxStaffImage.Image = Rimage
         Catch ex As Exception
@@ -571,9 +586,10 @@ Public Class AllRecords
         Try
             If (DgvList.RowCount > 0) Then
                 stringinv = DgvList.SelectedRows(0).Cells(15).Value.ToString
-                ' A new load starts only when the worker is idle.
+                ' A new load starts when the worker is idle, or once the running load completes.
                 If BackgroundWorkerStaffImage.IsBusy = True Then
                     BackgroundWorkerStaffImage.Dispose()
+                    ImageLoadPending = True
                     Rimage = Nothing
                     PictureBoxStaffImage.Image = Nothing
                 Else

@@ -349,7 +349,8 @@ Namespace Global.System.Data.OleDb
         ''' Rewrites one Jet statement for SQLite. Placeholders (?, @name, and the names in
         ''' nameParameters) become @p0, @p1... in order of first appearance, one per distinct name,
         ''' listed in parameterNames; in an INSERT only the names after VALUES are taken. Backtick
-        ''' and digit-leading names (01Mar) become [bracketed]. In CREATE TABLE, AutoIncrement becomes
+        ''' and digit-leading names (01Mar) become [bracketed]. Jet's IsNull(x) becomes 'null' = typeof(x),
+        ''' as SQLite takes ISNULL only as an operator. In CREATE TABLE, AutoIncrement becomes
         ''' an auto-numbered INTEGER key, text columns compare without case as in Jet, and OleObject
         ''' and Image become BLOB.
         ''' </summary>
@@ -372,6 +373,7 @@ Namespace Global.System.Data.OleDb
                     Dim quoted As Boolean = text.StartsWith("[") OrElse text.StartsWith("`")
                     Dim name As String = If(quoted, text.Substring(1, text.Length - 2), text)
                     If isInsert AndAlso name.Equals("VALUES", StringComparison.OrdinalIgnoreCase) Then afterValues = True
+                    If Not quoted AndAlso name.Equals("IsNull", StringComparison.OrdinalIgnoreCase) Then Return "'null' = typeof"
                     If (afterValues OrElse Not isInsert) AndAlso nameParameters.Contains(name.ToLowerInvariant()) Then Return placeholder(name.ToLowerInvariant())
                     If quoted OrElse Char.IsDigit(name(0)) Then Return "[" & name & "]"
                     Return text

@@ -161,7 +161,7 @@ Public Class StaffDocumentTests
                Assert.Contains("Bina Roy", copied)
                Assert.DoesNotContain("Ali Khan", copied)
 
-               Dim file = Path.Combine(Directory.GetCurrentDirectory(), "C:", "Acme Trading Employee Record List.xlsx")
+               Dim file = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Acme Trading Employee Record List.xlsx")
                IO.File.Delete(file)
                DoubleClick(f.lblExporttoExcel)
                Assert.True(Said("Exported Successfully"))
