@@ -114,8 +114,8 @@ Public Class AtmCardsManager
             ' Fills the name label from the staff table. Save needs it non-empty.
             LoadIdNameStaff()
 
+            Dim dr As OleDbDataReader = Nothing
             Try
-                Dim dr As OleDbDataReader = Nothing
                 PictureBoxCardImg.Image = Nothing
                 ConnectOledb()
                 ' The photo is fetched by IdCardNumber, so only the first row read for that ID
@@ -138,9 +138,12 @@ Public Class AtmCardsManager
                 Else
                     PictureBoxCardImg.Image = Nothing
                 End If
+                dr.Close()
                 DisConnectOledb()
             Catch ex As Exception
                 PictureBoxCardImg.Image = Nothing
+                If dr IsNot Nothing Then dr.Close()
+                DisConnectOledb()
             End Try
 
 
@@ -272,7 +275,8 @@ Public Class AtmCardsManager
 
             Catch ex As Exception
                 ' Any failure of the insert ends here, not only a duplicate.
-                MessageBox.Show("Dulpicate IdCard or Account Number !", "Dulpicate Entry Found!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                DisConnectOledb()
+                MsgBox("Save Error : " & ex.Message)
             End Try
 
 
@@ -376,8 +380,8 @@ Public Class AtmCardsManager
             ATMNew = True
 
             If lblSerial.Text.Length > 0 Then
-                ' Shows the next serial for the new entry, e.g. "7" becomes "8".
-                Dim AtmSerial As Integer = lblSerial.Text
+                ' Shows the serial the new entry will get, one past the last row.
+                Dim AtmSerial As Integer = DtTable.Rows.Count
                 lblSerial.Text = AtmSerial + 1
             Else
                 lblSerial.Text = 1
