@@ -40,16 +40,16 @@ Public Class AtmListForm
                         ' With no staff record, the name stays Nothing and the cell shows only the
                         ' ID.
                         If drRecords.HasRows Then
-                            NameOwner = drRecords("StaffName")
+                            NameOwner = drRecords("StaffName").ToString
                         End If
                         DisConnectOledb()
                     Catch ex As Exception
+                        DisConnectOledb()
                         NameOwner = Nothing
                     End Try
                     dgvAtmList.Rows(i).Cells(0).Value = StrAtmCard & vbCrLf & " " & NameOwner
-                    ' A null bank name fails this String assignment, and the outer handler clears
-                    ' the whole grid. Nulls in the later fields concatenate as empty text.
-                    Dim AtmDets As String = dt.Rows(i).Item(1)
+                    ' Nulls in these fields show as empty text.
+                    Dim AtmDets As String = dt.Rows(i).Item(1).ToString
                     AtmDets += vbCrLf & " " & dt.Rows(i).Item(2)
                     AtmDets += vbCrLf & " " & dt.Rows(i).Item(3)
                     dgvAtmList.Rows(i).Cells(1).Value = AtmDets
@@ -73,6 +73,7 @@ Public Class AtmListForm
                         End If
                         DisConnectOledb()
                     Catch ex As Exception
+                        DisConnectOledb()
                         dgvAtmList.Rows(IndexImg).Cells(2).Value = DBNull.Value
                     End Try
                 Next
@@ -89,6 +90,8 @@ Public Class AtmListForm
             ' On a fresh database the first load fails, creates the table and shows an empty list.
             If doesTableExist(DFAtmCardsTableName) = False Then
                 CreateNewTableAtmCards()
+            Else
+                MsgBox(ex.Message)
             End If
         End Try
     End Sub
