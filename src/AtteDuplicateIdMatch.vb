@@ -78,7 +78,6 @@ Public Class AtteDuplicateIdMatch
             End If
 
         Catch ex As Exception
-            ComboBoxSubGroup.Items.Clear()
             MsgBox("Section Name Loading Error  : " & vbNewLine & ex.Message)
         End Try
 
@@ -124,7 +123,7 @@ Public Class AtteDuplicateIdMatch
                 Next
 
                 Dim DNQCmd1 As OleDbCommand
-                For x = 0 To MatchQty - 1
+                For x = 0 To check - 1
                     Try
                         ' Deletes every attendance entry with this number, not just one; the ? is
                         ' positional, so the parameter name plays no part in binding.
@@ -136,7 +135,6 @@ Public Class AtteDuplicateIdMatch
                         DisConnectOledb()
 
                     Catch ex As Exception
-                        ComboBoxSubGroup.Items.Clear()
                         MsgBox("Deleting Duplicate Ids Error  Found!" & vbNewLine & ex.Message)
                         ' Deletes already run are kept, and the attendance list is not reloaded.
                         Exit Sub
