@@ -86,7 +86,7 @@ Partial Public Class AttendanceForm
                 ol = table.Rows(m).Item(2).ToString
                 m1 = ol.Length
                 s1 = DFAttendanceTable.Length
-                strRe = ol.Substring(0, s1)
+                strRe = ol.Substring(0, Math.Min(s1, m1))
                 If strRe = DFAttendanceTable Then
                     FxAttendanceComboBox.Items.Add(table.Rows(m).Item(2).ToString.Trim)
                 End If
@@ -150,7 +150,7 @@ Partial Public Class AttendanceForm
     Sub ReadOnlyTrue()
         txtIdCardNumber.ReadOnly = True
         txtFingerNumber.ReadOnly = True
-        dgvAttendance.ReadOnly = False
+        dgvAttendance.ReadOnly = True
         PanelChangeData.Enabled = True
         GroupBoxAttDate.Enabled = True
         btnUnCheckAll.Visible = False
@@ -386,10 +386,14 @@ Partial Public Class AttendanceForm
     Sub CountAttRecords()
         Try
             ImployeeNameTable.Clear()
-            Dim commandd As New OleDbCommand("select ID, StaffName, Nationality, FingerPrintId, Groups, SubGroup, IdCardNumber, Present, AboutUs from " & DFRecordsTblName & " order by ID", conDBM)
-            ConnectOledb()
-            ImployeeNameTable.Load(commandd.ExecuteReader)
-            DisConnectOledb()
+            Using commandd As New OleDbCommand("select ID, StaffName, Nationality, FingerPrintId, Groups, SubGroup, IdCardNumber, Present, AboutUs from " & DFRecordsTblName & " order by ID", conDBM)
+                ConnectOledb()
+                Try
+                    ImployeeNameTable.Load(commandd.ExecuteReader)
+                Finally
+                    DisConnectOledb()
+                End Try
+            End Using
             ' On a load failure the count is reset to 0, so the form's starting index becomes -1.
             TotalEmpRecordsQty = ImployeeNameTable.Rows.Count
             lblTotalEmployee.Text = TotalEmpRecordsQty

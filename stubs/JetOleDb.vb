@@ -114,6 +114,7 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public Class OleDbCommand
+        Implements IDisposable
         Public Property CommandText As String
         Public Property Connection As OleDbConnection
         Public Property CommandType As CommandType = CommandType.Text
@@ -164,7 +165,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ''' <summary>Nothing is held between calls: each run makes and frees its own SQLite command.</summary>
-        Public Sub Dispose()
+        Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
     End Class
 
