@@ -22,18 +22,15 @@ Partial Public Class AttendanceForm
             End Try
             ' If the select failed, for example because the month table does not exist yet, the
             ' error was swallowed and the count stays 0, so no delete runs.
+            Dim DeleteTable As OleDbCommand = Nothing
             If CheckIdCardNumberExistance.Rows.Count > 0 Then
                 '' Try delete old data
 
-                Dim DeleteTable As OleDbCommand
                 ' Saving replaces the employee's data. Every row with this ID card number is
-                ' removed, then one new row is inserted. If the insert fails, the removed rows are
-                ' not restored.
+                ' removed, then one new row is inserted. The delete runs in one transaction with
+                ' the insert, so if the insert fails, the removed rows are kept.
                 DeleteTable = New OleDbCommand(("delete from " & CurrentAttTableName & " where IdCardNumber=@IdCardNumber"), conDBM)
                 DeleteTable.Parameters.AddWithValue("@IdCardNumber", txtIdCardNumber.Text)
-                ConnectOledb()
-                CheckIdCardNumberExistance.Load(DeleteTable.ExecuteReader())
-                DisConnectOledb()
 
             End If
 
@@ -105,7 +102,7 @@ Partial Public Class AttendanceForm
             Next
             ForInsertsExecueteParametters = ForInsertsExecueteParametters & "[@TotalWorkDay],[@TotalOverTimeDay],[@OtRate]"
 
-            ' The table is created only here, after the existence check and delete.
+            ' The table is created only here, after the existence check.
             If doesTableExist(CurrentAttTableName) = False Then
                 CreateNewAttendanceTable()
             End If
@@ -142,7 +139,19 @@ Partial Public Class AttendanceForm
                 InsertData.Parameters.AddWithValue("@OtRate", Data.OleDb.OleDbType.Double).Value = Convert.ToDouble(lblOverTimeRate.Text)
 
                 ConnectOledb()
-                InsertData.ExecuteReader()
+                Dim SaveTran As OleDbTransaction = conDBM.BeginTransaction()
+                Try
+                    If DeleteTable IsNot Nothing Then
+                        DeleteTable.Transaction = SaveTran
+                        DeleteTable.ExecuteNonQuery()
+                    End If
+                    InsertData.Transaction = SaveTran
+                    InsertData.ExecuteNonQuery()
+                    SaveTran.Commit()
+                Catch
+                    SaveTran.Rollback()
+                    Throw
+                End Try
                 DisConnectOledb()
                 System.Media.SystemSounds.Exclamation.Play()
                 ' Reached only when the insert ran without an exception.

@@ -65,6 +65,13 @@ Namespace Global.System.Data.OleDb
             End SyncLock
         End Sub
 
+        ''' <summary>A Jet local transaction on the open connection, held by SQLite.</summary>
+        Public Function BeginTransaction() As OleDbTransaction
+            SyncLock Me
+                Return New OleDbTransaction(Inner.BeginTransaction())
+            End SyncLock
+        End Function
+
         ''' <summary>
         ''' The user tables, with TABLE_NAME in column 2 as in Jet's schema rowset. SQLite's own tables and
         ''' MSysPassword are left out, as Jet leaves out its system tables.
@@ -85,6 +92,22 @@ Namespace Global.System.Data.OleDb
             End SyncLock
             Return tables
         End Function
+    End Class
+
+    Public Class OleDbTransaction
+        Friend ReadOnly Inner As SqliteTransaction
+
+        Friend Sub New(inner As SqliteTransaction)
+            Me.Inner = inner
+        End Sub
+
+        Public Sub Commit()
+            Inner.Commit()
+        End Sub
+
+        Public Sub Rollback()
+            Inner.Rollback()
+        End Sub
     End Class
 
     Public Class OleDbParameter
@@ -117,6 +140,7 @@ Namespace Global.System.Data.OleDb
         Implements IDisposable
         Public Property CommandText As String
         Public Property Connection As OleDbConnection
+        Public Property Transaction As OleDbTransaction
         Public Property CommandType As CommandType = CommandType.Text
         Public ReadOnly Property Parameters As New OleDbParameterCollection
 
@@ -147,6 +171,7 @@ Namespace Global.System.Data.OleDb
                     Dim sql As String = Jet.ToSqlite(CommandText, nameParameters, parameterNames)
                     If parameterNames.Count > Parameters.Items.Count Then Throw New InvalidOperationException("No value given for one or more required parameters.")
                     Using command As New SqliteCommand(sql, Connection.Inner)
+                        If Transaction IsNot Nothing Then command.Transaction = Transaction.Inner
                         For i As Integer = 0 To parameterNames.Count - 1
                             command.Parameters.Add(New SqliteParameter("@p" & i, Jet.ToSqliteValue(Parameters.Items(i).Value)))
                         Next
