@@ -16,6 +16,7 @@ Public Class BackupConnectionManager
     End Sub
 
     Private Sub BackupConnectionManager_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Me.KeyPreview = True
         ' Filling the text boxes here raises txtBackupDbPath_TextChanged before CreateNewposition
         ' is set below, so that handler sees the earlier value, False on the first load.
         Call ShowBackupSettings()
