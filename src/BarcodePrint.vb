@@ -71,8 +71,9 @@ Public Class BarcodePrint
         End If
         ' The quantity box holds one character, so this sets 1 to 9 copies; empty or zero leave
         ' the printer's previous copy count in place.
-        If txtLabelQuantity.Text > 0 Then
-            PD.PrinterSettings.Copies = CInt(txtLabelQuantity.Text)
+        Dim labelCopies As Integer
+        If Integer.TryParse(txtLabelQuantity.Text, labelCopies) AndAlso labelCopies > 0 Then
+            PD.PrinterSettings.Copies = labelCopies
         End If
     End Sub
 
@@ -90,8 +91,9 @@ Public Class BarcodePrint
             Dim encoder As BarcodeEncoder = New BarcodeEncoder()
             Dim format1 As BarcodeFormat = New BarcodeFormat()
             format1 = MessagingToolkit.Barcode.BarcodeFormat.Code39
-            Dim barcodeImage As Image = New Bitmap(encoder.Encode(format1, txtBarcodeNumber.Text))
-            e.Graphics.DrawImage(barcodeImage, My.Settings.BarcodeLeft - 15, Y, My.Settings.BarcodeWidth, 40)
+            Using encodedImage As Image = encoder.Encode(format1, txtBarcodeNumber.Text), barcodeImage As Image = New Bitmap(encodedImage)
+                e.Graphics.DrawImage(barcodeImage, My.Settings.BarcodeLeft - 15, Y, My.Settings.BarcodeWidth, 40)
+            End Using
 
             Y -= 6
             e.Graphics.DrawString(txtBarcodeName.Text, PrintFont, Brushes.Black, My.Settings.BarcodeLeft, Y)
@@ -101,7 +103,12 @@ Public Class BarcodePrint
 
 
         Catch vEx As Exception
+            e.Cancel = True
             MsgBox("Barcode Printing Error Found!" & vbCrLf & vEx.Message)
+        Finally
+            PrintFont.Dispose()
+            right.Dispose()
+            format.Dispose()
         End Try
     End Sub
 
