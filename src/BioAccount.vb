@@ -41,7 +41,7 @@ Public Class BioAccount
                 txtNowStatus.Text = ""
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Account details", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
