@@ -53,11 +53,12 @@ Public Class BioAdvance
             End If
         Catch ex As Exception
             ' Any failure, such as a null date or amount, leaves an empty grid and a zero total
-            ' with no message.
+            ' and shows the error message.
             dgvRecords.Rows.Clear()
             lblAccessAmt.Text = "0.000 OMR"
             lblAccessAmt.ForeColor = Color.MintCream
             lblAccsessinfo.ForeColor = Color.MintCream
+            MsgBox(ex.Message)
         End Try
     End Sub
 
