@@ -69,6 +69,7 @@ Public Class BioIncrement
             lblAccessAmt.Text = "0.000 OMR"
             lblAccessAmt.ForeColor = Color.MintCream
             lblAccsessinfo.ForeColor = Color.MintCream
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
