@@ -34,8 +34,8 @@ Public Class BioOtherCharge
                     Else
                         dgvRecords.Rows(i).DefaultCellStyle.ForeColor = Color.Lime
                     End If
-                    dgvRecords.Rows(i).Cells(2).Value = CStr(dt.Rows(i).Item(3))
-                    dgvRecords.Rows(i).Cells(3).Value = CStr(dt.Rows(i).Item(4))
+                    dgvRecords.Rows(i).Cells(2).Value = Convert.ToString(dt.Rows(i).Item(3))
+                    dgvRecords.Rows(i).Cells(3).Value = Convert.ToString(dt.Rows(i).Item(4))
                 Next
 
                 ' For example, a total of 12.5 shows as "12.500 OMR".
@@ -63,6 +63,7 @@ Public Class BioOtherCharge
             lblAccessAmt.Text = "0.000 OMR"
             lblAccessAmt.ForeColor = Color.MintCream
             lblAccsessinfo.ForeColor = Color.MintCream
+            MsgBox(ex.Message)
         End Try
     End Sub
 
