@@ -534,11 +534,12 @@ Public Class BioStaffDetailsPrint
                         Dim ms As New MemoryStream(bytes)
                         Using (ms)
                             myImage = Image.FromStream(ms)
-                        End Using
 
-                        ' The logo is 450 wide and offset by half of that, so it is centered. With
-                        ' centerX 425 it spans 200 to 650.
-                        e.Graphics.DrawImage(myImage, centerX - 225, DrawPositionY, 450, 60)
+                            ' The logo is 450 wide and offset by half of that, so it is centered. With
+                            ' centerX 425 it spans 200 to 650.
+                            e.Graphics.DrawImage(myImage, centerX - 225, DrawPositionY, 450, 60)
+                            myImage.Dispose()
+                        End Using
                     Else
                         myImage = Nothing
                     End If
@@ -574,7 +575,9 @@ Public Class BioStaffDetailsPrint
 
                         Dim ms As New MemoryStream(bytes)
 
-                        DfIdFrontImg = Image.FromStream(ms, True)
+                        Using StreamImg As Image = Image.FromStream(ms, True)
+                            DfIdFrontImg = New Bitmap(StreamImg)
+                        End Using
 
                         ms.Close()
 
@@ -588,11 +591,13 @@ Public Class BioStaffDetailsPrint
                     ' A missing image row or a null image leaves the space blank, and the sheet
                     ' still prints.
                     If Not DfIdFrontImg Is Nothing Then
-                        Dim myResizedBitmapFirst As New Bitmap(DfIdFrontImg)
-                        ' Centers the front image. With centerX 425 and ImgWidth 300 it starts at
-                        ' 275.
-                        Dim FrontFacePageX As Integer = Val(ImgWidth / 2)
-                        e.Graphics.DrawImage(myResizedBitmapFirst, centerX - FrontFacePageX, DrawPositionY, ImgWidth, ImgHeight)
+                        Using myResizedBitmapFirst As New Bitmap(DfIdFrontImg)
+                            ' Centers the front image. With centerX 425 and ImgWidth 300 it starts at
+                            ' 275.
+                            Dim FrontFacePageX As Integer = Val(ImgWidth / 2)
+                            e.Graphics.DrawImage(myResizedBitmapFirst, centerX - FrontFacePageX, DrawPositionY, ImgWidth, ImgHeight)
+                        End Using
+                        DfIdFrontImg.Dispose()
                     End If
                 Else
                     Try
@@ -613,7 +618,9 @@ Public Class BioStaffDetailsPrint
 
                         Dim ms As New MemoryStream(bytes)
 
-                        DfIdFrontImg = Image.FromStream(ms, True)
+                        Using StreamImgFirst As Image = Image.FromStream(ms, True)
+                            DfIdFrontImg = New Bitmap(StreamImgFirst)
+                        End Using
 
                         DfIdBackImg = Nothing
 
@@ -623,7 +630,9 @@ Public Class BioStaffDetailsPrint
 
                         Dim msSecond As New MemoryStream(bytesSecond)
 
-                        DfIdBackImg = Image.FromStream(msSecond, True)
+                        Using StreamImgSecond As Image = Image.FromStream(msSecond, True)
+                            DfIdBackImg = New Bitmap(StreamImgSecond)
+                        End Using
 
                         msSecond.Close()
 
@@ -641,18 +650,22 @@ Public Class BioStaffDetailsPrint
                     End Try
 
                     If Not DfIdFrontImg Is Nothing Then
-                        Dim myResizedBitmapFirst As New Bitmap(DfIdFrontImg)
-                        ' The front image ends 5 units left of center and the back starts 5 units
-                        ' right, leaving a 10-unit gap. With centerX 425 and ImgWidth 300 they
-                        ' span 120 to 420 and 430 to 730.
-                        Dim FrontFacePageX As Integer = Val(ImgWidth) + 5
-                        e.Graphics.DrawImage(myResizedBitmapFirst, centerX - FrontFacePageX, DrawPositionY, ImgWidth, ImgHeight)
+                        Using myResizedBitmapFirst As New Bitmap(DfIdFrontImg)
+                            ' The front image ends 5 units left of center and the back starts 5 units
+                            ' right, leaving a 10-unit gap. With centerX 425 and ImgWidth 300 they
+                            ' span 120 to 420 and 430 to 730.
+                            Dim FrontFacePageX As Integer = Val(ImgWidth) + 5
+                            e.Graphics.DrawImage(myResizedBitmapFirst, centerX - FrontFacePageX, DrawPositionY, ImgWidth, ImgHeight)
+                        End Using
+                        DfIdFrontImg.Dispose()
                     End If
 
                     If Not DfIdBackImg Is Nothing Then
-                        Dim myResizedBitmapSecond As New Bitmap(DfIdBackImg)
-                        Dim BackFacePageX As Integer = 5
-                        e.Graphics.DrawImage(myResizedBitmapSecond, centerX + BackFacePageX, DrawPositionY, ImgWidth, ImgHeight)
+                        Using myResizedBitmapSecond As New Bitmap(DfIdBackImg)
+                            Dim BackFacePageX As Integer = 5
+                            e.Graphics.DrawImage(myResizedBitmapSecond, centerX + BackFacePageX, DrawPositionY, ImgWidth, ImgHeight)
+                        End Using
+                        DfIdBackImg.Dispose()
                     End If
 
                 End If
@@ -909,7 +922,7 @@ Public Class BioStaffDetailsPrint
                         StaffLastDeductAmount = 0
                     End Try
 
-                    e.Graphics.DrawString(Format(Val(StaffTotalAdvncAmout), "0.000") & " - " & Format(Val(StaffLastDeductAmount), "0.000") & " = " & Format(Val(StaffTotalAdvncAmout - StaffLastDeductAmount), "0.000") & " OMR", Font10, Brushes.Black, X2, DrawPositionY)
+                    e.Graphics.DrawString(Format(Val(StaffTotalAdvncAmout), "0.000") & " - " & Format(Val(Math.Abs(StaffLastDeductAmount)), "0.000") & " = " & Format(Val(StaffTotalAdvncAmout + StaffLastDeductAmount), "0.000") & " OMR", Font10, Brushes.Black, X2, DrawPositionY)
 
                     DrawPositionY = DrawPositionY + (Font10.Size + X3)
                     e.Graphics.DrawString(" : ", Font10, Brushes.Black, X1, DrawPositionY, DrawString)
@@ -1002,7 +1015,7 @@ Public Class BioStaffDetailsPrint
                         StaffTotalOtherChargeDebit = 0
                     End Try
 
-                    e.Graphics.DrawString(Format(Val(StaffTotalOtherChargeCredit), "0.000") & " - " & Format(Val(StaffTotalOtherChargeDebit), "0.000") & " = " & Format(Val(StaffTotalOtherChargeCredit - StaffTotalOtherChargeDebit), "0.000") & " OMR", Font10, Brushes.Black, X2, DrawPositionY)
+                    e.Graphics.DrawString(Format(Val(StaffTotalOtherChargeCredit), "0.000") & " - " & Format(Val(Math.Abs(StaffTotalOtherChargeDebit)), "0.000") & " = " & Format(Val(StaffTotalOtherChargeCredit + StaffTotalOtherChargeDebit), "0.000") & " OMR", Font10, Brushes.Black, X2, DrawPositionY)
 
                     DrawPositionY = DrawPositionY + (Font10.Size + X3)
                     e.Graphics.DrawString(" : ", Font10, Brushes.Black, X1, DrawPositionY, DrawString)
@@ -1056,7 +1069,9 @@ Public Class BioStaffDetailsPrint
 
                 DrawPositionY = DrawPositionY + 70
 
-                e.Graphics.DrawString(Now, New Drawing.Font("Arial Round", 14, FontStyle.Regular), Brushes.Gray, centerX, DrawPositionY, DrawString)
+                e.Graphics.DrawString(Now, Font10, Brushes.Gray, centerX, DrawPositionY, DrawString)
+                FontHeading.Dispose()
+                Font10.Dispose()
 
                 ' Maximum is PrintQuantity, so in preview this is always 1, and in print it tracks
                 ' the row number.
@@ -1078,6 +1093,8 @@ Public Class BioStaffDetailsPrint
                             ' The counter moves on before returning. With 5 rows, five calls draw
                             ' rows 1 to 5, and the fifth call takes the branch above.
                             PrintCounter = PageLine + 1
+                            Font8.Dispose()
+                            pen.Dispose()
                             Return
                         End If
 
@@ -1089,6 +1106,9 @@ Public Class BioStaffDetailsPrint
                 ProgressBarPrintStatus.Refresh()
 
             Next
+
+            Font8.Dispose()
+            pen.Dispose()
 
         Catch ex As Exception
 

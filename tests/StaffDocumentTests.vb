@@ -251,17 +251,22 @@ Public Class StaffDocumentTests
                AddImages("ID1001") : AddImages("ID1002") : AddImages("ID1003")
                Sql("insert into SubGroupTable (Groups,SubGroup) values (?,?)", "Transport", "Drivers")
                Sql("insert into SubGroupTable (Groups,SubGroup) values (?,?)", "Transport", "Cleaners")
+               ' An advance of 100 less a deduction of 30 leaves 70.
+               Sql("insert into AdvanceTable (IdCardNumber, AdvanceDate, AdvanceAmount, ApprovedBy, PaidBy) values (?, ?, ?, ?, ?)", "ID1001", Today.AddMonths(-1), 100.0, "Boss", "CASH")
+               Sql("insert into AdvanceTable (IdCardNumber, AdvanceDate, AdvanceAmount, ApprovedBy, PaidBy) values (?, ?, ?, ?, ?)", "ID1001", Today, -30.0, "Boss", "SALARY")
                Forms.Home.Show()
                Forms.Home.BioStaffDetailsPrintToolStripMenuItem.PerformClick()
                Dim f = Forms.BioStaffDetailsPrint
                Assert.True(WaitUntil(Function() f.DgvList.RowCount = 3))
                f.ComboBoxSubGroup.SelectedItem = "Drivers"
                Assert.Equal(2, f.DgvList.RowCount)
-               Dim since = Now
+               f.CheckBoxAdvanceDetails.Checked = True
+               Dim since = DateTime.UtcNow, pages = 0
                f.ComboBoxPrinter.SelectedItem = "PDF"
                f.btnPrint.PerformClick()
                Assert.True(Said("Do you want to 2 Page print Out?"))
-               Assert.Equal(2, PrintedPages(since).Count)
+               Assert.Contains("100.000 - 30.000 = 70.000 OMR", Printed(since, pages))
+               Assert.Equal(2, pages)
                Assert.False(Said("Error"))
            End Sub)
     End Sub
