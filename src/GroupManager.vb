@@ -26,6 +26,7 @@ Public Class GroupManager
             DisConnectOledb()
             DgvSectionList.DataSource = Dt
         Catch ex As Exception
+            DisConnectOledb()
             MessageBox.Show(ex.Message, " Filter Error ", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         End Try
     End Sub
@@ -138,16 +139,16 @@ Public Class GroupManager
     End Sub
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         If txtGroup.Text.Length > 0 Then
-            ' Save has three outcomes. Any row count other than one inserts. One row whose first
-            ' cell equals the typed group updates its in-charge. One row that does not match does
-            ' nothing.
-            If DgvSectionList.RowCount <> 1 Then
+            ' Save has three outcomes. Any row count other than one inserts, unless a row's first
+            ' cell equals the typed group. A row whose first cell equals the typed group updates
+            ' its in-charge. One row that does not match does nothing.
+            If DgvSectionList.RowCount <> 1 AndAlso Not GroupListed() Then
                 Dim fResult1 As String = MessageBox.Show("Do you want to save this record?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
                 If fResult1 = vbYes Then
                     Call InsertCashierName()
                 End If
             Else
-                If DgvSectionList.SelectedRows(0).Cells(0).Value = txtGroup.Text Then
+                If GroupListed() Then
                     ' An empty in-charge name skips the update.
                     If txtInChargeName.Text.Length > 0 Then
                         Try
@@ -171,6 +172,12 @@ Public Class GroupManager
             End If
         End If
     End Sub
+    Private Function GroupListed() As Boolean
+        For Each row As DataGridViewRow In DgvSectionList.Rows
+            If Convert.ToString(row.Cells(0).Value) = txtGroup.Text Then Return True
+        Next
+        Return False
+    End Function
     Private Sub txtSubGroup_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtGroup.KeyPress
         ' Backspace (code 8) always passes. Otherwise only ASCII letters and space are kept, and
         ' CharacterCasing turns them upper case.
