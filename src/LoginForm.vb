@@ -120,6 +120,7 @@ Public Class LoginForm
                 dt1.Clear()
                 Dim cmd1 As OleDb.OleDbCommand
                 Dim nab As Boolean = False
+                Dim loadErr As String = Nothing
                 Try
                     cmd1 = New OleDb.OleDbCommand("select * from AdminLoginRecordsTbl", conDBM)
                     ConnectOledb()
@@ -128,6 +129,7 @@ Public Class LoginForm
                     nab = True
                 Catch ex As Exception
                     nab = False
+                    loadErr = ex.Message
                 End Try
 
                 If nab = True Then
@@ -163,7 +165,7 @@ Public Class LoginForm
                         MsgBox("Admin Records Empty Found!" & vbCrLf & "Please contact the administrator: +000 0000000001 or +000 0000000002")
                     End If
                 Else
-                    MessageBox.Show("Invalid login details", "Wrong Details", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Admin records could not be read from the database:" & vbCrLf & loadErr, "Database Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
             Else
                 Media.SystemSounds.Hand.Play()
