@@ -42,18 +42,18 @@ Public Class MasterSettings
                     System.Media.SystemSounds.Hand.Play()
                     MsgBox("Over Time Work Amount Not < Max and Not > min values")
                     txtOtRate.Text = txtOtMin.Text
-                    txtOtRate.Text = Format(Val(txtOtRate.Text), "0.000")
+                    txtOtRate.Text = Format(CDbl(txtOtRate.Text), "0.000")
 
                 End If
+
+                My.Settings.OtMinValues = txtOtMin.Text
+                My.Settings.OtMaxValues = txtOtMax.Text
+                My.Settings.OverTimeRate = txtOtRate.Text
             Catch ee As Exception
                 ' If any of the three overtime boxes cannot be parsed, for example when one is
-                ' empty, the method returns here and nothing below is stored or saved.
-                Exit Sub
+                ' empty, the overtime values are not stored; the other settings are still saved.
+                MsgBox("Wrong Values!")
             End Try
-
-            My.Settings.OtMinValues = txtOtMin.Text
-            My.Settings.OtMaxValues = txtOtMax.Text
-            My.Settings.OverTimeRate = txtOtRate.Text
 
             ' An empty or non-integer value throws here. The outer catch then shows "Wrong
             ' Values!" and Save is skipped.
@@ -101,7 +101,9 @@ Public Class MasterSettings
     Private Sub txtOtMin_KeyDown(sender As Object, e As KeyEventArgs) Handles txtOtMin.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
-            txtOtMin.Text = Format(Val(txtOtMin.Text), "0.000")
+            Dim otMin As Double
+            Double.TryParse(txtOtMin.Text, otMin)
+            txtOtMin.Text = Format(otMin, "0.000")
         End If
 
     End Sub
@@ -109,7 +111,9 @@ Public Class MasterSettings
     Private Sub txtOtMax_KeyDown(sender As Object, e As KeyEventArgs) Handles txtOtMax.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
-            txtOtMax.Text = Format(Val(txtOtMax.Text), "0.000")
+            Dim otMax As Double
+            Double.TryParse(txtOtMax.Text, otMax)
+            txtOtMax.Text = Format(otMax, "0.000")
         End If
 
     End Sub
@@ -117,24 +121,28 @@ Public Class MasterSettings
     Private Sub txtOtRate_KeyDown(sender As Object, e As KeyEventArgs) Handles txtOtRate.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
-            txtOtRate.Text = Format(Val(txtOtRate.Text), "0.000")
+            Dim otRate As Double
+            Double.TryParse(txtOtRate.Text, otRate)
+            txtOtRate.Text = Format(otRate, "0.000")
         End If
 
-        ' Runs on every key down, not only Enter. A failed conversion is ignored without a
+        ' Runs only on Enter, once the rate is complete. A failed conversion is ignored without a
         ' message.
-        Try
-            If Convert.ToDouble(txtOtRate.Text) > Convert.ToDouble(txtOtMax.Text) _
-                Or Convert.ToDouble(txtOtRate.Text) < Convert.ToDouble(txtOtMin.Text) Then
+        If e.KeyCode = Keys.Enter Then
+            Try
+                If Convert.ToDouble(txtOtRate.Text) > Convert.ToDouble(txtOtMax.Text) _
+                    Or Convert.ToDouble(txtOtRate.Text) < Convert.ToDouble(txtOtMin.Text) Then
 
-                System.Media.SystemSounds.Hand.Play()
-                MsgBox("Over Time Work Amount Not < Max and Not > min values")
-                txtOtRate.Text = txtOtMin.Text
-                txtOtRate.Text = Format(Val(txtOtRate.Text), "0.000")
+                    System.Media.SystemSounds.Hand.Play()
+                    MsgBox("Over Time Work Amount Not < Max and Not > min values")
+                    txtOtRate.Text = txtOtMin.Text
+                    txtOtRate.Text = Format(CDbl(txtOtRate.Text), "0.000")
 
-            End If
-        Catch ex As Exception
-            Exit Try
-        End Try
+                End If
+            Catch ex As Exception
+                Exit Try
+            End Try
+        End If
 
 
     End Sub
