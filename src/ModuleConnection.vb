@@ -13,8 +13,7 @@ Module ModuleConnection
 
     ''' <summary>
     ''' Closes an open connection before reopening, so callers always start on a freshly opened
-    ''' connection. Any failure to open is ignored, and the caller's next command then fails on a
-    ''' closed connection.
+    ''' connection. Any failure to open is passed on to the caller.
     ''' </summary>
     Public Sub ConnectOledb()
         Try
@@ -23,6 +22,7 @@ Module ModuleConnection
             End If
             conDBM.Open()
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub
@@ -52,8 +52,9 @@ Module ModuleConnection
             Return
         End Try
 
+        Dim tableFailed As Boolean = False
         ' Each table has its own Try, so a table that fails, for example because it already
-        ' exists, does not stop the tables after it. Those failures show no message.
+        ' exists, does not stop the tables after it. Those failures are reported at the end.
         Try
             Dim Command As OleDbCommand
             ' The UNIQUE constraints make the database reject a second staff row with the same
@@ -65,6 +66,7 @@ Module ModuleConnection
             Command.Dispose()
             DisConnectOledb()
         Catch ex As Exception
+            tableFailed = True
 
         End Try
 
@@ -79,6 +81,7 @@ Module ModuleConnection
             Command.Dispose()
             DisConnectOledb()
         Catch ex As Exception
+            tableFailed = True
 
         End Try
 
@@ -91,6 +94,7 @@ Module ModuleConnection
             Command.Dispose()
             DisConnectOledb()
         Catch ex As Exception
+            tableFailed = True
 
         End Try
 
@@ -105,6 +109,7 @@ Module ModuleConnection
             Command.Dispose()
             DisConnectOledb()
         Catch ex As Exception
+            tableFailed = True
 
         End Try
 
@@ -118,6 +123,7 @@ Module ModuleConnection
             Command.Dispose()
             DisConnectOledb()
         Catch ex As Exception
+            tableFailed = True
 
         End Try
 
@@ -130,6 +136,7 @@ Module ModuleConnection
             Command.Dispose()
             DisConnectOledb()
         Catch ex As Exception
+            tableFailed = True
 
         End Try
 
@@ -143,11 +150,16 @@ Module ModuleConnection
             Command.Dispose()
             DisConnectOledb()
         Catch ex As Exception
+            tableFailed = True
 
         End Try
 
-        ' This is shown whenever the file was created, even if some table steps above failed.
-        MessageBox.Show("Master Database Created Successfully", "Database Creation Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        ' The success message is shown only when every table step above succeeded.
+        If tableFailed Then
+            MessageBox.Show("Master Database Created, but one or more tables could not be created", "Database Creation Information", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        Else
+            MessageBox.Show("Master Database Created Successfully", "Database Creation Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
     End Sub
 
     ''' <summary>
