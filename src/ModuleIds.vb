@@ -129,19 +129,12 @@ Module ModuleIds
     End Sub
 
     ''' <summary>
-    ''' Drops the fractional part by cutting the number's text just after the ".". Example: 12.75
-    ''' becomes "12." and then 12. Example: -3.7 becomes -3, so negatives move toward zero. Only a
-    ''' "." is searched for.
+    ''' Drops the fractional part of the number. Example: 12.75 becomes 12. Example: -3.7 becomes
+    ''' -3, so negatives move toward zero.
     ''' </summary>
     Function RoundDown(ByVal InputValue As Double) As Double
         Try
-            Dim DecPosition As Long
-            DecPosition = InStr(1, InputValue, ".", CompareMethod.Text)
-            If DecPosition > 0 Then
-                Return CDbl(Mid(InputValue, 1, DecPosition))
-            Else
-                Return InputValue
-            End If
+            Return Math.Truncate(InputValue)
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Information, "Round Down Error")
         End Try
