@@ -174,8 +174,7 @@ Public Class NearExpiryListForm
                     ' The stored date is turned into a string and read back as a Date using the
                     ' current culture.
                     Dim dtexpid As Date = FilterIdTable.Rows(i).Item(3).ToString
-                    ' The print handlers read this text back with Convert.ToDateTime, so the
-                    ' format has to parse under the current culture.
+                    ' The print handlers read this text back as dd/MM/yyyy.
                     Me.DataGridViewIdCard.Rows(indexCounting).Cells(3).Value = Format(dtexpid.Date, "dd/MM/yyyy")
 
                     Dim diffid As Integer = 0
@@ -291,8 +290,9 @@ Public Class NearExpiryListForm
 
         If ExportToExcel = DialogResult.No Then Exit Sub
 
+        Dim excelApp As Excel.Application = Nothing
         Try
-            Dim excelApp As New Excel.Application
+            excelApp = New Excel.Application
             Dim missing As Object = System.Reflection.Missing.Value
             Dim workbook As Excel.Workbook = excelApp.Workbooks.Add(missing)
             ' The sheet is looked up by name, so this relies on the new workbook having a sheet
@@ -327,17 +327,21 @@ Public Class NearExpiryListForm
             ' The file name carries the day count as typed in the box, so for example "30" gives
             ' "...remaining 30 days...".
             If txtIdDays.Text.Length() > 0 Then
-                workbook.SaveAs("C:\Employee ID card remaining " & txtIdDays.Text & " days after expiration.xlsx")
+                workbook.SaveAs(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Employee ID card remaining " & txtIdDays.Text & " days after expiration.xlsx"))
             Else
-                workbook.SaveAs("C:\ID card details list of all employees.xlsx")
+                workbook.SaveAs(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "ID card details list of all employees.xlsx"))
             End If
 
-            ' Closing the workbook and quitting Excel are skipped if any step above throws.
+            ' If any step above throws, the handler below quits Excel without saving.
             workbook.Close()
             excelApp.Quit()
             Media.SystemSounds.Exclamation.Play()
             MsgBox("Exported Successfully")
         Catch ex As Exception
+            If excelApp IsNot Nothing Then
+                excelApp.DisplayAlerts = False
+                excelApp.Quit()
+            End If
             Media.SystemSounds.Hand.Play()
             MsgBox("Exporting ID Card Error Found!" & vbNewLine & ex.Message)
         End Try
@@ -357,8 +361,9 @@ Public Class NearExpiryListForm
 
         If ExportToExcel = DialogResult.No Then Exit Sub
 
+        Dim excelApp As Excel.Application = Nothing
         Try
-            Dim excelApp As New Excel.Application
+            excelApp = New Excel.Application
             Dim missing As Object = System.Reflection.Missing.Value
             Dim workbook As Excel.Workbook = excelApp.Workbooks.Add(missing)
             Dim sheet1 As Excel.Worksheet = CType(workbook.Sheets("sheet1"), Excel.Worksheet)
@@ -384,9 +389,9 @@ Public Class NearExpiryListForm
             Next
             excelApp.DisplayAlerts = False
             If Me.txtPassportDays.Text.Length() > 0 Then
-                workbook.SaveAs("C:\Employee Passport remaining " & Me.txtPassportDays.Text & " days after expiration.xlsx")
+                workbook.SaveAs(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Employee Passport remaining " & Me.txtPassportDays.Text & " days after expiration.xlsx"))
             Else
-                workbook.SaveAs("C:\Passport details list of all employees.xlsx")
+                workbook.SaveAs(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Passport details list of all employees.xlsx"))
             End If
 
             workbook.Close()
@@ -394,6 +399,10 @@ Public Class NearExpiryListForm
             Media.SystemSounds.Exclamation.Play()
             MsgBox("Exported Successfully")
         Catch ex As Exception
+            If excelApp IsNot Nothing Then
+                excelApp.DisplayAlerts = False
+                excelApp.Quit()
+            End If
             Media.SystemSounds.Hand.Play()
             MsgBox("Exporting Passport Error Found!" & vbNewLine & ex.Message)
         End Try
@@ -489,7 +498,7 @@ Public Class NearExpiryListForm
         Dim pgSz As Int32
         For pgSz = 0 To pgsPS.DefaultPageSettings.PrinterSettings.PaperSizes.Count - 1
             If pgsPS.DefaultPageSettings.PrinterSettings.PaperSizes(pgSz).Kind = Printing.PaperKind.A4 Then
-                pgsPS.DefaultPageSettings.PaperSize = pgsPS.DefaultPageSettings.PrinterSettings.PaperSizes(pgSz)
+                PDId.DefaultPageSettings.PaperSize = pgsPS.DefaultPageSettings.PrinterSettings.PaperSizes(pgSz)
                 Exit For
             End If
 
@@ -635,11 +644,11 @@ Public Class NearExpiryListForm
 
             Using ms2
                 logoImage = Image.FromStream(ms2)
-            End Using
 
-            ' The logo is stretched to the page width less the left and right margins, and 83
-            ' units high.
-            e.Graphics.DrawImage(logoImage, LeftMargin, TMargin, PageWidth - (LeftMargin + BMargin), 83)
+                ' The logo is stretched to the page width less the left and right margins, and 83
+                ' units high.
+                e.Graphics.DrawImage(logoImage, LeftMargin, TMargin, PageWidth - (LeftMargin + BMargin), 83)
+            End Using
 
             DisConnectOledb()
         Catch ex As Exception
@@ -719,7 +728,7 @@ Public Class NearExpiryListForm
                         e.Graphics.DrawString(Convert.ToString(Me.DataGridViewIdCard.Rows(indexJId).Cells(2).Value), FontTblContentS, Brushes.Black, PassportNumberX - 40, TMargin)
                         ' This reads back the dd/MM/yyyy text from the grid; the result is drawn
                         ' in the current culture's date format.
-                        e.Graphics.DrawString(Convert.ToDateTime(Me.DataGridViewIdCard.Rows(indexJId).Cells(3).Value), FontTblContentS, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
+                        e.Graphics.DrawString(DateTime.ParseExact(Convert.ToString(Me.DataGridViewIdCard.Rows(indexJId).Cells(3).Value), "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture), FontTblContentS, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
                         e.Graphics.DrawString(Convert.ToInt32(Me.DataGridViewIdCard.Rows(indexJId).Cells(4).Value), FontTblContentS, Brushes.Black, LeftDaysX, TMargin, VStringFormat)
                         indexJId = indexJId + 1
                     Next
@@ -735,7 +744,7 @@ Public Class NearExpiryListForm
                         e.Graphics.DrawString(indexJId + 1, FontTblContentP, Brushes.Black, LNPoX, TMargin, VStringFormat)
                         e.Graphics.DrawString(Convert.ToString(Me.DataGridViewIdCard.Rows(indexJId).Cells(1).Value), FontTblContentP, Brushes.Black, LNPoX + 40, TMargin)
                         e.Graphics.DrawString(Convert.ToString(Me.DataGridViewIdCard.Rows(indexJId).Cells(2).Value), FontTblContentP, Brushes.Black, PassportNumberX - 40, TMargin)
-                        e.Graphics.DrawString(Convert.ToDateTime(Me.DataGridViewIdCard.Rows(indexJId).Cells(3).Value), FontTblContentP, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
+                        e.Graphics.DrawString(DateTime.ParseExact(Convert.ToString(Me.DataGridViewIdCard.Rows(indexJId).Cells(3).Value), "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture), FontTblContentP, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
                         e.Graphics.DrawString(Convert.ToInt32(Me.DataGridViewIdCard.Rows(indexJId).Cells(4).Value), FontTblContentP, Brushes.Black, LeftDaysX, TMargin, VStringFormat)
                         indexJId = indexJId + 1
                     Next
@@ -762,7 +771,7 @@ Public Class NearExpiryListForm
                         End If
 
                         e.Graphics.DrawString(Convert.ToString(Me.DataGridViewIdCard.Rows(indexJId).Cells(2).Value), FontTblContentC, Brushes.Black, PassportNumberX - 40, TMargin)
-                        e.Graphics.DrawString(Convert.ToDateTime(Me.DataGridViewIdCard.Rows(indexJId).Cells(3).Value), FontTblContentC, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
+                        e.Graphics.DrawString(DateTime.ParseExact(Convert.ToString(Me.DataGridViewIdCard.Rows(indexJId).Cells(3).Value), "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture), FontTblContentC, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
                         e.Graphics.DrawString(Convert.ToInt32(Me.DataGridViewIdCard.Rows(indexJId).Cells(4).Value), FontTblContentC, Brushes.Black, LeftDaysX, TMargin, VStringFormat)
                         indexJId = indexJId + 1
                     Next
@@ -784,7 +793,7 @@ Public Class NearExpiryListForm
                             e.Graphics.DrawString(Convert.ToString(Me.DataGridViewIdCard.Rows(indexJId).Cells(1).Value), FontTblContent, Brushes.Black, LNPoX + 40, TMargin)
                         End If
                         e.Graphics.DrawString(Convert.ToString(Me.DataGridViewIdCard.Rows(indexJId).Cells(2).Value), FontTblContent, Brushes.Black, PassportNumberX - 40, TMargin)
-                        e.Graphics.DrawString(Convert.ToDateTime(Me.DataGridViewIdCard.Rows(indexJId).Cells(3).Value), FontTblContent, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
+                        e.Graphics.DrawString(DateTime.ParseExact(Convert.ToString(Me.DataGridViewIdCard.Rows(indexJId).Cells(3).Value), "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture), FontTblContent, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
                         e.Graphics.DrawString(Convert.ToInt32(Me.DataGridViewIdCard.Rows(indexJId).Cells(4).Value), FontTblContent, Brushes.Black, LeftDaysX, TMargin, VStringFormat)
                         indexJId = indexJId + 1
                     Next
@@ -807,7 +816,7 @@ Public Class NearExpiryListForm
                             e.Graphics.DrawString(Convert.ToString(Me.DataGridViewIdCard.Rows(indexJId).Cells(1).Value), FontTblContentSP, Brushes.Black, LNPoX + 40, TMargin)
                         End If
                         e.Graphics.DrawString(Convert.ToString(Me.DataGridViewIdCard.Rows(indexJId).Cells(2).Value), FontTblContentSP, Brushes.Black, PassportNumberX - 40, TMargin)
-                        e.Graphics.DrawString(Convert.ToDateTime(Me.DataGridViewIdCard.Rows(indexJId).Cells(3).Value), FontTblContentSP, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
+                        e.Graphics.DrawString(DateTime.ParseExact(Convert.ToString(Me.DataGridViewIdCard.Rows(indexJId).Cells(3).Value), "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture), FontTblContentSP, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
                         e.Graphics.DrawString(Convert.ToInt32(Me.DataGridViewIdCard.Rows(indexJId).Cells(4).Value), FontTblContentSP, Brushes.Black, LeftDaysX, TMargin, VStringFormat)
                         indexJId = indexJId + 1
                     Next
@@ -835,7 +844,7 @@ Public Class NearExpiryListForm
         Dim pgSz As Int32
         For pgSz = 0 To pgsPS.DefaultPageSettings.PrinterSettings.PaperSizes.Count - 1
             If pgsPS.DefaultPageSettings.PrinterSettings.PaperSizes(pgSz).Kind = Printing.PaperKind.A4 Then
-                pgsPS.DefaultPageSettings.PaperSize = pgsPS.DefaultPageSettings.PrinterSettings.PaperSizes(pgSz)
+                PDPassport.DefaultPageSettings.PaperSize = pgsPS.DefaultPageSettings.PrinterSettings.PaperSizes(pgSz)
                 Exit For
             End If
 
@@ -970,9 +979,8 @@ Public Class NearExpiryListForm
 
             Using ms2
                 logoImage = Image.FromStream(ms2)
+                e.Graphics.DrawImage(logoImage, LeftMargin, TMargin, PageWidth - (LeftMargin + BMargin), 83)
             End Using
-
-            e.Graphics.DrawImage(logoImage, LeftMargin, TMargin, PageWidth - (LeftMargin + BMargin), 83)
 
             DisConnectOledb()
         Catch ex As Exception
@@ -1039,7 +1047,7 @@ Public Class NearExpiryListForm
                         e.Graphics.DrawString(indexJId + 1, FontTblContentS, Brushes.Black, LNPoX, TMargin, VStringFormat)
                         e.Graphics.DrawString(Convert.ToString(Me.DataGridViewPassport.Rows(indexJId).Cells(1).Value), FontTblContentS, Brushes.Black, LNPoX + 40, TMargin)
                         e.Graphics.DrawString(Convert.ToString(Me.DataGridViewPassport.Rows(indexJId).Cells(2).Value), FontTblContentS, Brushes.Black, PassportNumberX - 40, TMargin)
-                        e.Graphics.DrawString(Convert.ToDateTime(Me.DataGridViewPassport.Rows(indexJId).Cells(3).Value), FontTblContentS, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
+                        e.Graphics.DrawString(DateTime.ParseExact(Convert.ToString(Me.DataGridViewPassport.Rows(indexJId).Cells(3).Value), "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture), FontTblContentS, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
                         e.Graphics.DrawString(Convert.ToInt32(Me.DataGridViewPassport.Rows(indexJId).Cells(4).Value), FontTblContentS, Brushes.Black, LeftDaysX, TMargin, VStringFormat)
                         indexJId = indexJId + 1
                     Next
@@ -1053,7 +1061,7 @@ Public Class NearExpiryListForm
                         e.Graphics.DrawString(indexJId + 1, FontTblContentP, Brushes.Black, LNPoX, TMargin, VStringFormat)
                         e.Graphics.DrawString(Convert.ToString(Me.DataGridViewPassport.Rows(indexJId).Cells(1).Value), FontTblContentP, Brushes.Black, LNPoX + 40, TMargin)
                         e.Graphics.DrawString(Convert.ToString(Me.DataGridViewPassport.Rows(indexJId).Cells(2).Value), FontTblContentP, Brushes.Black, PassportNumberX - 40, TMargin)
-                        e.Graphics.DrawString(Convert.ToDateTime(Me.DataGridViewPassport.Rows(indexJId).Cells(3).Value), FontTblContentP, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
+                        e.Graphics.DrawString(DateTime.ParseExact(Convert.ToString(Me.DataGridViewPassport.Rows(indexJId).Cells(3).Value), "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture), FontTblContentP, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
                         e.Graphics.DrawString(Convert.ToInt32(Me.DataGridViewPassport.Rows(indexJId).Cells(4).Value), FontTblContentP, Brushes.Black, LeftDaysX, TMargin, VStringFormat)
                         indexJId = indexJId + 1
                     Next
@@ -1077,7 +1085,7 @@ Public Class NearExpiryListForm
                         End If
 
                         e.Graphics.DrawString(Convert.ToString(Me.DataGridViewPassport.Rows(indexJId).Cells(2).Value), FontTblContentC, Brushes.Black, PassportNumberX - 40, TMargin)
-                        e.Graphics.DrawString(Convert.ToDateTime(Me.DataGridViewPassport.Rows(indexJId).Cells(3).Value), FontTblContentC, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
+                        e.Graphics.DrawString(DateTime.ParseExact(Convert.ToString(Me.DataGridViewPassport.Rows(indexJId).Cells(3).Value), "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture), FontTblContentC, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
                         e.Graphics.DrawString(Convert.ToInt32(Me.DataGridViewPassport.Rows(indexJId).Cells(4).Value), FontTblContentC, Brushes.Black, LeftDaysX, TMargin, VStringFormat)
                         indexJId = indexJId + 1
                     Next
@@ -1098,7 +1106,7 @@ Public Class NearExpiryListForm
                             e.Graphics.DrawString(Convert.ToString(Me.DataGridViewPassport.Rows(indexJId).Cells(1).Value), FontTblContent, Brushes.Black, LNPoX + 40, TMargin)
                         End If
                         e.Graphics.DrawString(Convert.ToString(Me.DataGridViewPassport.Rows(indexJId).Cells(2).Value), FontTblContent, Brushes.Black, PassportNumberX - 40, TMargin)
-                        e.Graphics.DrawString(Convert.ToDateTime(Me.DataGridViewPassport.Rows(indexJId).Cells(3).Value), FontTblContent, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
+                        e.Graphics.DrawString(DateTime.ParseExact(Convert.ToString(Me.DataGridViewPassport.Rows(indexJId).Cells(3).Value), "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture), FontTblContent, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
                         e.Graphics.DrawString(Convert.ToInt32(Me.DataGridViewPassport.Rows(indexJId).Cells(4).Value), FontTblContent, Brushes.Black, LeftDaysX, TMargin, VStringFormat)
                         indexJId = indexJId + 1
                     Next
@@ -1120,7 +1128,7 @@ Public Class NearExpiryListForm
                             e.Graphics.DrawString(Convert.ToString(Me.DataGridViewPassport.Rows(indexJId).Cells(1).Value), FontTblContentSP, Brushes.Black, LNPoX + 40, TMargin)
                         End If
                         e.Graphics.DrawString(Convert.ToString(Me.DataGridViewPassport.Rows(indexJId).Cells(2).Value), FontTblContentSP, Brushes.Black, PassportNumberX - 40, TMargin)
-                        e.Graphics.DrawString(Convert.ToDateTime(Me.DataGridViewPassport.Rows(indexJId).Cells(3).Value), FontTblContentSP, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
+                        e.Graphics.DrawString(DateTime.ParseExact(Convert.ToString(Me.DataGridViewPassport.Rows(indexJId).Cells(3).Value), "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture), FontTblContentSP, Brushes.Black, ExpiryDateX, TMargin, VStringFormat)
                         e.Graphics.DrawString(Convert.ToInt32(Me.DataGridViewPassport.Rows(indexJId).Cells(4).Value), FontTblContentSP, Brushes.Black, LeftDaysX, TMargin, VStringFormat)
                         indexJId = indexJId + 1
                     Next

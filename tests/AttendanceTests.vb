@@ -172,22 +172,18 @@ Public Class AttendanceTests
                Assert.Equal(Color.Red, f.DataGridViewIdCard.Rows(0).DefaultCellStyle.ForeColor)
                Assert.Equal("2", f.lblPassportRecordQty.Text)
 
-               Dim cwd = Environment.CurrentDirectory
-               Dim work = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "edms-t4-" & Process.GetCurrentProcess().Id)).FullName
-               Try
-                   Environment.CurrentDirectory = work
-                   f.btnIdListExportExcel.PerformClick()
-                   Assert.True(Said("Exported Successfully"), String.Join(" ; ", Messages))
-                   Using book As New ClosedXML.Excel.XLWorkbook(Path.Combine(work, "C:", "Employee ID card remaining 30 days after expiration.xlsx"))
-                       Dim sheet = book.Worksheet(1)
-                       Assert.Equal("ID Card Number", sheet.Cell(1, 3).GetString())
-                       Assert.Equal("Chan Lee", sheet.Cell(2, 2).GetString())
-                       Assert.Equal("Ali Salim", sheet.Cell(3, 2).GetString())
-                       Assert.Equal("5", sheet.Cell(3, 5).GetString())
-                   End Using
-               Finally
-                   Environment.CurrentDirectory = cwd
-               End Try
+               ' The list is saved in the user's Documents folder.
+               Dim file = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Employee ID card remaining 30 days after expiration.xlsx")
+               IO.File.Delete(file)
+               f.btnIdListExportExcel.PerformClick()
+               Assert.True(Said("Exported Successfully"), String.Join(" ; ", Messages))
+               Using book As New ClosedXML.Excel.XLWorkbook(file)
+                   Dim sheet = book.Worksheet(1)
+                   Assert.Equal("ID Card Number", sheet.Cell(1, 3).GetString())
+                   Assert.Equal("Chan Lee", sheet.Cell(2, 2).GetString())
+                   Assert.Equal("Ali Salim", sheet.Cell(3, 2).GetString())
+                   Assert.Equal("5", sheet.Cell(3, 5).GetString())
+               End Using
 
                Dim sent = DateTime.UtcNow, pages = 0
                f.btnPrintOutIdList.PerformClick()
