@@ -245,21 +245,22 @@ Public Class OtherChargeEntryForm
         Dim RootOS As String
         Try
             Rimage = Nothing
-            PictureBoxStaffImage.Image = Nothing
-            Dim ConString As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Settings.BackupDatabasePath & "\" & My.Settings.BackupDatabaseName & ".mdb; Jet OLEDB:Database Password=" & My.Settings.BackupDatabasePassword & ";")
-            ConString.Open()
-            RootOS = "select [IdCardNumber],[StaffImg] from " & DFImagesTable & " where IdCardNumber=@IdCard"
-            Dim cbBMI As New OleDbCommand(RootOS, ConString)
-            cbBMI.Parameters.AddWithValue("@IdCard", txtIdCardNumber.Text)
-            Dim rd As OleDbDataReader = cbBMI.ExecuteReader()
-            rd.Read()
-            Dim imageData As Byte() = DirectCast(rd("StaffImg"), Byte())
-            Dim cdc As New MemoryStream(imageData)
-            Dim backImage As Image = Image.FromStream(cdc, True)
-            Rimage = backImage
-            ConString.Close()
+            e.Result = e.Argument
+            Using ConString As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Settings.BackupDatabasePath & "\" & My.Settings.BackupDatabaseName & ".mdb; Jet OLEDB:Database Password=" & My.Settings.BackupDatabasePassword & ";")
+                ConString.Open()
+                RootOS = "select [IdCardNumber],[StaffImg] from " & DFImagesTable & " where IdCardNumber=@IdCard"
+                Dim cbBMI As New OleDbCommand(RootOS, ConString)
+                cbBMI.Parameters.AddWithValue("@IdCard", CStr(e.Argument))
+                Dim rd As OleDbDataReader = cbBMI.ExecuteReader()
+                rd.Read()
+                Dim imageData As Byte() = DirectCast(rd("StaffImg"), Byte())
+                Dim cdc As New MemoryStream(imageData)
+                Dim backImage As Image = Image.FromStream(cdc, True)
+                Rimage = backImage
+                ConString.Close()
+            End Using
         Catch ex As Exception
-            PictureBoxStaffImage.Image = Nothing
+            Rimage = Nothing
         End Try
     End Sub
 
@@ -268,7 +269,7 @@ Public Class OtherChargeEntryForm
     ''' </summary>
     Private Sub BackgroundWorkerStaffImage_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerStaffImage.RunWorkerCompleted
         Try
-            PictureBoxStaffImage.Image = Rimage
+            If CStr(e.Result) = txtIdCardNumber.Text Then PictureBoxStaffImage.Image = Rimage
         Catch ex As Exception
             Rimage = Nothing : PictureBoxStaffImage.Image = Nothing
         End Try
@@ -656,8 +657,9 @@ Public Class OtherChargeEntryForm
                     Dim mstu As New MemoryStream
                     ' The picture is copied to a new Bitmap and stored as JPEG, whatever format
                     ' the chosen file had.
-                    Dim newBitmap As New Bitmap(PictureBoxDocument.Image)
-                    newBitmap.Save(mstu, System.Drawing.Imaging.ImageFormat.Jpeg)
+                    Using newBitmap As New Bitmap(PictureBoxDocument.Image)
+                        newBitmap.Save(mstu, System.Drawing.Imaging.ImageFormat.Jpeg)
+                    End Using
                     Dim bty() As Byte = mstu.ToArray
                     UnidcmX.Parameters.Add("@va6", OleDbType.VarBinary).Value = bty
                     ConnectOledb() : UnidcmX.ExecuteNonQuery() : DisConnectOledb()
@@ -710,8 +712,9 @@ Public Class OtherChargeEntryForm
                     Try
                         Dim UpdDoc As New OleDbCommand("update " & DFOtherChargeTableName & " set DocumentImg=@Image where SerialNo=" & rrRecrordNo & " ", conDBM)
                         Dim ms8 As New MemoryStream
-                        Dim newBitmap As New Bitmap(PictureBoxDocument.Image)
-                        newBitmap.Save(ms8, System.Drawing.Imaging.ImageFormat.Jpeg)
+                        Using newBitmap As New Bitmap(PictureBoxDocument.Image)
+                            newBitmap.Save(ms8, System.Drawing.Imaging.ImageFormat.Jpeg)
+                        End Using
                         Dim D8t() As Byte = ms8.ToArray
                         UpdDoc.Parameters.AddWithValue("@Image", OleDbType.VarBinary).Value = D8t
                         ConnectOledb() : UpdDoc.ExecuteNonQuery() : DisConnectOledb()
@@ -758,20 +761,26 @@ Public Class OtherChargeEntryForm
         End If
     End Sub
 
+    Private Function ParseAmountText(ByVal text As String) As Double
+        Dim amount As Double = 0
+        Double.TryParse(text, amount)
+        Return amount
+    End Function
+
     Private Sub txtOtherEntryAmount_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtOtherEntryAmount.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
             ' Formats the amount to three decimals on leaving the field, e.g. "12.5" becomes
             ' "12.500".
             If txtOtherEntryAmount.Text.Length > 0 Then
-                txtOtherEntryAmount.Text = Format(Val(txtOtherEntryAmount.Text), "0.000")
+                txtOtherEntryAmount.Text = Format(ParseAmountText(txtOtherEntryAmount.Text), "0.000")
             End If
             SendKeys.Send("{tab}")
         End If
         If e.KeyCode = Keys.Tab Then
             e.SuppressKeyPress = True
             If txtOtherEntryAmount.Text.Length > 0 Then
-                txtOtherEntryAmount.Text = Format(Val(txtOtherEntryAmount.Text), "0.000")
+                txtOtherEntryAmount.Text = Format(ParseAmountText(txtOtherEntryAmount.Text), "0.000")
             End If
             SendKeys.Send("{tab}")
         End If
@@ -790,26 +799,27 @@ Public Class OtherChargeEntryForm
         Dim RootOS As String
         Try
             RDocImg = Nothing
-            PictureBoxDocument.Image = Nothing
-            Dim ConString As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Settings.BackupDatabasePath & "\" & My.Settings.BackupDatabaseName & ".mdb; Jet OLEDB:Database Password=" & My.Settings.BackupDatabasePassword & ";")
-            ConString.Open()
-            RootOS = "select [SerialNo],[DocumentImg] from " & DFOtherChargeTableName & " where SerialNo=" & rrRecrordNo & ""
-            Dim cbBMI As New OleDbCommand(RootOS, ConString)
-            Dim rd As OleDbDataReader = cbBMI.ExecuteReader()
-            rd.Read()
-            Dim imageData As Byte() = DirectCast(rd("DocumentImg"), Byte())
-            Dim cdc As New MemoryStream(imageData)
-            Dim backImage As Image = Image.FromStream(cdc, True)
-            RDocImg = backImage
-            ConString.Close()
+            e.Result = e.Argument
+            Using ConString As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Settings.BackupDatabasePath & "\" & My.Settings.BackupDatabaseName & ".mdb; Jet OLEDB:Database Password=" & My.Settings.BackupDatabasePassword & ";")
+                ConString.Open()
+                RootOS = "select [SerialNo],[DocumentImg] from " & DFOtherChargeTableName & " where SerialNo=" & CInt(e.Argument) & ""
+                Dim cbBMI As New OleDbCommand(RootOS, ConString)
+                Dim rd As OleDbDataReader = cbBMI.ExecuteReader()
+                rd.Read()
+                Dim imageData As Byte() = DirectCast(rd("DocumentImg"), Byte())
+                Dim cdc As New MemoryStream(imageData)
+                Dim backImage As Image = Image.FromStream(cdc, True)
+                RDocImg = backImage
+                ConString.Close()
+            End Using
         Catch ex As Exception
-            PictureBoxDocument.Image = Nothing
+            RDocImg = Nothing
         End Try
     End Sub
 
     Private Sub BackgroundWorkerDoc_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerDoc.RunWorkerCompleted
         Try
-            PictureBoxDocument.Image = RDocImg
+            If CInt(e.Result) = rrRecrordNo Then PictureBoxDocument.Image = RDocImg
         Catch ex As Exception
             RDocImg = Nothing : PictureBoxDocument.Image = Nothing
         End Try
@@ -829,12 +839,12 @@ Public Class OtherChargeEntryForm
             If BackgroundWorkerStaffImage.IsBusy Then
                 BackgroundWorkerStaffImage.Dispose() : Rimage = Nothing : PictureBoxStaffImage.Image = Nothing
             Else
-                BackgroundWorkerStaffImage.RunWorkerAsync()
+                PictureBoxStaffImage.Image = Nothing : BackgroundWorkerStaffImage.RunWorkerAsync(txtIdCardNumber.Text)
             End If
             If BackgroundWorkerDoc.IsBusy Then
                 BackgroundWorkerDoc.Dispose() : RDocImg = Nothing : PictureBoxDocument.Image = Nothing
             Else
-                BackgroundWorkerDoc.RunWorkerAsync()
+                PictureBoxDocument.Image = Nothing : BackgroundWorkerDoc.RunWorkerAsync(rrRecrordNo)
             End If
         End If
     End Sub

@@ -21,6 +21,7 @@ Namespace Global.System.Data.OleDb
     End Enum
 
     Public Class OleDbConnection
+        Implements IDisposable
         Friend Inner As SqliteConnection
         Private ReadOnly Source As String
         Private ReadOnly Password As String
@@ -63,6 +64,10 @@ Namespace Global.System.Data.OleDb
                 If Inner IsNot Nothing Then Inner.Close()
                 Inner = Nothing
             End SyncLock
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Close()
         End Sub
 
         ''' <summary>A Jet local transaction on the open connection, held by SQLite.</summary>
