@@ -85,19 +85,31 @@ Public Class OtherExpenseList
         Try
             ' OleDb binds parameters by position, so the AddWithValue calls below must stay in the
             ' same order as the placeholders here.
-            cmd = New OleDbCommand("select * from " & DFRecordsTblName & " where IdCardNumber like @IdCard and Nationality like @Nationality and Gender like @Gender and SubGroup like @SubGroup and Present like @Present" & " order by ID", conDBM)
-            ' Each filter is a prefix match, and a blank box becomes a bare wildcard. Rows whose
-            ' column is NULL never match LIKE.
+            cmd = New OleDbCommand("select * from " & DFRecordsTblName & " where IdCardNumber like @IdCard and (Nationality like @Nationality or (Nationality is null and @NationalityBlank = '%')) and (Gender like @Gender or (Gender is null and @GenderBlank = '%')) and (SubGroup like @SubGroup or (SubGroup is null and @SubGroupBlank = '%')) and (Present like @Present or (Present is null and @PresentBlank = '%'))" & " order by ID", conDBM)
+            ' Each filter is a prefix match, and a blank box becomes a bare wildcard. A NULL
+            ' nationality, gender, subgroup or present column matches only a blank box.
             cmd.Parameters.AddWithValue("@IdCard", txtIdCard.Text & "%")
             cmd.Parameters.AddWithValue("@Nationality", ComboBoxCountry.Text & "%")
+            cmd.Parameters.AddWithValue("@NationalityBlank", ComboBoxCountry.Text & "%")
             cmd.Parameters.AddWithValue("@Gender", ComboBoxGender.Text & "%")
+            cmd.Parameters.AddWithValue("@GenderBlank", ComboBoxGender.Text & "%")
             cmd.Parameters.AddWithValue("@SubGroup", ComboBoxSubGroup.Text & "%")
+            cmd.Parameters.AddWithValue("@SubGroupBlank", ComboBoxSubGroup.Text & "%")
             cmd.Parameters.AddWithValue("@Present", ComboBoxPresent.Text & "%")
+            cmd.Parameters.AddWithValue("@PresentBlank", ComboBoxPresent.Text & "%")
             ConnectOledb()
             dtCurrentRecords.Load(cmd.ExecuteReader)
             DisConnectOledb()
         Catch ex As Exception
-            ' If the employee query fails, the grid and totals are left exactly as they were.
+            ' If the employee query fails, the grid and totals are cleared and the error is shown.
+            If conDBM.State = ConnectionState.Open Then DisConnectOledb()
+            DgvList.Rows.Clear()
+            DgvList.DataSource = Nothing
+            lblRowsQty.Text = "0"
+            lblTotalAmt.Text = "0.000"
+            lblDeductedAmt.Text = "0.000"
+            lblPendingAmt.Text = "0.000"
+            MsgBox("Records Loading Error : " & vbCrLf & ex.Message)
             Exit Sub
         End Try
         Try
@@ -113,10 +125,13 @@ Public Class OtherExpenseList
             End If
         Catch ex As Exception
             ' A missing charge table is created and the whole load rerun. If the table does exist,
-            ' the error is dropped, no charge rows are loaded, and the grid ends up empty.
+            ' the error is shown, no charge rows are loaded, and the grid ends up empty.
             If Not doesTableExist(DFOtherChargeTableName) Then
                 CreateNewTableOtherCharge()
                 ShowRecords()
+            Else
+                If conDBM.State = ConnectionState.Open Then DisConnectOledb()
+                MsgBox("Other Charges Loading Error : " & vbCrLf & ex.Message)
             End If
         End Try
         lblRowsQty.Text = "0"
