@@ -192,13 +192,13 @@ Public Class PayRolls
                         End If
                     Next
                     lblCashPaid.Text = CashPaidCounter
-                    ' Val turns the label text back into a number so it can be shown with three
+                    ' CDbl turns the label text back into a number so it can be shown with three
                     ' decimals, e.g. 1234.5 becomes "1234.500".
-                    lblCashPaid.Text = Format(Val(lblCashPaid.Text), "0.000")
+                    lblCashPaid.Text = Format(CDbl(lblCashPaid.Text), "0.000")
                     lblCardPaid.Text = CardPaidCounter
-                    lblCardPaid.Text = Format(Val(lblCardPaid.Text), "0.000")
+                    lblCardPaid.Text = Format(CDbl(lblCardPaid.Text), "0.000")
                     lblSubTotalAmt.Text = CashPaidCounter + CardPaidCounter
-                    lblSubTotalAmt.Text = Format(Val(lblSubTotalAmt.Text), "0.000")
+                    lblSubTotalAmt.Text = Format(CDbl(lblSubTotalAmt.Text), "0.000")
 
                     Dim AdvanceCounter As Double = 0
                     Dim OtherCharge As Double = 0
@@ -209,15 +209,15 @@ Public Class PayRolls
                     ' The absolute value is taken of the sum, not of each row. Deductions stored
                     ' as -50 and -20 show as 70.000.
                     lblAdvCutAmt.Text = Math.Abs(AdvanceCounter)
-                    lblAdvCutAmt.Text = Format(Val(lblAdvCutAmt.Text), "0.000")
+                    lblAdvCutAmt.Text = Format(CDbl(lblAdvCutAmt.Text), "0.000")
                     lblOthChrCutAmt.Text = Math.Abs(OtherCharge)
-                    lblOthChrCutAmt.Text = Format(Val(lblOthChrCutAmt.Text), "0.000")
+                    lblOthChrCutAmt.Text = Format(CDbl(lblOthChrCutAmt.Text), "0.000")
                 End If
             Else
                 ClearAll()
             End If
         Catch ex As Exception
-
+            MsgBox("PayRoll Loading error : " & vbNewLine & ex.Message)
         End Try
     End Sub
 
@@ -300,27 +300,32 @@ Public Class PayRolls
         End If
         Dim misVAlue As Object = System.Reflection.Missing.Value
         Dim xlsApp As New Excel.Application
-        Dim xlsBook As Excel.Workbook = xlsApp.Workbooks.Add(misVAlue)
-        Dim xlsSheet As Excel.Worksheet = xlsBook.Sheets("sheet1")
-        For i As Integer = 0 To dgvSlipShow.RowCount - 1
-            For c As Integer = 0 To dgvSlipShow.ColumnCount - 1
-                ' Excel cells are 1-based. Row 1 holds the headers, and grid row i goes to sheet
-                ' row i + 2.
-                For j As Integer = 1 To dgvSlipShow.Columns.Count
-                    xlsSheet.Cells(1, j) = dgvSlipShow.Columns(j - 1).HeaderText
-                    xlsSheet.Cells(i + 2, c + 1) = dgvSlipShow.Item(c, i).Value.ToString
+        Dim xlsBook As Excel.Workbook = Nothing
+        Dim xlsSheet As Excel.Worksheet = Nothing
+        Try
+            xlsBook = xlsApp.Workbooks.Add(misVAlue)
+            xlsSheet = xlsBook.Sheets("sheet1")
+            For i As Integer = 0 To dgvSlipShow.RowCount - 1
+                For c As Integer = 0 To dgvSlipShow.ColumnCount - 1
+                    ' Excel cells are 1-based. Row 1 holds the headers, and grid row i goes to sheet
+                    ' row i + 2.
+                    For j As Integer = 1 To dgvSlipShow.Columns.Count
+                        xlsSheet.Cells(1, j) = dgvSlipShow.Columns(j - 1).HeaderText
+                        xlsSheet.Cells(i + 2, c + 1) = dgvSlipShow.Item(c, i).Value.ToString
+                    Next
                 Next
             Next
-        Next
-        ' The file name uses a 12-hour clock, e.g. "D:\PayRollMarch2024 Time03_15_42.xlsx".
-        xlsSheet.SaveAs("D:\" & tblAttendanceMontsName & " Time" & Format(Now.ToString("hh_mm_ss"), "") & ".xlsx")
-        xlsBook.Close()
-        xlsApp.Quit()
-        ' Releasing the COM references lets the Excel process end after Quit, and GC.Collect in
-        ' releaseObject frees any remaining wrappers.
-        releaseObject(xlsApp)
-        releaseObject(xlsBook)
-        releaseObject(xlsSheet)
+            ' The file name uses a 12-hour clock, e.g. "D:\PayRollMarch2024 Time03_15_42.xlsx".
+            xlsSheet.SaveAs("D:\" & tblAttendanceMontsName & " Time" & Format(Now.ToString("hh_mm_ss"), "") & ".xlsx")
+        Finally
+            If xlsBook IsNot Nothing Then xlsBook.Close(False)
+            xlsApp.Quit()
+            ' Releasing the COM references lets the Excel process end after Quit, and GC.Collect in
+            ' releaseObject frees any remaining wrappers.
+            releaseObject(xlsApp)
+            releaseObject(xlsBook)
+            releaseObject(xlsSheet)
+        End Try
         MsgBox("Export Successfully")
     End Sub
     Private Sub releaseObject(ByVal obj As Object)

@@ -67,7 +67,8 @@ Namespace Global.Microsoft.Office.Interop.Excel
             Book.SaveAs(Filename)
         End Sub
 
-        Public Sub Close()
+        ''' <summary>Unsaved changes are dropped, so SaveChanges has nothing to decide here.</summary>
+        Public Sub Close(Optional SaveChanges As Object = Nothing)
             Owner.OpenBooks.Remove(Me)
             Book.Dispose()
         End Sub
