@@ -40,6 +40,7 @@ Partial Public Class PayrollPreview
                 ComboBoxGroup.Items.Clear()
             End If
         Catch ex As Exception
+            ModuleConnection.DisConnectOledb()
             ComboBoxGroup.Items.Clear()
         End Try
 
@@ -96,6 +97,7 @@ Partial Public Class PayrollPreview
                 Next
             End If
         Catch ex As Exception
+            ModuleConnection.DisConnectOledb()
             ComboBoxCountry.Items.Clear()
             MsgBox("Country Name Loading error : " & vbCrLf & ex.Message)
         End Try
@@ -199,6 +201,7 @@ Partial Public Class PayrollPreview
                 TimerBgWork.Start()
             End If
         Catch ex As Exception
+            ModuleConnection.DisConnectOledb()
             MsgBox("Error1 : " & ex.Message)
         End Try
     End Sub
