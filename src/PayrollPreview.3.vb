@@ -17,10 +17,11 @@ Partial Public Class PayrollPreview
     Private Sub BackgroundWorkerDoc_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorkerDoc.DoWork
         If doesTableExist(DFImagesTable) = False Then CreateMasterDbOledb()
         Try
-            ' Any failure to open, including a connection that is already open, ends the run
-            ' before any row is filled, with no message.
-            PayRollCOnnecntion.Open()
+            ' A connection that is already open is used as it is. Any failure to open ends the
+            ' run before any row is filled, with a message.
+            If PayRollCOnnecntion.State <> ConnectionState.Open Then PayRollCOnnecntion.Open()
         Catch ex As Exception
+            MsgBox(ex.Message)
             Return
         End Try
         ' Days in the chosen month, counted inclusively. DateDiff gives the gap between the first
@@ -31,8 +32,8 @@ Partial Public Class PayrollPreview
             For i As Integer = 0 To dgvSlipShow.Rows.Count - 1
                 'Retrieve Employee Image
                 ConnectOledb()
+                Dim __getStaffImgReader As OleDbDataReader = Nothing
                 Try
-                    Dim __getStaffImgReader As OleDbDataReader = Nothing
                     Dim __getStaffImgCmd As New OleDbCommand("SELECT IdCardNumber, StaffImg " +
                                                            "FROM " + DFImagesTable + " " +
                                                            "WHERE IdCardNumber=@IdCardNumber", PayRollCOnnecntion)
@@ -45,6 +46,8 @@ Partial Public Class PayrollPreview
                         dgvSlipShow.Rows(i).Cells(2).Value = __imageByteArray
                     End If
                 Catch exp As Exception
+                Finally
+                    If __getStaffImgReader IsNot Nothing Then __getStaffImgReader.Close()
                 End Try
             Next
         Catch ex As Exception
@@ -54,8 +57,8 @@ Partial Public Class PayrollPreview
             For i As Integer = 0 To dgvSlipShow.Rows.Count - 1
                 'Retrieve Staff  Name and Nationality
                 ConnectOledb()
+                Dim __getStaffNameAndNationalityReader As OleDbDataReader = Nothing
                 Try
-                    Dim __getStaffNameAndNationalityReader As OleDbDataReader = Nothing
                     Dim __getStaffNameAndNationalityCmd As New OleDbCommand("SELECT IdCardNumber, StaffName, Nationality " +
                                                            "FROM " + DFRecordsTblName + " " +
                                                            "WHERE IdCardNumber=@IdCardNumber", PayRollCOnnecntion)
@@ -67,6 +70,8 @@ Partial Public Class PayrollPreview
                         dgvSlipShow.Rows(i).Cells(4).Value = __getStaffNameAndNationalityReader("Nationality")
                     End If
                 Catch ex As Exception
+                Finally
+                    If __getStaffNameAndNationalityReader IsNot Nothing Then __getStaffNameAndNationalityReader.Close()
                 End Try
             Next
         Catch ex As Exception
@@ -74,8 +79,8 @@ Partial Public Class PayrollPreview
         If doesTableExist(DFAtmCardsTableName) = False Then CreateNewTableAtmCards()
         Try
             For i As Integer = 0 To dgvSlipShow.Rows.Count - 1
+                Dim __getAtmCardDetailsReader As OleDbDataReader = Nothing
                 Try
-                    Dim __getAtmCardDetailsReader As OleDbDataReader = Nothing
                     Dim __getAtmCardDetailsCmd As New OleDbCommand("SELECT IdCardNumber, BankName, CardNumber, ExpiryDate, ActiveStatus " +
                                                            "FROM " + DFAtmCardsTableName + " " +
                                                            "WHERE IdCardNumber=@IdCardNumber", PayRollCOnnecntion)
@@ -114,6 +119,8 @@ Partial Public Class PayrollPreview
                         ErorrComboOptional.Items.Add(dgvSlipShow.Rows(i).Cells(1).Value & " |  Account Not Found !")
                     End If
                 Catch ex As Exception
+                Finally
+                    If __getAtmCardDetailsReader IsNot Nothing Then __getAtmCardDetailsReader.Close()
                 End Try
             Next
         Catch ex As Exception
@@ -123,11 +130,11 @@ Partial Public Class PayrollPreview
             Dim _currentBasicSalary As Double
             For i As Integer = 0 To dgvSlipShow.Rows.Count - 1
                 'Retrieve Basic Salary
+                Dim __getBasicSalaryReader As OleDbDataReader = Nothing
                 Try
                     ' The running value is declared outside the loop, so it is reset here;
                     ' otherwise one employee's salary would carry into the next.
                     _currentBasicSalary = 0.0
-                    Dim __getBasicSalaryReader As OleDbDataReader = Nothing
                     Dim __getBasicSalaryCmd As New OleDbCommand("SELECT IdCardNumber, BasicSalary " +
                                                            "FROM " + DFBasicSalaryTable + " " +
                                                            "WHERE IdCardNumber=@IdCardNumber", PayRollCOnnecntion)
@@ -140,6 +147,9 @@ Partial Public Class PayrollPreview
                         ErorrComboHard.Items.Add(dgvSlipShow.Rows(i).Cells(1).Value & " |  Basic Salary Not Found !")
                     End If
                 Catch ex As Exception
+                    ErorrComboHard.Items.Add(dgvSlipShow.Rows(i).Cells(1).Value & " |  Basic Salary Not Found !")
+                Finally
+                    If __getBasicSalaryReader IsNot Nothing Then __getBasicSalaryReader.Close()
                 End Try
                 'Get Last Increment Amount
                 Try
@@ -177,8 +187,8 @@ Partial Public Class PayrollPreview
         End Try
         Try
             For i As Integer = 0 To dgvSlipShow.Rows.Count - 1
+                Dim _setIncrementReader As OleDbDataReader = Nothing
                 Try
-                    Dim _setIncrementReader As OleDbDataReader = Nothing
                     Dim _setIncrementCmd As OleDbCommand
                     _setIncrementCmd = New OleDbCommand("SELECT IdCardNumber, IncrementDate, IncrementAmount, Remark " +
                                                    "FROM " + DFIncrementSalaryTableName + " " +
@@ -202,6 +212,8 @@ Partial Public Class PayrollPreview
                 Catch exp As Exception
                     dgvSlipShow.Rows(i).Cells(9).Value = "0.000"
                     dgvSlipShow.Rows(i).Cells(10).Value = "0"
+                Finally
+                    If _setIncrementReader IsNot Nothing Then _setIncrementReader.Close()
                 End Try
             Next
         Catch exp As Exception
@@ -242,26 +254,26 @@ Partial Public Class PayrollPreview
         'Calculate Payments
         Try
             For i As Integer = 0 To dgvSlipShow.Rows.Count - 1
-                Dim _hrRate As Integer
+                Dim _hrRate As Double
                 Dim _benPerc As Double
-                Dim _trnRate As Integer
+                Dim _trnRate As Double
                 Dim _trnPerc As Double
-                Dim _flexRate As Integer
+                Dim _flexRate As Double
                 Dim _flexPerc As Double
-                Dim _bonusRate As Integer
+                Dim _bonusRate As Double
                 Dim _bonusPerc As Double
-                Dim _fundsRate As Integer
+                Dim _fundsRate As Double
                 Dim _fundsPerc As Double
-                Dim _incomeRate As Integer
+                Dim _incomeRate As Double
                 Dim _incomePerc As Double
-                Dim _insuGovRate As Integer
+                Dim _insuGovRate As Double
                 Dim _insuGovPerc As Double
-                Dim _insuEmpRate As Integer
+                Dim _insuEmpRate As Double
                 Dim _insuEmpPerc As Double
 
                 'House Rent
+                Dim hrReader As OleDbDataReader = Nothing
                 Try
-                    Dim hrReader As OleDbDataReader = Nothing
                     Dim hrCmd As New OleDbCommand("SELECT IdCardNumber, HouseRent, Transport, FlexibleBenefitPlan, StatutoryBonus, ProvidentFunds, IncomeTax, InsuranceGovernment, " +
                                                   "InsuranceEmployee " +
                                                   "FROM " + DFBasicSalaryTable + " " +
@@ -271,9 +283,8 @@ Partial Public Class PayrollPreview
                     hrReader = hrCmd.ExecuteReader()
                     hrReader.Read()
                     If hrReader.HasRows Then
-                        ' The rates are put into Integer variables, so a stored fractional rate is
-                        ' rounded to a whole number before use and is shown that way: 12.4 becomes
-                        ' 12 and prints as "12.00 %".
+                        ' The rates are kept as Double, so a stored fractional rate is used as it
+                        ' is: 12.4 prints as "12.40 %".
                         _hrRate = Convert.ToDouble(hrReader("HouseRent"))
                         ' House rent, income tax and both insurances are worked on the full
                         ' monthly basic plus this month's increment (cells 8 + 9). Transport,
@@ -347,6 +358,8 @@ Partial Public Class PayrollPreview
                         dgvSlipShow.Rows(i).Cells(22).Value = "0"
                     End If
                 Catch ex As Exception
+                Finally
+                    If hrReader IsNot Nothing Then hrReader.Close()
                 End Try
             Next
         Catch ex As Exception
@@ -526,8 +539,8 @@ Partial Public Class PayrollPreview
         'Advance Deduction
         Try
             For i As Integer = 0 To dgvSlipShow.Rows.Count - 1
+                Dim _advanceDeductionReader As OleDbDataReader = Nothing
                 Try
-                    Dim _advanceDeductionReader As OleDbDataReader = Nothing
                     Dim _advanceDeductionCmd As OleDbCommand
                     _advanceDeductionCmd = New OleDbCommand("SELECT IdCardNumber, AdvanceDate, AdvanceAmount, PaidBy " +
                                                    "FROM " + DFAdvanceTableName + " " +
@@ -557,6 +570,8 @@ Partial Public Class PayrollPreview
                 Catch ex As Exception
                     dgvSlipShow.Rows(i).Cells(25).Value = "0.000"
                     dgvSlipShow.Rows(i).Cells(26).Value = "0"
+                Finally
+                    If _advanceDeductionReader IsNot Nothing Then _advanceDeductionReader.Close()
                 End Try
             Next
         Catch ex As Exception
@@ -609,8 +624,8 @@ Partial Public Class PayrollPreview
         'Other Charge Deduction
         Try
             For i As Integer = 0 To dgvSlipShow.Rows.Count - 1
+                Dim _otherDeductionReader As OleDbDataReader = Nothing
                 Try
-                    Dim _otherDeductionReader As OleDbDataReader = Nothing
                     Dim _otherDeductionCmd As OleDbCommand
                     _otherDeductionCmd = New OleDbCommand("SELECT IdCardNumber, DeductionDate, DeductionAmount, PaidBy " +
                                                    "FROM " + DFOtherChargeTableName + " " +
@@ -640,6 +655,8 @@ Partial Public Class PayrollPreview
                 Catch ex As Exception
                     dgvSlipShow.Rows(i).Cells(29).Value = "0.000"
                     dgvSlipShow.Rows(i).Cells(30).Value = "0"
+                Finally
+                    If _otherDeductionReader IsNot Nothing Then _otherDeductionReader.Close()
                 End Try
             Next
         Catch ex As Exception
@@ -667,7 +684,7 @@ Partial Public Class PayrollPreview
                 ' negative advance and a negative other-charge amount. Otherwise each one applies
                 ' only when its own PaidBy cell says "SALARY". Example: a total of 2855 with an
                 ' advance of -100 paid by "SALARY" gives 2755.
-                If dgvSlipShow.Rows(i).Cells(26).Value = "CASH" Then
+                If Convert.ToString(dgvSlipShow.Rows(i).Cells(26).Value) = "CASH" Then
                     ' Val reads the "0.000" placeholder as 0, which is not below zero, so it gives
                     ' no deduction.
                     If Val(dgvSlipShow.Rows(i).Cells(25).Value) < 0 Then
@@ -682,7 +699,7 @@ Partial Public Class PayrollPreview
                     End If
                 Else
                     If Val(dgvSlipShow.Rows(i).Cells(25).Value) < 0 Then
-                        If dgvSlipShow.Rows(i).Cells(26).Value = "SALARY" Then
+                        If Convert.ToString(dgvSlipShow.Rows(i).Cells(26).Value) = "SALARY" Then
                             _advanceDeduction = CDbl(dgvSlipShow.Rows(i).Cells(25).Value)
                         Else
                             _advanceDeduction = 0.0

@@ -257,9 +257,10 @@ Public Class PayrollTests
                Staff("1001", "Ali")
                Staff("1002", "Badr")
                Attendance("1001", "1002")
-               For Each id In {"1001", "1002"}
-                   Sql("insert into BasicSalaryTable (IdCardNumber, BasicSalary, HouseRent, Transport, FlexibleBenefitPlan, StatutoryBonus, ProvidentFunds, IncomeTax, InsuranceGovernment, InsuranceEmployee, ApprovedBy) values (?, ?, 5, 0, 0, 0, 0, 0, 0, 0, ?)",
-                       id, 100.0 * Days, "Boss")
+               ' Badr's house rent rate has a fraction, which is kept.
+               For Each houseRent In {("1001", 5.0), ("1002", 2.5)}
+                   Sql("insert into BasicSalaryTable (IdCardNumber, BasicSalary, HouseRent, Transport, FlexibleBenefitPlan, StatutoryBonus, ProvidentFunds, IncomeTax, InsuranceGovernment, InsuranceEmployee, ApprovedBy) values (?, ?, ?, 0, 0, 0, 0, 0, 0, 0, ?)",
+                       houseRent.Item1, 100.0 * Days, houseRent.Item2, "Boss")
                Next
                Sql("insert into AtmCardsTable (IdCardNumber, BankName, CardNumber, ExpiryDate, ActiveStatus) values (?, ?, ?, ?, ?)", "1001", "National Bank", "4000", Today.AddYears(2), "Yes")
                Sql("insert into EmployeeImagesTable (IdCardNumber, StaffImg) values (?, ?)", "1001", Photo())
@@ -280,7 +281,7 @@ Public Class PayrollTests
                Assert.Equal(total - 100.0, CDbl(ali.Cells(32).Value))
                Assert.Equal("CASH", p.dgvSlipShow.Rows(1).Cells(7).Value)
                Assert.Equal(Format(total - 100.0, "0.000"), p.lblCardPaid.Text)
-               Assert.Equal(Format(total, "0.000"), p.lblCashPaid.Text)
+               Assert.Equal(Format(2600.0 + 2.5 * Days + 100.0, "0.000"), p.lblCashPaid.Text)
 
                Assert.True(p.btnMonthClose.Visible)
                p.btnMonthClose.PerformClick()
