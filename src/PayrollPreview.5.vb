@@ -40,6 +40,7 @@ Partial Public Class PayrollPreview
                 CreatedPayRollBool = True
                 MsgBox("Created")
             Catch ex As Exception
+                DisConnectOledb()
                 CreatedPayRollBool = False
             End Try
 
@@ -148,9 +149,9 @@ Partial Public Class PayrollPreview
                     mycommand.Parameters.AddWithValue("@Va32", OleDbType.Double).Value = dgvSlipShow.Rows(z).Cells(31).Value
                     mycommand.Parameters.AddWithValue("@Va33", OleDbType.Double).Value = dgvSlipShow.Rows(z).Cells(32).Value
 
-                    ' If any insert fails, the loop stops and the outer Catch runs. Rows already
-                    ' inserted and the new table both stay, so saving this month again hits the
-                    ' "Already Payroll Exist" check.
+                    ' If any insert fails, the loop stops and the outer Catch runs. It drops the
+                    ' new table with any rows already inserted, so saving this month can be tried
+                    ' again.
                     mycommand.ExecuteNonQuery()
                 Next
 
@@ -191,6 +192,13 @@ Partial Public Class PayrollPreview
                 MsgBox("Payroll Successfully Saved")
             Catch ex As Exception
                 PayRollCOnnecntion.Close()
+                Try
+                    ConnectOledb()
+                    Dim dropcommand As New OleDbCommand("DROP TABLE " & TableName, conDBM)
+                    dropcommand.ExecuteNonQuery()
+                Catch dropEx As Exception
+                End Try
+                DisConnectOledb()
                 MsgBox("Payroll Insert Error Found! " & vbNewLine & ex.Message)
                 Exit Sub
             End Try
