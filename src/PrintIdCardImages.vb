@@ -292,8 +292,10 @@ Public Class PrintIdCardImages
     ''' page.
     ''' </summary>
     Private PrintOutFail As Boolean = True
+    Private StartAtFirstRow As Boolean = True
 
     Private Sub printDoc_BeginPrint(ByVal sender As [Object], ByVal e As Printing.PrintEventArgs) Handles printDoc.BeginPrint
+        StartAtFirstRow = True
         If txtPaperQty.Text <> "" Then
             If CDbl(txtPaperQty.Text) > 0 Then
                 ' Copies is a Short, so the count goes through CShort.
@@ -313,7 +315,7 @@ Public Class PrintIdCardImages
     Private Sub printDoc_PrintPage(ByVal sender As [Object], ByVal e As Printing.PrintPageEventArgs) Handles printDoc.PrintPage
         Try
             Dim PaperHeight As Integer = 0, PaperWidth As Integer = 0, ImgueWidth As Integer = 0, ImgueHigh As Integer = 0,
-            ImgueHighTwo As Integer = 0, ImgueleftRight As Integer = 0, ImgueCount As Integer = 0, ImgueLine As Integer = 0, ImgueIndex As Integer = 0,
+            ImgueHighTwo As Integer = 0, ImgueleftRight As Integer = CInt(My.Settings.LeftMarging), ImgueCount As Integer = 0, ImgueLine As Integer = 0, ImgueIndex As Integer = 0,
             OrgPaperWidth As Integer = 0, OrgPaperLine As Integer = 0, BottomMarging As Integer = 0, ImgueRightLeftdraw As Integer = 0,
             ImgueLinedraw As Integer = My.Settings.TopMarging + 10, ImgueCountout As Integer = 0, CountImgueOut As Integer = 0
             ImgueWidth = My.Settings.IdCardImageWidth
@@ -354,9 +356,9 @@ Public Class PrintIdCardImages
                     ImgueCount = CInt(RoundDown(PaperHeight / Val(ImgueWidth + ImgueHighTwoNo)))
                     ImgueLine = CInt(RoundDown(PaperWidth / Val(ImgueHigh + ImgueHighTwoNo)))
                     ImgueHighTwo = CInt(Val(ImgueHigh + ImgueHighTwoNo))
-                    ' CInt rounds halves to even, so 5 rows give 2 front-and-back rows and 3 rows
-                    ' also give 2.
-                    ImgueLine = CInt(ImgueLine / 2)
+                    ' Integer division rounds down, so 5 rows give 2 front-and-back rows and 3 rows
+                    ' give 1.
+                    ImgueLine = ImgueLine \ 2
                 End If
             End If
             CountImgueOut = ImgueCount * ImgueLine
@@ -372,16 +374,16 @@ Public Class PrintIdCardImages
                 ImgueTwoCount = CInt(txtSinglePageQuantity.Value)
             End If
             Dim ImgueMarging As Integer = 0
-            ' Centring offset: usable width minus the cards' total width, LeftMarging and twice
-            ' RighMarging, halved. The width counts one card when the quantity is 1, else a full
-            ' row. Example: 787 - (680 + 20 + 40) = 47, and CInt(23.5) gives 24.
+            ' Centring offset: usable width minus the cards' total width, halved, added after
+            ' LeftMarging. The width counts one card when the quantity is 1, else a full
+            ' row. Example: 787 - 680 = 107, and CInt(53.5) gives 54.
             If CheckBoxCenterMarging.Checked = True Then
                 Dim ImguecenterOne As Integer = 0
                 If ImgueTwoCount = 1 Then ImguecenterOne = 1 Else ImguecenterOne = ImgueCount
                 Dim ImgueDefaultWidth As Integer = CInt(ImgueWidth * ImguecenterOne)
                 Dim PaperDefaultWidth As Integer = PaperHeight
                 Dim PaperDefaultHeight As Integer = PaperWidth
-                Dim ImgueCalWidth As Integer = CInt(PaperDefaultWidth - Val(ImgueDefaultWidth + My.Settings.LeftMarging + (My.Settings.RighMarging * 2)))
+                Dim ImgueCalWidth As Integer = CInt(PaperDefaultWidth - ImgueDefaultWidth)
                 ImgueMarging = CInt(ImgueCalWidth / 2)
             End If
             Dim PreviewFont As New Font("Arial Round", 8, FontStyle.Regular)
@@ -390,9 +392,13 @@ Public Class PrintIdCardImages
             Dim VerticalCenter As Integer = CInt(PaperWidth / 2)
             Dim HorizontalCenter As Integer = printDoc.DefaultPageSettings.Margins.Right
             ' Static, so it hides the class field of the same name and keeps its value across
-            ' PrintPage calls and across jobs. It is the 1-based grid row for the current page,
-            ' and it goes back to 1 only after the last row prints.
+            ' PrintPage calls. It is the 1-based grid row for the current page, and it goes back
+            ' to 1 after the last row prints and when a job or preview begins.
             Static LineCounter As Integer = 1
+            If StartAtFirstRow Then
+                LineCounter = 1
+                StartAtFirstRow = False
+            End If
             Dim TotalPrintPage As Integer = 0
             ' Preview mode renders one page for the row at LineCounter. Print mode covers every
             ' row and defaults to no further pages.
@@ -414,6 +420,7 @@ Public Class PrintIdCardImages
                 If ComboBoxSingleDouble.Text = "Single" Then
                     Dim cmd As OleDb.OleDbCommand, DbFrontRead As OleDb.OleDbDataReader, MyFrontImageArray As Byte()
                     Try
+                        If DfIdFrontImg IsNot Nothing Then DfIdFrontImg.Dispose()
                         DfIdFrontImg = Nothing
                         cmd = New OleDb.OleDbCommand("select * from " & DFImagesTable & " where IdCardNumber=?", conDBM)
                         cmd.Parameters.AddWithValue("@IdCardNumber", StringIdCardNumber)
@@ -435,6 +442,8 @@ Public Class PrintIdCardImages
                 Else
                     Dim cmd As OleDb.OleDbCommand, DbFrontRead As OleDb.OleDbDataReader, MyFrontImageArray As Byte(), MyBackImageArray As Byte()
                     Try
+                        If DfIdFrontImg IsNot Nothing Then DfIdFrontImg.Dispose()
+                        If DfIdBackImg IsNot Nothing Then DfIdBackImg.Dispose()
                         DfIdFrontImg = Nothing
                         DfIdBackImg = Nothing
                         cmd = New OleDb.OleDbCommand("select * from " & DFImagesTable & " where IdCardNumber=?", conDBM)
@@ -479,28 +488,31 @@ Public Class PrintIdCardImages
                             If ComboBoxSingleDouble.Text = "Single" Then
                                 Dim MyTestbitmap1 As New Bitmap(DfIdFrontImg)
                                 e.Graphics.DrawImage(MyTestbitmap1, ImgueleftRight + ImgueMarging, ImgueLinedraw, ImgueWidth, ImgueHigh)
+                                MyTestbitmap1.Dispose()
                             Else
                                 Dim MyTestbitmap1 As New Bitmap(DfIdFrontImg)
                                 e.Graphics.DrawImage(MyTestbitmap1, ImgueleftRight + ImgueMarging, ImgueLinedraw, ImgueWidth, ImgueHigh)
+                                MyTestbitmap1.Dispose()
                                 If DfIdBackImg IsNot Nothing Then
                                     Dim MyTestbitmap2 As New Bitmap(DfIdBackImg)
                                     e.Graphics.DrawImage(MyTestbitmap2, ImgueleftRight + ImgueMarging, ImgueLinedraw + ImgueHighTwo, ImgueWidth, ImgueHigh)
+                                    MyTestbitmap2.Dispose()
                                 Else
                                     Dim MyTestbitmap3 As New Bitmap(DfIdFrontImg)
                                     e.Graphics.DrawImage(MyTestbitmap3, ImgueleftRight + ImgueMarging, ImgueLinedraw, ImgueWidth, ImgueHigh)
+                                    MyTestbitmap3.Dispose()
                                 End If
                             End If
                             ImgueleftRight = ImgueleftRight + ImgueWidth + ImgueHighTwoNo
                             ImgueCountout += 1
                             If ImgueCountout = ImgueTwoCount Then
-                                ' Returning here skips the progress, LineCounter and HasMorePages
-                                ' updates below, so they keep the values they had before this
-                                ' page.
-                                Exit Sub
+                                ' Leaving both loops here goes on to the progress, LineCounter
+                                ' and HasMorePages updates below.
+                                Exit For
                             End If
                         Next
-                        ' The first row starts at x = 0 plus the centring offset; later rows
-                        ' restart at LeftMarging.
+                        If ImgueCountout = ImgueTwoCount Then Exit For
+                        ' Every row starts at LeftMarging plus the centring offset.
                         ImgueleftRight = CInt(My.Settings.LeftMarging)
                         ' The row step is card height plus the 10 gap. Double mode adds
                         ' ImgueHighTwo for the back card, so 215-high cards step 450.
@@ -511,15 +523,19 @@ Public Class PrintIdCardImages
                         If ComboBoxSingleDouble.Text = "Single" Then
                             Dim MyTestbitmap1 As New Bitmap(DfIdFrontImg)
                             e.Graphics.DrawImage(MyTestbitmap1, ImgueleftRight + ImgueMarging, ImgueLinedraw, ImgueWidth, ImgueHigh)
+                            MyTestbitmap1.Dispose()
                         Else
                             If DfIdBackImg IsNot Nothing Then
                                 Dim MyTestbitmap1 As New Bitmap(DfIdFrontImg)
                                 e.Graphics.DrawImage(MyTestbitmap1, ImgueleftRight + ImgueMarging, ImgueLinedraw, ImgueWidth, ImgueHigh)
+                                MyTestbitmap1.Dispose()
                                 Dim MyTestbitmap2 As New Bitmap(DfIdBackImg)
                                 e.Graphics.DrawImage(MyTestbitmap2, ImgueleftRight + ImgueMarging, ImgueLinedraw + ImgueHighTwo, ImgueWidth, ImgueHigh)
+                                MyTestbitmap2.Dispose()
                             Else
                                 Dim MyTestbitmap1 As New Bitmap(DfIdFrontImg)
                                 e.Graphics.DrawImage(MyTestbitmap1, ImgueleftRight + ImgueMarging, ImgueLinedraw, ImgueWidth, ImgueHigh)
+                                MyTestbitmap1.Dispose()
                             End If
 
                         End If
@@ -541,6 +557,7 @@ Public Class PrintIdCardImages
                         Else
                             e.HasMorePages = True
                             LineCounter = iCurrentPage + 1
+                            PreviewFont.Dispose()
                             Exit Sub
                         End If
                     End If
@@ -548,6 +565,7 @@ Public Class PrintIdCardImages
                 Refresh()
                 ProgressBarPrintStatus.Refresh()
             Next
+            PreviewFont.Dispose()
 
         Catch ex As Exception
             ' Any failure on the page, such as a missing front image, ends it with this message.
