@@ -14,6 +14,7 @@ Public Class PrintPassportImages
     Dim DfPassportFrontImg As Image = Nothing
     Dim DfPassportBackImg As Image = Nothing
     Dim PrintOutFail As Boolean = True
+    Dim RestartRows As Boolean = False
 
     Private Sub PrintPassportImages_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Setting these raises their change handlers, which call the preview. The preview exits at
@@ -153,10 +154,9 @@ Public Class PrintPassportImages
             AllRecordsTable.Clear()
             ' OLE DB binds ? parameters by position, so the AddWithValue calls must stay in the
             ' same order as the placeholders. The names are not used for binding.
-            Dim cmd As New OleDb.OleDbCommand("select * from " & ModuleIds.DFRecordsTblName & " where Nationality like ? and Gender like ? and SubGroup like ? and Grade like ? and Present like ? order by ID", conDBM)
-            ' An empty combo gives the pattern "%", which matches any value, but rows with NULL in
-            ' that column still fail LIKE. The "NULL" items are sent as text and match only values
-            ' that start with those letters.
+            Dim cmd As New OleDb.OleDbCommand("select * from " & ModuleIds.DFRecordsTblName & " where Nationality like ? and Gender like ? and IIf(SubGroup Is Null, 'NULL', SubGroup) like ? and IIf(Grade Is Null, 'NULL', Grade) like ? and IIf(Present Is Null, 'NULL', Present) like ? order by ID", conDBM)
+            ' An empty combo gives the pattern "%", which matches any value. A NULL SubGroup, Grade
+            ' or Present is compared as the text NULL, so it matches "%" and the "NULL" items.
             cmd.Parameters.AddWithValue("@Nationality", ComboBoxCountry.Text & "%")
             cmd.Parameters.AddWithValue("@Gender", ComboBoxGender.Text & "%")
             cmd.Parameters.AddWithValue("@SubGroup", ComboBoxSubGroup.Text & "%")
@@ -284,14 +284,16 @@ Public Class PrintPassportImages
                 Exit Sub
             End If
 
-            ' Assigning the document makes the preview control render it, running BeginPrint and
-            ' PrintPage in preview mode.
+            ' Assigning the document and invalidating the preview makes the preview control render
+            ' it, running BeginPrint and PrintPage in preview mode.
             PrintPreviewControlPd.Document = printDoc
+            PrintPreviewControlPd.InvalidatePreview()
             PrintPreviewControlPd.Show()
         End If
     End Sub
 
     Private Sub printDoc_BeginPrint(sender As Object, e As Printing.PrintEventArgs) Handles printDoc.BeginPrint
+        RestartRows = True
         If txtPaperQty.Text = "" Then
 
         Else
@@ -322,6 +324,7 @@ Public Class PrintPassportImages
         Dim PrintableHeightLimit As Integer = 0
         Dim PassPortImageWidth As Integer = 0
         Dim PassPortImageHeight As Integer = 0
+        Dim f As Font = Nothing
         ' The images sit 10 units below the top margin, clear of the name and date line drawn at y
         ' 5.
         Dim RowsSpacing As Integer = CInt(My.Settings.TopMarging + 10)
@@ -368,7 +371,7 @@ Public Class PrintPassportImages
             End If
 
             Dim PrintableAreaCenter As Integer
-            Dim f As New Font("Arial Round", 8, FontStyle.Regular)
+            f = New Font("Arial Round", 8, FontStyle.Regular)
             Dim format As StringFormat = New StringFormat()
             format.Alignment = StringAlignment.Far
             PrintableAreaCenter = CInt(PrintableHeightLimit / 2)
@@ -379,9 +382,10 @@ Public Class PrintPassportImages
             'GET FIRST RECORD'S ID NUMBER
 
             Static h As Integer = 1
-            ' h is Static, so it keeps its value across PrintPage calls and across print jobs. It
-            ' is the 1-based grid row for the current page and goes back to 1 only after the last
-            ' row has printed.
+            If RestartRows Then h = 1 : RestartRows = False
+            ' h is Static, so it keeps its value across PrintPage calls. It is the 1-based grid row
+            ' for the current page and goes back to 1 when a job or preview begins and after the
+            ' last row has printed.
             Dim SearchLength As Integer
             ' PrintOutFail True is the preview mode: SearchLength 1 renders only row h and
             ' HasMorePages stays False, so the preview shows one page. False is the print mode,
@@ -487,6 +491,7 @@ Public Class PrintPassportImages
                     If Not DfPassportFrontImg Is Nothing Then
                         Dim bm1 As New Bitmap(DfPassportFrontImg)
                         e.Graphics.DrawImage(bm1, CInt(imgPosSum + CenterMargin), RowsSpacing, PassPortImageWidth, PassPortImageHeight)
+                        bm1.Dispose()
                     End If
 
                 Else
@@ -495,6 +500,7 @@ Public Class PrintPassportImages
                     If Not DfPassportFrontImg Is Nothing Then
                         Dim bm1 As New Bitmap(DfPassportFrontImg)
                         e.Graphics.DrawImage(bm1, CInt(imgPosSum + CenterMargin), RowsSpacing, PassPortImageWidth, PassPortImageHeight)
+                        bm1.Dispose()
                     End If
 
                     'PRINT BACK IMAGE
@@ -504,9 +510,12 @@ Public Class PrintPassportImages
                         ' leaves its slot empty beside the back image.
                         imgPosSum = imgPosSum + (PassPortImageWidth + HorizontalDisBetweenImg)
                         e.Graphics.DrawImage(bm2, CInt(imgPosSum + CenterMargin), RowsSpacing, PassPortImageWidth, PassPortImageHeight)
+                        bm2.Dispose()
                     End If
 
                 End If
+                If DfPassportFrontImg IsNot Nothing Then DfPassportFrontImg.Dispose() : DfPassportFrontImg = Nothing
+                If DfPassportBackImg IsNot Nothing Then DfPassportBackImg.Dispose() : DfPassportBackImg = Nothing
 
 
                 ProgressBarPrintStatus.Value = h
@@ -540,6 +549,8 @@ Public Class PrintPassportImages
             ' After any error while rendering, PrintOutFail stays False until the next preview
             ' sets it back to True.
             PrintOutFail = False
+        Finally
+            If f IsNot Nothing Then f.Dispose()
         End Try
         If PrintOutFail = False Then Me.Show() : Exit Sub
         ProgressBarPrintStatus.Value = 0
