@@ -35,6 +35,7 @@ Public Class PrintSetup
         ' Items are added in PaperSizes order, which printDoc_BeginPrint relies on when it picks
         ' the paper by SelectedIndex. s is late bound to read PaperName.
         ComboBoxPaperSize.Items.Clear()
+        printDoc.PrinterSettings.PrinterName = ComboBoxPrintersNameS.Text
 
         For Each s In printDoc.PrinterSettings.PaperSizes
 
@@ -127,6 +128,7 @@ Public Class PrintSetup
             ' The preview control draws by running printDoc's BeginPrint and PrintPage handlers,
             ' so the preview and the printed page come from the same code.
             PrintPreviewControlPd.Document = printDoc
+            PrintPreviewControlPd.InvalidatePreview()
         End If
     End Sub
     Private WithEvents printDoc As New PrintDocument
@@ -259,7 +261,7 @@ Public Class PrintSetup
                     VerticalSpace = Val(ImgHeight + HorizontalSpace)
 
                     ' Each front and back pair fills two rows, so the row count is halved.
-                    NumberRows = NumberRows / 2
+                    NumberRows = NumberRows \ 2
                 End If
             End If
 
@@ -303,22 +305,22 @@ Public Class PrintSetup
                 Dim PaperHeigth1 As Integer = halfpage2
 
                 If ComboBoxSingleDouble.Text = "Single" Then
-                    Dim TotalTaperMove As Integer = PaperWidth1 - Val((TotalWidthSheet) + My.Settings.LeftMarging + My.Settings.RighMarging * 2)
+                    Dim TotalTaperMove As Integer = PaperWidth1 - Val(TotalWidthSheet + (realWs - 1) * HorizontalSpace)
                     VerticalMove = CInt(TotalTaperMove / 2)
 
                 Else
                     If printDoc.DefaultPageSettings.Landscape = True Then
-                        ' In landscape double mode a passport's front and back sit side by side,
-                        ' so the row width is doubled here.
+                        ' In landscape double mode a passport's back copy sits under its front,
+                        ' so the row width is the same as for the other images.
                         If ComboBoxDocumentName.Text = "Passport Front Image" Or ComboBoxDocumentName.Text = "Passport Back Image" Then
-                            Dim TotalTaperMove As Integer = PaperWidth1 - Val(Val(TotalWidthSheet * 2) + My.Settings.LeftMarging + My.Settings.RighMarging * 2)
+                            Dim TotalTaperMove As Integer = PaperWidth1 - Val(TotalWidthSheet + (realWs - 1) * HorizontalSpace)
                             VerticalMove = CInt(TotalTaperMove / 2)
                         Else
-                            Dim TotalTaperMove As Integer = PaperWidth1 - Val((TotalWidthSheet) + My.Settings.LeftMarging + My.Settings.RighMarging * 2)
+                            Dim TotalTaperMove As Integer = PaperWidth1 - Val(TotalWidthSheet + (realWs - 1) * HorizontalSpace)
                             VerticalMove = CInt(TotalTaperMove / 2)
                         End If
                     Else
-                        Dim TotalTaperMove As Integer = PaperWidth1 - Val((TotalWidthSheet) + My.Settings.LeftMarging + My.Settings.RighMarging * 2)
+                        Dim TotalTaperMove As Integer = PaperWidth1 - Val(TotalWidthSheet + (realWs - 1) * HorizontalSpace)
                         VerticalMove = CInt(TotalTaperMove / 2)
                     End If
 
@@ -391,6 +393,7 @@ Public Class PrintSetup
                 e.Graphics.DrawString(ContentText, font, Brushes.DimGray, 15, 7)
                 e.Graphics.DrawString(Now, font, Brushes.DimGray, CSng(Val(printDoc.DefaultPageSettings.PaperSize.Width) - marginRight + 10), 7, sf)
             End If
+            font.Dispose()
 
 
             ' A quantity larger than one row fills the page row by row; otherwise only one row is
@@ -401,76 +404,88 @@ Public Class PrintSetup
                 For i = 0 To NumberRows - 1
                     For j = 0 To NumberColumns - 1
                         If ComboBoxDocumentName.Text = "Staff Image" Then
-                            Dim bmp As New Bitmap(ImgStaff)
-                            e.Graphics.DrawImage(bmp, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                            If ImgStaff Is Nothing = False Then
+                                Using bmp As New Bitmap(ImgStaff)
+                                    e.Graphics.DrawImage(bmp, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                End Using
+                            End If
 
                         ElseIf ComboBoxDocumentName.Text = "Other Image" Then
-                            Dim bmpOther As New Bitmap(ImgOther)
-                            e.Graphics.DrawImage(bmpOther, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                            If ImgOther Is Nothing = False Then
+                                Using bmpOther As New Bitmap(ImgOther)
+                                    e.Graphics.DrawImage(bmpOther, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                End Using
+                            End If
                         ElseIf ComboBoxDocumentName.Text = "ID Card Front Image" Then                     'ID Card front Image
                             If ComboBoxSingleDouble.Text = "Single" Then
                                 If ImgFrontCard Is Nothing = False Then
-                                    Dim bmpF As New Bitmap(ImgFrontCard)
-                                    e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    Using bmpF As New Bitmap(ImgFrontCard)
+                                        e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    End Using
                                 End If
                             Else
                                 If ImgFrontCard Is Nothing = False Then
-                                    Dim bmpF As New Bitmap(ImgFrontCard)
-                                    e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    Using bmpF As New Bitmap(ImgFrontCard)
+                                        e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    End Using
                                 End If
 
                                 If ImgBackCard Is Nothing = False Then
-                                    Dim bmpB As New Bitmap(ImgBackCard)
-                                    e.Graphics.DrawImage(bmpB, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                    Using bmpB As New Bitmap(ImgBackCard)
+                                        e.Graphics.DrawImage(bmpB, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                    End Using
                                 End If
                             End If
                         ElseIf ComboBoxDocumentName.Text = "ID Card Back Image" Then                     'ID Card back Image
                             If ComboBoxSingleDouble.Text = "Single" Then
                                 If ImgBackCard Is Nothing = False Then
-                                    Dim bmpBc As New Bitmap(ImgBackCard)
-                                    e.Graphics.DrawImage(bmpBc, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    Using bmpBc As New Bitmap(ImgBackCard)
+                                        e.Graphics.DrawImage(bmpBc, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    End Using
                                 End If
                             Else
 
                                 If ImgFrontCard Is Nothing = False Then
-                                    Dim bmpF As New Bitmap(ImgFrontCard)
-                                    e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    Using bmpF As New Bitmap(ImgFrontCard)
+                                        e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    End Using
                                 End If
 
                                 If ImgBackCard Is Nothing = False Then
-                                    Dim bmpB As New Bitmap(ImgBackCard)
-                                    e.Graphics.DrawImage(bmpB, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                    Using bmpB As New Bitmap(ImgBackCard)
+                                        e.Graphics.DrawImage(bmpB, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                    End Using
                                 End If
                             End If
 
                         ElseIf ComboBoxDocumentName.Text = "Passport Front Image" Then                     'Passport front Image
                             If ComboBoxSingleDouble.Text = "Single" Then
                                 If ImgPassportFront Is Nothing = False Then
-                                    Dim bmppf As New Bitmap(ImgPassportFront)
-                                    e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    Using bmppf As New Bitmap(ImgPassportFront)
+                                        e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    End Using
                                 End If
                             Else
                                 If ImgPassportFront Is Nothing = False Then
-                                    Dim bmppf As New Bitmap(ImgPassportFront)
-                                    e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    Using bmppf As New Bitmap(ImgPassportFront)
+                                        e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    End Using
                                 End If
                                 If printDoc.DefaultPageSettings.Landscape = True Then
                                     If ImgPassportBack Is Nothing = False Then
-                                        Dim bmppb As New Bitmap(ImgPassportBack)
-
-                                        Dim setH As Integer = ImgWidth + HorizontalSpace
-                                        Dim ImgH As Integer = ImgHeight + HorizontalSpace
-                                        ' VerticalSpace here equals ImgHeight plus spacing, so
-                                        ' subtracting ImgH cancels it and the landscape back copy
-                                        ' stays on the same row, one slot to the right. With
-                                        ' ImgWidth 300 and ImgHeight 200 it is drawn 310 right of
-                                        ' the front copy, at the same top.
-                                        e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove + setH, RowTop + VerticalSpace - ImgH, ImgWidth, ImgHeight)
+                                        Using bmppb As New Bitmap(ImgPassportBack)
+                                            ' VerticalSpace here equals ImgHeight plus spacing, so
+                                            ' the landscape back copy is drawn under the front copy
+                                            ' in the same slot. With ImgHeight 200 it is drawn 210
+                                            ' below the front copy.
+                                            e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                        End Using
                                     End If
                                 Else
                                     If ImgPassportBack Is Nothing = False Then
-                                        Dim bmppb As New Bitmap(ImgPassportBack)
-                                        e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                        Using bmppb As New Bitmap(ImgPassportBack)
+                                            e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                        End Using
                                     End If
                                 End If
 
@@ -479,29 +494,30 @@ Public Class PrintSetup
 
                             If ComboBoxSingleDouble.Text = "Single" Then
                                 If ImgPassportBack Is Nothing = False Then
-                                    Dim bmppb As New Bitmap(ImgPassportBack)
-                                    e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    Using bmppb As New Bitmap(ImgPassportBack)
+                                        e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    End Using
                                 End If
                             Else
                                 If ImgPassportFront Is Nothing = False Then
-                                    Dim bmppf As New Bitmap(ImgPassportFront)
-                                    e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    Using bmppf As New Bitmap(ImgPassportFront)
+                                        e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    End Using
                                 End If
                                 If printDoc.DefaultPageSettings.Landscape = True Then
                                     If ImgPassportBack Is Nothing = False Then
-                                        Dim bmppb As New Bitmap(ImgPassportBack)
-
-                                        Dim setH As Integer = ImgWidth + HorizontalSpace
-                                        Dim ImgH As Integer = ImgHeight + HorizontalSpace
-                                        ' Same placement as the Passport Front case: in landscape
-                                        ' the back copy sits one slot to the right on the same
-                                        ' row.
-                                        e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove + setH, RowTop + VerticalSpace - ImgH, ImgWidth, ImgHeight)
+                                        Using bmppb As New Bitmap(ImgPassportBack)
+                                            ' Same placement as the Passport Front case: in landscape
+                                            ' the back copy sits under the front copy in the same
+                                            ' slot.
+                                            e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                        End Using
                                     End If
                                 Else
                                     If ImgPassportBack Is Nothing = False Then
-                                        Dim bmppb As New Bitmap(ImgPassportBack)
-                                        e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                        Using bmppb As New Bitmap(ImgPassportBack)
+                                            e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                        End Using
                                     End If
                                 End If
 
@@ -532,76 +548,85 @@ Public Class PrintSetup
                 For j = 0 To NumberColumns - 1
                     If ComboBoxDocumentName.Text = "Staff Image" Then
                         If ImgStaff Is Nothing = False Then
-                            Dim bmp As New Bitmap(ImgStaff)
-                            e.Graphics.DrawImage(bmp, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                            Using bmp As New Bitmap(ImgStaff)
+                                e.Graphics.DrawImage(bmp, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                            End Using
                         End If
 
                     ElseIf ComboBoxDocumentName.Text = "Other Image" Then
                         If ImgOther Is Nothing = False Then
-                            Dim bmpOther As New Bitmap(ImgOther)
-                            e.Graphics.DrawImage(bmpOther, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                            Using bmpOther As New Bitmap(ImgOther)
+                                e.Graphics.DrawImage(bmpOther, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                            End Using
                         End If
                     ElseIf ComboBoxDocumentName.Text = "ID Card Front Image" Then                     'ID Card front Image
                         If ComboBoxSingleDouble.Text = "Single" Then
                             If ImgFrontCard Is Nothing = False Then
-                                Dim bmpF As New Bitmap(ImgFrontCard)
-                                e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                Using bmpF As New Bitmap(ImgFrontCard)
+                                    e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                End Using
                             End If
                         Else
                             If ImgFrontCard Is Nothing = False Then
-                                Dim bmpF As New Bitmap(ImgFrontCard)
-                                e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                Using bmpF As New Bitmap(ImgFrontCard)
+                                    e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                End Using
                             End If
 
                             If ImgBackCard Is Nothing = False Then
-                                Dim bmpB As New Bitmap(ImgBackCard)
-                                e.Graphics.DrawImage(bmpB, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                Using bmpB As New Bitmap(ImgBackCard)
+                                    e.Graphics.DrawImage(bmpB, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                End Using
                             End If
                         End If
                     ElseIf ComboBoxDocumentName.Text = "ID Card Back Image" Then                     'ID Card back Image
                         If ComboBoxSingleDouble.Text = "Single" Then
                             If ImgBackCard Is Nothing = False Then
-                                Dim bmpBc As New Bitmap(ImgBackCard)
-                                e.Graphics.DrawImage(bmpBc, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                Using bmpBc As New Bitmap(ImgBackCard)
+                                    e.Graphics.DrawImage(bmpBc, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                End Using
                             End If
                         Else
 
                             If ImgFrontCard Is Nothing = False Then
-                                Dim bmpF As New Bitmap(ImgFrontCard)
-                                e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                Using bmpF As New Bitmap(ImgFrontCard)
+                                    e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                End Using
                             End If
 
                             If ImgBackCard Is Nothing = False Then
-                                Dim bmpB As New Bitmap(ImgBackCard)
-                                e.Graphics.DrawImage(bmpB, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                Using bmpB As New Bitmap(ImgBackCard)
+                                    e.Graphics.DrawImage(bmpB, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                End Using
                             End If
                         End If
 
                     ElseIf ComboBoxDocumentName.Text = "Passport Front Image" Then                     'Passport front Image
                         If ComboBoxSingleDouble.Text = "Single" Then
                             If ImgPassportFront Is Nothing = False Then
-                                Dim bmppf As New Bitmap(ImgPassportFront)
-                                e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                Using bmppf As New Bitmap(ImgPassportFront)
+                                    e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                End Using
                             End If
                         Else
                             If ImgPassportFront Is Nothing = False Then
-                                Dim bmppf As New Bitmap(ImgPassportFront)
-                                e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                Using bmppf As New Bitmap(ImgPassportFront)
+                                    e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                End Using
                             End If
                             If printDoc.DefaultPageSettings.Landscape = True Then
                                 If ImgPassportBack Is Nothing = False Then
-                                    Dim bmppb As New Bitmap(ImgPassportBack)
-
-                                    Dim setH As Integer = ImgWidth + HorizontalSpace
-                                    Dim ImgH As Integer = ImgHeight + HorizontalSpace
-                                    ' As in the multi-row branch, the landscape back copy goes one
-                                    ' slot to the right on the same row.
-                                    e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove + setH, RowTop + VerticalSpace - ImgH, ImgWidth, ImgHeight)
+                                    Using bmppb As New Bitmap(ImgPassportBack)
+                                        ' As in the multi-row branch, the landscape back copy goes
+                                        ' under the front copy in the same slot.
+                                        e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                    End Using
                                 End If
                             Else
                                 If ImgPassportBack Is Nothing = False Then
-                                    Dim bmppb As New Bitmap(ImgPassportBack)
-                                    e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                    Using bmppb As New Bitmap(ImgPassportBack)
+                                        e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                    End Using
                                 End If
                             End If
                         End If
@@ -609,26 +634,27 @@ Public Class PrintSetup
 
                         If ComboBoxSingleDouble.Text = "Single" Then
                             If ImgPassportBack Is Nothing = False Then
-                                Dim bmppb As New Bitmap(ImgPassportBack)
-                                e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                Using bmppb As New Bitmap(ImgPassportBack)
+                                    e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                End Using
                             End If
                         Else
                             If ImgPassportFront Is Nothing = False Then
-                                Dim bmppf As New Bitmap(ImgPassportFront)
-                                e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                Using bmppf As New Bitmap(ImgPassportFront)
+                                    e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                End Using
                             End If
                             If printDoc.DefaultPageSettings.Landscape = True Then
                                 If ImgPassportBack Is Nothing = False Then
-                                    Dim bmppb As New Bitmap(ImgPassportBack)
-
-                                    Dim setH As Integer = ImgWidth + HorizontalSpace
-                                    Dim ImgH As Integer = ImgHeight + HorizontalSpace
-                                    e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove + setH, RowTop + VerticalSpace - ImgH, ImgWidth, ImgHeight)
+                                    Using bmppb As New Bitmap(ImgPassportBack)
+                                        e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                    End Using
                                 End If
                             Else
                                 If ImgPassportBack Is Nothing = False Then
-                                    Dim bmppb As New Bitmap(ImgPassportBack)
-                                    e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                    Using bmppb As New Bitmap(ImgPassportBack)
+                                        e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                    End Using
                                 End If
                             End If
                         End If
@@ -656,7 +682,7 @@ Public Class PrintSetup
     End Sub
 
     Private Sub ComboBoxPrintersName_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxPrintersNameS.SelectedIndexChanged
-        btnRefreshPreview.PerformClick()
+        LoadPaperSize()
     End Sub
 
     ''' <summary>
