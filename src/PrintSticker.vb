@@ -261,12 +261,12 @@ Public Class PrintSticker
             Exit Sub
         End If
 
-        ' Nothing is printed unless TblPrintOut is on. Both branches print directly, and the
-        ' preview dialog is never shown.
+        ' Nothing is printed unless TblPrintOut is on. With TblPrintDialog on, the preview
+        ' dialog is shown; otherwise the job prints directly.
         If My.Settings.TblPrintOut = True Then
             If My.Settings.TblPrintDialog = True Then
                 PPD.Document = PD
-                PD.Print()
+                PPD.ShowDialog()
             Else
                 PPD.Document = PD
                 PD.Print()
@@ -282,6 +282,7 @@ Public Class PrintSticker
         PD.PrinterSettings.PrinterName = ComboBoxPrintersName.Text
 
         If txtPaperQty.Value = 0 Then
+            e.Cancel = True
             Exit Sub
         End If
         If txtPaperQty.Value > 0 Then
@@ -322,8 +323,11 @@ Public Class PrintSticker
                 format12 = CType(30, MessagingToolkit.Barcode.BarcodeFormat)
                 ' Column 7 is ID Card Number, and its text is what the barcode encodes.
                 Dim txtval As String = DgvList.Rows(CtlQty).Cells(7).Value
-                Dim bm As Image = New Bitmap(encoder.Encode(format12, txtval))
+                Dim encoded As Image = encoder.Encode(format12, txtval)
+                Dim bm As Image = New Bitmap(encoded)
+                encoded.Dispose()
                 e.Graphics.DrawImage(bm, My.Settings.BarcodeLeft - 10, ytopspaces, My.Settings.BarcodeWidth - 25, 35)
+                bm.Dispose()
                 ytopspaces -= 10
                 e.Graphics.DrawString(DgvList.Rows(CtlQty).Cells(0).Value, f, Brushes.Black, My.Settings.BarcodeLeft, ytopspaces)
                 ytopspaces += 46
@@ -346,12 +350,20 @@ Public Class PrintSticker
                     j = i + 1
                     ' Returns without resetting j, so the next PrintPage call continues from row
                     ' j.
+                    f.Dispose()
+                    f3.Dispose()
+                    format.Dispose()
+                    format1.Dispose()
                     Exit Sub
                 End If
             End If
 
         Next
         j = 1
+        f.Dispose()
+        f3.Dispose()
+        format.Dispose()
+        format1.Dispose()
 
     End Sub
 End Class

@@ -329,6 +329,7 @@ Public Class StaffDocumentTests
 
                Forms.Home.PrintStickerToolStripMenuItem.PerformClick()
                Dim sticker = Forms.PrintSticker
+               Cfg.TblPrintDialog = False
                Assert.True(WaitUntil(Function() sticker.DgvList.RowCount = 2))
                sticker.ComboBoxPrintersName.SelectedItem = "PDF"
                since = Now
