@@ -24,6 +24,7 @@ Public Class RecordListForm
                 DataGridViewRecords.Rows.Clear()
             End If
         Catch ex As Exception
+            DisConnectOledb()
             DataGridViewRecords.Rows.Clear()
             MsgBox("Loading Record Error Found!" & ex.Message)
             Exit Sub
@@ -55,6 +56,7 @@ Public Class RecordListForm
                 DataGridViewRecords.Rows.Clear()
             End If
         Catch ex As Exception
+            DisConnectOledb()
             DataGridViewRecords.Rows.Clear()
             MsgBox("Loading Record Error Found!" & ex.Message)
             Exit Sub
