@@ -15,11 +15,12 @@ Partial Public Class RecordManager
             ' reloads.
             Dim adapterApproveMbm As New OleDbDataAdapter("select * from " & DFRecordsTblName & " order by ID", conDBM)
             adapterApproveMbm.Fill(RecordDataTable)
-            DisConnectOledb() 'Disconnect Oledb
             TotalRecordsQty = RecordDataTable.Rows.Count
         Catch ex As Exception
             SystemSounds.Beep.Play()
             lblMessage.Text = "Coutnting Error ! " & ex.Message
+        Finally
+            DisConnectOledb() 'Disconnect Oledb
         End Try
     End Sub
     Private Sub TimerLoadForm_Tick(sender As Object, e As EventArgs) Handles TimerLoadForm.Tick
@@ -203,7 +204,9 @@ Partial Public Class RecordManager
         ' Without an ID card number there is nothing to look up, so the photo is cleared.
         If LiveIdCardNo.Length <= 0 Then PictureBoxEmployeeImg.Image = Nothing : Exit Sub
         Try
+            Dim prevImg As Image = PictureBoxEmployeeImg.Image
             readerImg = Nothing : PictureBoxEmployeeImg.Image = Nothing
+            If prevImg IsNot Nothing Then prevImg.Dispose()
             ConnectOledb()
             ' OleDb parameters are matched by position, not by name, so the single "?" takes the
             ' first parameter added. Only the table name is joined into the SQL text.
@@ -217,23 +220,28 @@ Partial Public Class RecordManager
             If readerImg.HasRows Then
                 ' A StaffImg that is not a byte array fails here and is caught by the empty
                 ' handler, so the picture stays cleared.
-                Dim SelectedImage As Byte() = DirectCast(readerImg("StaffImg"), Byte()) : Dim DbMs As New IO.MemoryStream(SelectedImage) : Dim dbImgs As Image = Image.FromStream(DbMs, True)
-                ' The ellipse fills the full bounds, so a square photo becomes a circle and any
-                ' other shape becomes an oval. Pixels outside it stay transparent in the new
-                ' bitmap.
-                Dim bmp As New Bitmap(dbImgs.Width, dbImgs.Height)
-                Using g = Graphics.FromImage(bmp)
-                    Dim gp As New Drawing2D.GraphicsPath()
-                    gp.AddEllipse(0, 0, dbImgs.Width, dbImgs.Height)
-                    Dim reg As New Region(gp)
-                    g.Clip = reg
-                    g.DrawImage(dbImgs, Point.Empty)
+                Dim SelectedImage As Byte() = DirectCast(readerImg("StaffImg"), Byte())
+                Using DbMs As New IO.MemoryStream(SelectedImage), dbImgs As Image = Image.FromStream(DbMs, True)
+                    ' The ellipse fills the full bounds, so a square photo becomes a circle and any
+                    ' other shape becomes an oval. Pixels outside it stay transparent in the new
+                    ' bitmap.
+                    Dim bmp As New Bitmap(dbImgs.Width, dbImgs.Height)
+                    Using g = Graphics.FromImage(bmp)
+                        Dim gp As New Drawing2D.GraphicsPath()
+                        gp.AddEllipse(0, 0, dbImgs.Width, dbImgs.Height)
+                        Dim reg As New Region(gp)
+                        g.Clip = reg
+                        g.DrawImage(dbImgs, Point.Empty)
+                        reg.Dispose() : gp.Dispose()
+                    End Using
+                    PictureBoxEmployeeImg.Image = bmp
                 End Using
-                PictureBoxEmployeeImg.Image = bmp
             Else PictureBoxEmployeeImg.Image = Nothing
             End If
-            DisConnectOledb()
         Catch ex As Exception
+        Finally
+            If readerImg IsNot Nothing Then readerImg.Close()
+            DisConnectOledb()
         End Try
     End Sub
 
