@@ -564,6 +564,8 @@ Partial Public Class RecordManager
             ' A cancelled search returns to the last record, as a cancelled new entry does.
             SearchRecord = False
             OldRecord = True
+            txtPassportNumber.ReadOnly = True
+            txtIdCardNumber.ReadOnly = True
             ClearFormDetials()
             CountRecordQty()
             If TotalRecordsQty > 0 Then
