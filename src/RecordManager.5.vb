@@ -130,8 +130,9 @@ Partial Public Class RecordManager
     ' FUNCTION: Activate the timer for the message to be deleted after lapse of 4 seconds
     '==========================================================================
     Private Sub lblMessage_TextChanged(sender As Object, e As EventArgs) Handles lblMessage.TextChanged
-        ' Every change of the message, including clearing it, starts the clear timer. Starting the
-        ' timer leaves the tick count as it is; only the tick handler changes it.
+        ' Every change of the message, including clearing it, starts the clear timer. The tick
+        ' count is reset first, so each message gets the full delay.
+        MsgClearTime = 0
         TimerMsgClear.Start()
     End Sub
     '==========================================================================
@@ -144,8 +145,8 @@ Partial Public Class RecordManager
         ' The delay is therefore six timer intervals.
         If MsgClearTime > 4 Then
             TimerMsgClear.Stop()
-            ' Clearing the text raises TextChanged again, which restarts this timer. On the next
-            ' tick the count is still above 4, so the timer stops again, and setting an already
+            ' Clearing the text raises TextChanged again, which restarts this timer from a count
+            ' of 0. After the full delay the timer stops again, and setting an already
             ' empty label raises no further change.
             lblMessage.Text = Nothing
         Else
@@ -256,7 +257,7 @@ Partial Public Class RecordManager
                 e.SuppressKeyPress = True
                 ' Empty input does nothing and leaves search mode on.
                 If txtPassportNumber.Text.Length > 0 Then
-                    ' Any error while loading or showing is caught and dropped with no message,
+                    ' Any error while loading or showing is caught and shown in a message,
                     ' leaving search mode on.
                     Try
                         Tbl = New DataTable
@@ -305,6 +306,8 @@ Partial Public Class RecordManager
                             lblMessage.Text = "Record is Empty"
                         End If
                     Catch ex
+                        DisConnectOledb()
+                        MsgBox("Search Error Found!" & vbNewLine & ex.Message)
                     End Try
                 Else
                     Exit Sub
@@ -382,6 +385,7 @@ Partial Public Class RecordManager
                             lblMessage.Text = "Record is Empty"
                         End If
                     Catch ex
+                        MsgBox("Search Error Found!" & vbNewLine & ex.Message)
                     End Try
                 Else
                     Exit Sub
@@ -665,7 +669,7 @@ Partial Public Class RecordManager
         LoadSubGroup()
         LoadNationalitys()
         CountRecordQty()
-        If TotalRecordsQty >= IndexRdsManage Then
+        If TotalRecordsQty > IndexRdsManage Then
             ShowData(IndexRdsManage)
         Else
             lblMessage.Text = "More Then Selected Record Not Found!"
