@@ -141,12 +141,12 @@ Partial Public Class RecordManager
             Dim tempWorkingString As String
             tempWorkingString = Nothing
             If dtpStaffJoinDate.Text.Length > 0 Then
-                ' Years and months come from two separate DateDiff counts: year boundaries
-                ' crossed, and month boundaries reduced Mod 12. A count of 14 month boundaries
-                ' gives 2.
-                Dim tempYear As Integer = DateDiff(DateInterval.Year, dtpStaffJoinDate.Value, Now)
+                ' Years and months both come from the count of month boundaries crossed: whole
+                ' twelves give the years, and the count Mod 12 gives the months. A count of 14
+                ' month boundaries gives 1 year and 2 months.
+                Dim tempYear As Integer = DateDiff(DateInterval.Month, dtpStaffJoinDate.Value, Now) \ 12
                 Dim tempMonths As Integer = DateDiff(DateInterval.Month, dtpStaffJoinDate.Value, Now) Mod 12
-                If tempYear <= 0 Or tempYear <= 0 Then
+                If tempYear <= 0 And tempMonths <= 0 Then
                     tempWorkingString = 0 & " Years, " & 0 & " Months old, "
                 Else
                     tempWorkingString = tempYear & " Years, " & tempMonths & " Months old"
@@ -243,6 +243,9 @@ Partial Public Class RecordManager
             ' HasMorePages is never set, so output is always a single page. Rows that run past the
             ' bottom are not continued.
             e.Graphics.DrawString("Pages: 1 of 1", Font_SmallDate, Brushes.DimGray, Margin, Height - 50)
+            Font_BoldBig.Dispose() : Font_Regular.Dispose() : Font_Bold.Dispose() : Font_Style.Dispose()
+            Font_SmallDate.Dispose() : Font_UnderLine.Dispose() : Font_BoldBig2.Dispose() : Font_Regular2.Dispose()
+            linepen_Short.Dispose() : stringFormatLeft.Dispose() : stringFormatRight.Dispose() : stringFormatCenterTxt.Dispose()
 
 
             Me.Enabled = True
