@@ -210,7 +210,7 @@ Public Class SalaryIncrementForm
     Private Sub BackgroundWorkerStaffImage_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorkerStaffImage.DoWork
         Try
             Rimage = Nothing
-            PictureBoxStaffImage.Image = Nothing
+            PictureBoxStaffImage.Invoke(New MethodInvoker(Sub() PictureBoxStaffImage.Image = Nothing))
             Dim cmd As OleDb.OleDbCommand
             Dim dr As OleDb.OleDbDataReader
             Dim cnm As OleDb.OleDbConnection
@@ -219,28 +219,30 @@ Public Class SalaryIncrementForm
             Dim im As Image
             Dim bm As Bitmap
             cnm = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Settings.BackupDatabasePath & "\" & My.Settings.BackupDatabaseName & ".mdb; Jet OLEDB:Database Password=" & My.Settings.BackupDatabasePassword & ";")
-            cnm.Open()
-            cmd = New OleDb.OleDbCommand("select [IdCardNumber],[StaffImg] from " & DFImagesTable & " where IdCardNumber=@IdCard", cnm)
-            cmd.Parameters.AddWithValue("@IdCard", txtIdCardNumber.Text)
-            dr = cmd.ExecuteReader()
-            dr.Read()
-            bytes = DirectCast(dr("StaffImg"), Byte())
-            ms = New MemoryStream(bytes)
-            im = Image.FromStream(ms, True)
-            ' A new Bitmap of this size is 32-bit ARGB and starts fully transparent, so clipping
-            ' to the inscribed ellipse leaves the corners outside it transparent.
-            bm = New Bitmap(im.Width, im.Height)
-            Using g = Graphics.FromImage(bm)
-                Dim border As New GraphicsPath
-                border.AddEllipse(0, 0, im.Width, im.Height)
-                Dim rgnBorder As New Region(border)
-                g.Clip = rgnBorder
-                g.DrawImage(im, Point.Empty)
+            Using cnm
+                cnm.Open()
+                cmd = New OleDb.OleDbCommand("select [IdCardNumber],[StaffImg] from " & DFImagesTable & " where IdCardNumber=@IdCard", cnm)
+                cmd.Parameters.AddWithValue("@IdCard", e.Argument)
+                dr = cmd.ExecuteReader()
+                dr.Read()
+                bytes = DirectCast(dr("StaffImg"), Byte())
+                ms = New MemoryStream(bytes)
+                im = Image.FromStream(ms, True)
+                ' A new Bitmap of this size is 32-bit ARGB and starts fully transparent, so clipping
+                ' to the inscribed ellipse leaves the corners outside it transparent.
+                bm = New Bitmap(im.Width, im.Height)
+                Using g = Graphics.FromImage(bm)
+                    Dim border As New GraphicsPath
+                    border.AddEllipse(0, 0, im.Width, im.Height)
+                    Dim rgnBorder As New Region(border)
+                    g.Clip = rgnBorder
+                    g.DrawImage(im, Point.Empty)
+                End Using
+                Rimage = bm
+                cnm.Close()
             End Using
-            Rimage = bm
-            cnm.Close()
         Catch ex As Exception
-            PictureBoxStaffImage.Image = Nothing
+            PictureBoxStaffImage.Invoke(New MethodInvoker(Sub() PictureBoxStaffImage.Image = Nothing))
         End Try
     End Sub
 
@@ -255,7 +257,7 @@ Public Class SalaryIncrementForm
     End Sub
 
     Private Sub txtIdCardNumber_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtIdCardNumber.KeyDown
-        If EditModeModeIncrementSalary = False Or OldModeModeIncrementSalary = False And SearchModeIncrementSalary = True Or NewModeModeIncrementSalary = False Then
+        If NewModeModeIncrementSalary = False Then
             If e.KeyCode = Keys.Enter Then
                 e.SuppressKeyPress = True
                 If txtIdCardNumber.Text.Length < 0 Then
@@ -571,7 +573,7 @@ Public Class SalaryIncrementForm
                 ' and ends on the last day of the increment's month. With a 30-day setting and 10
                 ' Mar 2024 the start is 9 Feb, so rows from 1 Feb to 31 Mar 2024 are read.
                 ConDayLeftToday = ConDayLeftToday.AddDays(-My.Settings.ReIncrementWarningLeftDays)
-                Dim cmdLI As New OleDb.OleDbCommand("select * from " & DFIncrementSalaryTableName & " where IdCardNumber=@IdCard and IncrementDate between @dt1 and @dt2 order by IncrementAmount ASC ", conDBM)
+                Dim cmdLI As New OleDb.OleDbCommand("select * from " & DFIncrementSalaryTableName & " where IdCardNumber=@IdCard and IncrementDate between @dt1 and @dt2 order by IncrementDate ASC ", conDBM)
                 cmdLI.Parameters.AddWithValue("@IdCard", OleDb.OleDbType.VarChar).Value = txtIdCardNumber.Text
                 cmdLI.Parameters.AddWithValue("@dt1", OleDb.OleDbType.DBDate).Value = FirstDayOfMonth(ConDayLeftToday)
                 cmdLI.Parameters.AddWithValue("@dt2", OleDb.OleDbType.DBDate).Value = LastDayOfMonth(dtpIncrementDate.Value.Date)
@@ -610,8 +612,8 @@ Public Class SalaryIncrementForm
             Else
                 Try
                     If StaffLastIncrementChecked = True Then
-                        ' The row compared is the last one after sorting by IncrementAmount, so it
-                        ' is the largest amount in the window, not necessarily the latest date.
+                        ' The row compared is the last one after sorting by IncrementDate, so it
+                        ' is the latest increment in the window.
                         ' DateDiff counts whole days from that row's date to the new date. For 15
                         ' Feb 2024 to 10 Mar 2024 it gives 24, which with a 30-day setting asks
                         ' for confirmation. If the lookup above failed, the flag is True over an
@@ -707,7 +709,7 @@ Public Class SalaryIncrementForm
                 ' Excludes the record being edited so it is not counted as its own earlier
                 ' increment. The window and the comparison are the same as in the new-record
                 ' branch.
-                Dim cmdLI As New OleDb.OleDbCommand("select * from " & DFIncrementSalaryTableName & " where SerialNo<>@Va0 and IdCardNumber=@IdCard and IncrementDate between @dt1 and @dt2 order by IncrementAmount ASC ", conDBM)
+                Dim cmdLI As New OleDb.OleDbCommand("select * from " & DFIncrementSalaryTableName & " where SerialNo<>@Va0 and IdCardNumber=@IdCard and IncrementDate between @dt1 and @dt2 order by IncrementDate ASC ", conDBM)
                 cmdLI.Parameters.AddWithValue("@Va0", OleDb.OleDbType.Integer).Value = rrRecrordNo 'Serial No
                 cmdLI.Parameters.AddWithValue("@IdCard", OleDb.OleDbType.VarChar).Value = txtIdCardNumber.Text
                 cmdLI.Parameters.AddWithValue("@dt1", OleDb.OleDbType.DBDate).Value = FirstDayOfMonth(ConDayLeftToday)
@@ -830,8 +832,8 @@ Public Class SalaryIncrementForm
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
             If txtIncrementAmt.Text.Length > 0 Then
-                ' Val("1234.5") becomes "1234.500". Assigning Text is not limited by MaxLength.
-                txtIncrementAmt.Text = Format(Val(txtIncrementAmt.Text), "0.000")
+                ' An entry such as 1234.5 becomes 1234.500. Assigning Text is not limited by MaxLength.
+                txtIncrementAmt.Text = FormatAmountText(txtIncrementAmt.Text)
             End If
             SendKeys.Send("{tab}")
 
@@ -839,11 +841,17 @@ Public Class SalaryIncrementForm
         If e.KeyCode = Keys.Tab Then
             e.SuppressKeyPress = True
             If txtIncrementAmt.Text.Length > 0 Then
-                txtIncrementAmt.Text = Format(Val(txtIncrementAmt.Text), "0.000")
+                txtIncrementAmt.Text = FormatAmountText(txtIncrementAmt.Text)
             End If
             SendKeys.Send("{tab}")
         End If
     End Sub
+
+    Private Function FormatAmountText(ByVal text As String) As String
+        Dim amount As Double = 0
+        Double.TryParse(text, amount)
+        Return Format(amount, "0.000")
+    End Function
 
     Private Sub dtpIncrementDate_KeyDown(sender As Object, e As KeyEventArgs) Handles dtpIncrementDate.KeyDown
         If e.KeyCode = Keys.Enter Then
@@ -899,15 +907,17 @@ Public Class SalaryIncrementForm
             Dim ms As MemoryStream
             Dim im As Image
             cnm = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Settings.BackupDatabasePath & "\" & My.Settings.BackupDatabaseName & ".mdb; Jet OLEDB:Database Password=" & My.Settings.BackupDatabasePassword & ";")
-            cnm.Open()
-            cmd = New OleDb.OleDbCommand("select [SerialNo],[DocumentImg] from " & DFIncrementSalaryTableName & " where SerialNo=" & rrRecrordNo & "", cnm)
-            dr = cmd.ExecuteReader()
-            dr.Read()
-            bytes = DirectCast(dr("DocumentImg"), Byte())
-            ms = New MemoryStream(bytes)
-            im = Image.FromStream(ms, True)
-            RDocImg = im
-            cnm.Close()
+            Using cnm
+                cnm.Open()
+                cmd = New OleDb.OleDbCommand("select [SerialNo],[DocumentImg] from " & DFIncrementSalaryTableName & " where SerialNo=" & rrRecrordNo & "", cnm)
+                dr = cmd.ExecuteReader()
+                dr.Read()
+                bytes = DirectCast(dr("DocumentImg"), Byte())
+                ms = New MemoryStream(bytes)
+                im = Image.FromStream(ms, True)
+                RDocImg = im
+                cnm.Close()
+            End Using
         Catch ex As Exception
             PictureBoxDocument.Image = Nothing
         End Try
@@ -933,19 +943,21 @@ Public Class SalaryIncrementForm
         Else
             TimerWait.Stop()
             ImgTime = 10
-            ' RunWorkerAsync throws while a worker is busy, so a busy worker is not restarted and
-            ' its picture is cleared instead.
+            ' RunWorkerAsync throws while a worker is busy, so a busy worker is not restarted; its
+            ' picture is cleared and the wait starts again so the load is tried once more.
             If BackgroundWorkerStaffImage.IsBusy Then
                 BackgroundWorkerStaffImage.Dispose()
                 Rimage = Nothing
                 PictureBoxStaffImage.Image = Nothing
+                TimerWait.Start()
             Else
-                BackgroundWorkerStaffImage.RunWorkerAsync()
+                BackgroundWorkerStaffImage.RunWorkerAsync(txtIdCardNumber.Text)
             End If
             If BackgroundWorkerDoc.IsBusy Then
                 BackgroundWorkerDoc.Dispose()
                 RDocImg = Nothing
                 PictureBoxDocument.Image = Nothing
+                TimerWait.Start()
             Else
                 BackgroundWorkerDoc.RunWorkerAsync()
             End If
@@ -1064,7 +1076,7 @@ Public Class SalaryIncrementForm
                     ' Rows are matched by ID and increment date, not by SerialNo, so every row for
                     ' that ID on that date is removed.
                     Dim cmd As New OleDb.OleDbCommand("delete from " & DFIncrementSalaryTableName & " where IdCardNumber=@Va1 and IncrementDate=@dt1 ", conDBM)
-                    cmd.Parameters.Add("@Va1", OleDb.OleDbType.VarChar).Value = Convert.ToInt32(txtIdCardNumber.Text)
+                    cmd.Parameters.Add("@Va1", OleDb.OleDbType.VarChar).Value = txtIdCardNumber.Text
                     cmd.Parameters.Add("@dt1", OleDb.OleDbType.DBDate).Value = Convert.ToDateTime(dtpIncrementDate.Value.Date)
                     ConnectOledb()
                     cmd.ExecuteNonQuery()
@@ -1080,6 +1092,7 @@ Public Class SalaryIncrementForm
                         ShowDataIncrementSalary(IndexIncrementSalary)
                     End If
                 Catch ex As Exception
+                    MessageBox.Show("Deleting Error Found ! " & vbNewLine & ex.Message)
                     Exit Sub
                 End Try
             Else
