@@ -72,6 +72,8 @@ Public Class SalaryIncrementList
             iListTable.Clear()
             dgvIList.Rows.Clear()
             dgvIList.DataSource = Nothing
+            System.Media.SystemSounds.Hand.Play()
+            MsgBox("Record Loading Error : " & ex.Message)
         End Try
 
     End Sub
