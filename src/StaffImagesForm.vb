@@ -29,13 +29,14 @@ Public Class StaffImagesForm
                 st = Nothing
                 st = rd.Item("StaffName") & " | " & rd.Item("FingerPrintId") & " | " & rd.Item("SubGroup") & " | " & rd.Item("PassportNo") & " | " & rd.Item("IdCardNumber")
                 lblEmployeeName.Text = st
-                rd.Close()
-                DisConnectOledb()
             End If
+            rd.Close()
+            DisConnectOledb()
             ' Set even when no record matched, so printing from this form still uses the ID card
             ' it was loaded for.
             Me.IdNoThis = LiveIdCardNo
         Catch ex As Exception
+            DisConnectOledb()
             MsgBox("Name Loading Error : " & ex.Message)
         End Try
     End Sub
@@ -335,6 +336,8 @@ Public Class StaffImagesForm
                         ' again.
                         bmp1.Save(ms1, Imaging.ImageFormat.Jpeg)
                         Dim imgData1 As Byte() = ms1.ToArray()
+                        bmp1.Dispose()
+                        ms1.Dispose()
                         cmdYes1.Parameters.AddWithValue("@Image", OleDbType.VarBinary).Value = imgData1
                         cmdYes1.Parameters.AddWithValue("@VaV1", OleDbType.VarChar).Value = ModuleIds.LiveIdCardNo
                         ConnectOledb()
@@ -374,7 +377,11 @@ Public Class StaffImagesForm
                     Else
                         Dim ms As New System.IO.MemoryStream(imgData)
                         ' True applies any colour profile embedded in the stored image data.
-                        PictureBoxEmployee.Image = Image.FromStream(ms, True)
+                        Dim img As Image = Image.FromStream(ms, True)
+                        Dim oldImg As Image = PictureBoxEmployee.Image
+                        PictureBoxEmployee.Image = New Bitmap(img)
+                        img.Dispose()
+                        If oldImg IsNot Nothing Then oldImg.Dispose()
                         ms.Close()
                         rd1.Close()
                     End If
@@ -431,12 +438,14 @@ Public Class StaffImagesForm
                     Dim bmp1 As New System.Drawing.Bitmap(PictureBoxOther.Image)
                     bmp1.Save(ms1, Imaging.ImageFormat.Jpeg)
                     Dim imgData1 As Byte() = ms1.ToArray()
+                    bmp1.Dispose()
+                    ms1.Dispose()
                     cmdYes1.Parameters.AddWithValue("@Image", OleDbType.VarBinary).Value = imgData1
                     cmdYes1.Parameters.AddWithValue("@VaV1", OleDbType.VarChar).Value = ModuleIds.LiveIdCardNo
                     ConnectOledb()
                     cmdYes1.ExecuteNonQuery()
                     DisConnectOledb()
-                    ViewStaffImage()
+                    ViewOtherImage()
                 Catch ex As Exception
                     MessageBox.Show("Failed to upload Other image" & vbCrLf & ex.Message)
                     Exit Sub
@@ -465,7 +474,11 @@ Public Class StaffImagesForm
                         PictureBoxOther.Image = Nothing
                     Else
                         Dim ms As New System.IO.MemoryStream(imgData)
-                        PictureBoxOther.Image = Image.FromStream(ms, True)
+                        Dim img As Image = Image.FromStream(ms, True)
+                        Dim oldImg As Image = PictureBoxOther.Image
+                        PictureBoxOther.Image = New Bitmap(img)
+                        img.Dispose()
+                        If oldImg IsNot Nothing Then oldImg.Dispose()
                         ms.Close()
                         rd1.Close()
                     End If
@@ -522,12 +535,14 @@ Public Class StaffImagesForm
                     Dim bmp1 As New System.Drawing.Bitmap(PictureBoxPassportFront.Image)
                     bmp1.Save(ms1, Imaging.ImageFormat.Jpeg)
                     Dim imgData1 As Byte() = ms1.ToArray()
+                    bmp1.Dispose()
+                    ms1.Dispose()
                     cmdYes1.Parameters.AddWithValue("@Image", OleDbType.VarBinary).Value = imgData1
                     cmdYes1.Parameters.AddWithValue("@VaV1", OleDbType.VarChar).Value = ModuleIds.LiveIdCardNo
                     ConnectOledb()
                     cmdYes1.ExecuteNonQuery()
                     DisConnectOledb()
-                    ViewStaffImage()
+                    ViewPassportFrontImage()
                 Catch ex As Exception
                     MessageBox.Show("Failed to upload Passport image" & vbCrLf & ex.Message)
                     Exit Sub
@@ -579,12 +594,14 @@ Public Class StaffImagesForm
                     Dim bmp1 As New System.Drawing.Bitmap(PictureBoxPassportBack.Image)
                     bmp1.Save(ms1, Imaging.ImageFormat.Jpeg)
                     Dim imgData1 As Byte() = ms1.ToArray()
+                    bmp1.Dispose()
+                    ms1.Dispose()
                     cmdYes1.Parameters.AddWithValue("@Image", OleDbType.VarBinary).Value = imgData1
                     cmdYes1.Parameters.AddWithValue("@VaV1", OleDbType.VarChar).Value = ModuleIds.LiveIdCardNo
                     ConnectOledb()
                     cmdYes1.ExecuteNonQuery()
                     DisConnectOledb()
-                    ViewStaffImage()
+                    ViewPassportBackImage()
                 Catch ex As Exception
                     MessageBox.Show("Failed to upload Passport Back image" & vbCrLf & ex.Message)
                     Exit Sub
@@ -613,7 +630,11 @@ Public Class StaffImagesForm
                         PictureBoxPassportFront.Image = Nothing
                     Else
                         Dim ms As New System.IO.MemoryStream(imgData)
-                        PictureBoxPassportFront.Image = Image.FromStream(ms, True)
+                        Dim img As Image = Image.FromStream(ms, True)
+                        Dim oldImg As Image = PictureBoxPassportFront.Image
+                        PictureBoxPassportFront.Image = New Bitmap(img)
+                        img.Dispose()
+                        If oldImg IsNot Nothing Then oldImg.Dispose()
                         ms.Close()
                         rd1.Close()
                     End If
@@ -647,7 +668,11 @@ Public Class StaffImagesForm
                         PictureBoxPassportBack.Image = Nothing
                     Else
                         Dim ms As New System.IO.MemoryStream(imgData)
-                        PictureBoxPassportBack.Image = Image.FromStream(ms, True)
+                        Dim img As Image = Image.FromStream(ms, True)
+                        Dim oldImg As Image = PictureBoxPassportBack.Image
+                        PictureBoxPassportBack.Image = New Bitmap(img)
+                        img.Dispose()
+                        If oldImg IsNot Nothing Then oldImg.Dispose()
                         ms.Close()
                         rd1.Close()
                     End If
@@ -704,12 +729,14 @@ Public Class StaffImagesForm
                     Dim bmp1 As New System.Drawing.Bitmap(PictureBoxIdCardFront.Image)
                     bmp1.Save(ms1, Imaging.ImageFormat.Jpeg)
                     Dim imgData1 As Byte() = ms1.ToArray()
+                    bmp1.Dispose()
+                    ms1.Dispose()
                     cmdYes1.Parameters.AddWithValue("@Image", OleDbType.VarBinary).Value = imgData1
                     cmdYes1.Parameters.AddWithValue("@VaV1", OleDbType.VarChar).Value = ModuleIds.LiveIdCardNo
                     ConnectOledb()
                     cmdYes1.ExecuteNonQuery()
                     DisConnectOledb()
-                    ViewStaffImage()
+                    ViewIdCardFrontImage()
                 Catch ex As Exception
                     MessageBox.Show("Failed to upload ID Card Front Image" & vbCrLf & ex.Message)
                     Exit Sub
@@ -761,12 +788,14 @@ Public Class StaffImagesForm
                     Dim bmp1 As New System.Drawing.Bitmap(PictureBoxIdCardBack.Image)
                     bmp1.Save(ms1, Imaging.ImageFormat.Jpeg)
                     Dim imgData1 As Byte() = ms1.ToArray()
+                    bmp1.Dispose()
+                    ms1.Dispose()
                     cmdYes1.Parameters.AddWithValue("@Image", OleDbType.VarBinary).Value = imgData1
                     cmdYes1.Parameters.AddWithValue("@VaV1", OleDbType.VarChar).Value = ModuleIds.LiveIdCardNo
                     ConnectOledb()
                     cmdYes1.ExecuteNonQuery()
                     DisConnectOledb()
-                    ViewStaffImage()
+                    ViewIdCardBackImage()
                 Catch ex As Exception
                     MessageBox.Show("Failed to upload ID Card Back Image" & vbCrLf & ex.Message)
                     Exit Sub
@@ -795,7 +824,11 @@ Public Class StaffImagesForm
                         PictureBoxIdCardFront.Image = Nothing
                     Else
                         Dim ms As New System.IO.MemoryStream(imgData)
-                        PictureBoxIdCardFront.Image = Image.FromStream(ms, True)
+                        Dim img As Image = Image.FromStream(ms, True)
+                        Dim oldImg As Image = PictureBoxIdCardFront.Image
+                        PictureBoxIdCardFront.Image = New Bitmap(img)
+                        img.Dispose()
+                        If oldImg IsNot Nothing Then oldImg.Dispose()
                         ms.Close()
                         rd1.Close()
                     End If
@@ -829,7 +862,11 @@ Public Class StaffImagesForm
                         PictureBoxIdCardBack.Image = Nothing
                     Else
                         Dim ms As New System.IO.MemoryStream(imgData)
-                        PictureBoxIdCardBack.Image = Image.FromStream(ms, True)
+                        Dim img As Image = Image.FromStream(ms, True)
+                        Dim oldImg As Image = PictureBoxIdCardBack.Image
+                        PictureBoxIdCardBack.Image = New Bitmap(img)
+                        img.Dispose()
+                        If oldImg IsNot Nothing Then oldImg.Dispose()
                         ms.Close()
                         rd1.Close()
                     End If
