@@ -60,17 +60,19 @@ Partial Public Class StaffMoreInfo
             ConnectOledb()
             Dim oledbDataAdapter2 As New OleDbDataAdapter("select * from " + DFRecordsTblName + " order by ID", conDBM)
             oledbDataAdapter2.Fill(ReadRecordDataTable)
-            DisConnectOledb()
             ' The count is every row the query returns. The ORDER BY only sets the row order.
             ReadTotalRecordsQty = ReadRecordDataTable.Rows.Count
 
         Catch ex As Exception
 
-            ' On any failure the form is blanked and a beep plays. ReadTotalRecordsQty keeps its
-            ' previous value.
+            ' On any failure the form is blanked and a beep plays. ReadTotalRecordsQty is set to
+            ' the rows the table holds after the failure.
+            ReadTotalRecordsQty = ReadRecordDataTable.Rows.Count
             ClearFormDetails()
             System.Media.SystemSounds.Beep.Play()
 
+        Finally
+            DisConnectOledb()
         End Try
     End Sub
     ''' <summary>
