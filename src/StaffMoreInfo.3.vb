@@ -32,10 +32,10 @@ Partial Public Class StaffMoreInfo
 
                     If Not (IsDBNull(ReadRecordDataTable.Rows(position).Item(12))) Then
                         lblPassExpDate.Text = Format(Convert.ToDateTime(ReadRecordDataTable.Rows(position).Item(12)), "dd/MM/yyyy")
-                        ' The day count is read back from the label just filled, so it is whole
+                        ' The day count is taken from the stored expiry date, so it is whole
                         ' days from today. Expiry 10 days ahead shows "10 Days"; three days past
                         ' shows "-3 Days".
-                        lblPassLeftDays.Text = DateDiff(DateInterval.Day, Today.Date, Convert.ToDateTime(lblPassExpDate.Text), Microsoft.VisualBasic.FirstDayOfWeek.Sunday, Microsoft.VisualBasic.FirstWeekOfYear.Jan1) & " " & "Days"
+                        lblPassLeftDays.Text = DateDiff(DateInterval.Day, Today.Date, Convert.ToDateTime(ReadRecordDataTable.Rows(position).Item(12)).Date, Microsoft.VisualBasic.FirstDayOfWeek.Sunday, Microsoft.VisualBasic.FirstWeekOfYear.Jan1) & " " & "Days"
                     Else
                         lblPassExpDate.Text = Nothing
                         lblPassLeftDays.Text = Nothing
@@ -116,26 +116,25 @@ Partial Public Class StaffMoreInfo
                 Wallphotostime = 10
                 TimerPhotosShow.Start()
 
-                ' This is reached only without an exception. After an error, or when the mode
-                ' check fails, the panel keeps whatever state the caller set.
-                PanelSwitchIndex.Enabled = True
-
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             End Try
         End If
+
+        ' The panel is enabled again on every path, including after an error or when the mode
+        ' check fails.
+        PanelSwitchIndex.Enabled = True
 
     End Sub
     Public Sub ViewEmployeeImage()
         ' With no ID card there is nothing to look up, so no query runs and the photo stays empty.
         If lblIdCard.Text.Length <= 0 Then
             PicEmployeeImg.Image = Nothing
-            MsgBox("Null")
             Exit Sub
         End If
+        Dim DbReader As OleDbDataReader = Nothing
         Try
             Dim DbCmd As OleDbCommand
-            Dim DbReader As OleDbDataReader = Nothing
             PicEmployeeImg.Image = Nothing
             ModuleConnection.ConnectOledb()
             ' OLE DB parameters are positional ("?"), so the parameter name is not used and only
@@ -149,17 +148,21 @@ Partial Public Class StaffMoreInfo
                 Dim MIData As Byte() = DirectCast(DbReader("StaffImg"), Byte())
 
                 Using MS As New MemoryStream(MIData)
-                    PicEmployeeImg.Image = Image.FromStream(MS)
+                    Using StreamImg As Image = Image.FromStream(MS)
+                        PicEmployeeImg.Image = New Bitmap(StreamImg)
+                    End Using
                 End Using
             Else
                 PicEmployeeImg.Image = Nothing
 
             End If
-            ModuleConnection.DisConnectOledb()
         Catch ex As Exception
             ' Any failure here, including a stored value that is not a byte array, leaves the
             ' photo empty with no message.
             PicEmployeeImg.Image = Nothing
+        Finally
+            If DbReader IsNot Nothing Then DbReader.Close()
+            ModuleConnection.DisConnectOledb()
         End Try
     End Sub
     Public Sub ViewEmployeeAtmCardImg()
@@ -172,9 +175,9 @@ Partial Public Class StaffMoreInfo
 
             Exit Sub
         End If
+        Dim DbReader As OleDbDataReader = Nothing
         Try
             Dim DbCmd As OleDbCommand
-            Dim DbReader As OleDbDataReader = Nothing
 
             PictureBoxAtmCard.Image = Nothing
             ModuleConnection.ConnectOledb()
@@ -195,11 +198,13 @@ Partial Public Class StaffMoreInfo
                 PictureBoxAtmCard.Image = Nothing
                 ImgArrays(4) = Nothing
             End If
-            ModuleConnection.DisConnectOledb()
         Catch ex As Exception
 
             PictureBoxAtmCard.Image = Nothing
             ImgArrays(4) = Nothing
+        Finally
+            If DbReader IsNot Nothing Then DbReader.Close()
+            ModuleConnection.DisConnectOledb()
         End Try
     End Sub
 
