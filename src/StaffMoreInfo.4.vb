@@ -302,16 +302,17 @@ Partial Public Class StaffMoreInfo
                     Dim ArraySize = FullAttendTable.Columns.Count - 5
                     ArrayInteger(1) = ArraySize / 3
                 Else
-                    ' Slot 14 is not reset on this path or the missing-table path, so it keeps its
-                    ' previous value.
+                    ' Slot 14 is reset on this path and on the missing-table path.
                     ArrayDouble(12) = "0.000"
                     ArrayInteger(0) = "0"
                     ArrayInteger(1) = "0"
+                    ArrayDouble(14) = "0.000"
                 End If
             Else
                 ArrayDouble(12) = "0.000"
                 ArrayInteger(0) = "0"
                 ArrayInteger(1) = "0"
+                ArrayDouble(14) = "0.000"
             End If
         Catch ex As Exception
         End Try
