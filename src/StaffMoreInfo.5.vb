@@ -231,7 +231,7 @@ Partial Public Class StaffMoreInfo
                     BackgroundWorkerAllPhotos.CancelAsync()
                 End If
             Else
-                BackgroundWorkerAllPhotos.RunWorkerAsync()
+                BackgroundWorkerAllPhotos.RunWorkerAsync(lblIdCard.Text)
             End If
         Else
             ' Each tick counts down one step until the photos are reloaded.
@@ -243,8 +243,9 @@ Partial Public Class StaffMoreInfo
         BackgroundWorkerAllPhotos.DoWork
         Try
 
+            Dim IdCardText As String = CStr(e.Argument)
             ' With no ID card shown, every slot stays Nothing and all boxes stay empty.
-            If lblIdCard.Text.Length <= 0 = True Then Return
+            If IdCardText.Length <= 0 = True Then Return
             ' Photos come from the backup database set in settings, not through conDBM.
             Dim conWallpaper As New Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" &
                 My.Settings.BackupDatabasePath & "\" & My.Settings.BackupDatabaseName & ".mdb;" &
@@ -253,7 +254,7 @@ Partial Public Class StaffMoreInfo
                 "PassportBackImg from " & DFImagesTable & " where IdCardNumber=?", conWallpaper)
             ' OleDb binds parameters by position to the ?, so the name given here is not used for
             ' matching.
-            CmdWallpaper.Parameters.AddWithValue("@IdCardNumber", lblIdCard.Text)
+            CmdWallpaper.Parameters.AddWithValue("@IdCardNumber", IdCardText)
             If conWallpaper.State = ConnectionState.Closed = True Then
                 conWallpaper.Open()
             Else
@@ -261,47 +262,63 @@ Partial Public Class StaffMoreInfo
                 conWallpaper.Open()
             End If
 
-            Dim DrWallpaper As OleDbDataReader = CmdWallpaper.ExecuteReader
-            DrWallpaper.Read()
-            ' Only the first row for this ID card is read.
-            If DrWallpaper.HasRows = True Then
-                '-----------------------------------
-                'Load the Id Card Front Image 
-                '-----------------------------------
-                Dim aid As Byte() = DirectCast(DrWallpaper("IdCardFrontImg"), Byte())
-                Using MS1 As New MemoryStream(aid)
-                    ImgArrays(0) = Image.FromStream(MS1)
-                End Using
+            Using DrWallpaper As OleDbDataReader = CmdWallpaper.ExecuteReader(CommandBehavior.CloseConnection)
+                DrWallpaper.Read()
+                ' Only the first row for this ID card is read.
+                If DrWallpaper.HasRows = True Then
+                    '-----------------------------------
+                    'Load the Id Card Front Image 
+                    '-----------------------------------
+                    If TypeOf DrWallpaper("IdCardFrontImg") Is Byte() Then
+                        Dim aid As Byte() = DirectCast(DrWallpaper("IdCardFrontImg"), Byte())
+                        Using MS1 As New MemoryStream(aid)
+                            ImgArrays(0) = LoadImageCopy(MS1)
+                        End Using
+                    End If
 
-                '-----------------------------------
-                'Load the Id Card Back Image 
-                '-----------------------------------
-                Dim bid As Byte() = DirectCast(DrWallpaper("IdCardBackImg"), Byte())
-                Using MS2 As New MemoryStream(bid)
-                    ImgArrays(1) = Image.FromStream(MS2)
-                End Using
+                    '-----------------------------------
+                    'Load the Id Card Back Image 
+                    '-----------------------------------
+                    If TypeOf DrWallpaper("IdCardBackImg") Is Byte() Then
+                        Dim bid As Byte() = DirectCast(DrWallpaper("IdCardBackImg"), Byte())
+                        Using MS2 As New MemoryStream(bid)
+                            ImgArrays(1) = LoadImageCopy(MS2)
+                        End Using
+                    End If
 
-                '-----------------------------------
-                'Load the Passport Front Image 
-                '-----------------------------------
-                Dim cid As Byte() = DirectCast(DrWallpaper("PassportFrontImg"), Byte())
-                Using MS3 As New MemoryStream(cid)
-                    ImgArrays(2) = Image.FromStream(MS3)
-                End Using
+                    '-----------------------------------
+                    'Load the Passport Front Image 
+                    '-----------------------------------
+                    If TypeOf DrWallpaper("PassportFrontImg") Is Byte() Then
+                        Dim cid As Byte() = DirectCast(DrWallpaper("PassportFrontImg"), Byte())
+                        Using MS3 As New MemoryStream(cid)
+                            ImgArrays(2) = LoadImageCopy(MS3)
+                        End Using
+                    End If
 
-                '-----------------------------------
-                'Load the Passport Back Image 
-                '-----------------------------------
-                Dim did As Byte() = DirectCast(DrWallpaper("PassportBackImg"), Byte())
-                Using MS4 As New MemoryStream(did)
-                    ImgArrays(3) = Image.FromStream(MS4)
-                End Using
-            End If
+                    '-----------------------------------
+                    'Load the Passport Back Image 
+                    '-----------------------------------
+                    If TypeOf DrWallpaper("PassportBackImg") Is Byte() Then
+                        Dim did As Byte() = DirectCast(DrWallpaper("PassportBackImg"), Byte())
+                        Using MS4 As New MemoryStream(did)
+                            ImgArrays(3) = LoadImageCopy(MS4)
+                        End Using
+                    End If
+                End If
+            End Using
             conWallpaper.Close()
 
         Catch ex As Exception
         End Try
     End Sub
+
+    Private Shared Function LoadImageCopy(ByVal MS As MemoryStream) As Image
+        ' The copy does not depend on the stream, so the stream can be closed afterwards.
+        Using StreamImage As Image = Image.FromStream(MS)
+            Return New Bitmap(StreamImage)
+        End Using
+    End Function
 
     Private Sub BackgroundWorkerAllPhotos_RunWorkerCompleted(sender As Object,
         e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _
@@ -352,27 +369,27 @@ Partial Public Class StaffMoreInfo
     End Sub
 
     Private Sub btnAdvance_Click(sender As Object, e As EventArgs) Handles btnAdvance.Click
-        BioAdvance.ShowDialog()
         BioAdvance.lblStaffName.Text = lblName.Text
         BioAdvance.lblStaffIdCardNo.Text = lblIdCard.Text
+        BioAdvance.ShowDialog()
     End Sub
 
     Private Sub btnOtherCharge_Click(sender As Object, e As EventArgs) Handles btnOtherCharge.Click
-        BioOtherCharge.ShowDialog()
         BioOtherCharge.lblStaffName.Text = lblName.Text
         BioOtherCharge.lblStaffIdCardNo.Text = lblIdCard.Text
+        BioOtherCharge.ShowDialog()
     End Sub
 
     Private Sub btnIncrement_Click(sender As Object, e As EventArgs) Handles btnIncrement.Click
-        BioIncrement.ShowDialog()
         BioIncrement.lblStaffName.Text = lblName.Text
         BioIncrement.lblStaffIdCardNo.Text = lblIdCard.Text
+        BioIncrement.ShowDialog()
     End Sub
 
     Private Sub BtnAccount_Click(sender As Object, e As EventArgs) Handles BtnAccount.Click
-        BioAccount.ShowDialog()
         BioAccount.lblStaffName.Text = lblName.Text
         BioAccount.lblStaffIdCardNo.Text = lblIdCard.Text
+        BioAccount.ShowDialog()
     End Sub
 
     Private Sub btnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
@@ -389,7 +406,7 @@ Partial Public Class StaffMoreInfo
 
         Dim rect As New Rectangle
         ' These are hidden so they are left out of the captured image. printDoc_PrintPage shows
-        ' them again.
+        ' them again, or printDoc_BeginPrint when it cancels the job.
         PanelSwitchIndex.Visible = False
         GroupBoxSearch.Visible = False
         ' The capture is square, GroupBoxMaster.Width on both sides, so anything in the group box
@@ -399,7 +416,7 @@ Partial Public Class StaffMoreInfo
         rect.Height = GroupBoxMaster.Width
         GroupBoxMaster.DrawToBitmap(mPrintBitMap, rect)
 
-        ' The form stays disabled until printDoc_PrintPage turns it back on.
+        ' The form stays disabled until printDoc_PrintPage, or a cancelled printDoc_BeginPrint, turns it back on.
         Enabled = False
         ' Cancelling the print dialog opens a preview of the same document instead.
         If PrintDialogDetails.ShowDialog() = DialogResult.OK Then
@@ -421,6 +438,9 @@ Partial Public Class StaffMoreInfo
             MessageBox.Show("Go to Settings and select the installed printer", "Printer is not selected",
                             MessageBoxButtons.OK, MessageBoxIcon.Error)
             e.Cancel = True
+            PanelSwitchIndex.Visible = True
+            GroupBoxSearch.Visible = True
+            Enabled = True
             Exit Sub
         End If
         Try
@@ -540,6 +560,7 @@ Partial Public Class StaffMoreInfo
                 ' PrintHeader is 101 here, so the logo sits at y = 56 and is stretched to 450 by
                 ' 60.
                 e.Graphics.DrawImage(CompanyLogoData, RightMargin, PrintHeader - 45, 450, 60)
+                CompanyLogoData.Dispose()
             Else
                 CompanyLogoData = Nothing
             End If
@@ -561,12 +582,16 @@ Partial Public Class StaffMoreInfo
             ' still encode.
             FrmtCode = BarcodeFormat.Code93_Extended
             Dim DataTxt1 As String = lblIdCard.Text
-            Dim BrCodeImage As Bitmap = New Bitmap(Encoder.Encode(FrmtCode, DataTxt1))
+            Dim EncodedImage As Image = Encoder.Encode(FrmtCode, DataTxt1)
+            Dim BrCodeImage As Bitmap = New Bitmap(EncodedImage)
+            EncodedImage.Dispose()
             e.Graphics.DrawImage(BrCodeImage, ColumnTwoStartsAt, 65, 300, 20)
+            BrCodeImage.Dispose()
 
             Dim BcdFont As Font = New Font("Arial", 7, FontStyle.Bold)
             ' The ID text goes under the barcode, offset 125 from its left edge.
             e.Graphics.DrawString(lblIdCard.Text, BcdFont, Brushes.Black, ColumnTwoStartsAt + 125, 85)
+            BcdFont.Dispose()
         Catch ex As Exception
             MsgBox("Barcode Printing Error Found!" & vbNewLine & ex.Message)
         End Try
@@ -592,5 +617,14 @@ Partial Public Class StaffMoreInfo
         PanelSwitchIndex.Visible = True
         GroupBoxSearch.Visible = True
         Enabled = True
+
+        text_font.Dispose()
+        fr.Dispose()
+        addText.Dispose()
+        fmt_right.Dispose()
+        fmt_center.Dispose()
+        dash_pen.Dispose()
+        fontTitle.Dispose()
+        fontSub.Dispose()
     End Sub
 End Class

@@ -194,6 +194,13 @@ Namespace Global.System.Data.OleDb
             End SyncLock
         End Function
 
+        ''' <summary>With CloseConnection the connection is closed when the reader is, as Jet does.</summary>
+        Public Function ExecuteReader(behavior As CommandBehavior) As OleDbDataReader
+            Dim reader As OleDbDataReader = ExecuteReader()
+            If (behavior And CommandBehavior.CloseConnection) <> 0 Then reader.CloseWith = Connection
+            Return reader
+        End Function
+
         ''' <summary>Nothing is held between calls: each run makes and frees its own SQLite command.</summary>
         Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
@@ -208,6 +215,7 @@ Namespace Global.System.Data.OleDb
         Inherits Common.DbDataReader
         Private ReadOnly Inner As DataTableReader
         Private ReadOnly Affected As Integer
+        Friend CloseWith As OleDbConnection
 
         Friend Sub New(reader As SqliteDataReader)
             Dim rows As New DataTable
@@ -249,6 +257,7 @@ Namespace Global.System.Data.OleDb
         End Property
         Public Overrides Sub Close()
             Inner.Close()
+            If CloseWith IsNot Nothing Then CloseWith.Close()
         End Sub
         Public Overrides ReadOnly Property IsClosed As Boolean
             Get
