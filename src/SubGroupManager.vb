@@ -132,10 +132,10 @@ Public Class SubGroupManager
                 Dim dlte As New OleDbCommand
                 dlte.Connection = conDBM
                 dlte.CommandType = CommandType.Text
-                ' The group is a prefix match here too, the same as in the usage check above, so
-                ' both steps cover the same rows.
-                dlte.CommandText = "delete from " & DFSubGroup & " where Groups like @Va1 and SubGroup=@Va2"
-                dlte.Parameters.AddWithValue("@Va1", ComboBoxGroup.Text & "%")
+                ' The group is matched exactly against the selected row's group, so only that
+                ' row's sub-group is removed.
+                dlte.CommandText = "delete from " & DFSubGroup & " where Groups = @Va1 and SubGroup=@Va2"
+                dlte.Parameters.AddWithValue("@Va1", DgvSubGroup.SelectedCells(0).Value.ToString)
                 dlte.Parameters.AddWithValue("@Va2", DltStringSubGroup)
                 dlte.ExecuteNonQuery()
                 DisConnectOledb()
@@ -224,8 +224,9 @@ Public Class SubGroupManager
         Try
             ' Cell 0 is read as the group and cell 1 as the sub-group. On any failure both boxes
             ' are cleared.
+            Dim Sub_Group As String = DgvSubGroup.SelectedCells.Item(1).Value.ToString
             ComboBoxGroup.Text = DgvSubGroup.SelectedCells.Item(0).Value.ToString
-            txtSubGroup.Text = DgvSubGroup.SelectedCells.Item(1).Value.ToString
+            txtSubGroup.Text = Sub_Group
         Catch ex As Exception
             ComboBoxGroup.Text = ""
             txtSubGroup.Text = ""

@@ -192,6 +192,12 @@ Public Class StaffTests
                sg.txtSubGroup.Text = "FIELD"
                sg.btnSave.PerformClick()
                Assert.Equal({"SALES", "FIELD"}, Sql("select Groups, SubGroup from " & DFSubGroup).Rows(0).ItemArray.Select(Function(v) CStr(v)))
+               ' A sub-group of the same name under another group is deleted from its own row only.
+               Sql("insert into " & DFSubGroup & " (Groups, SubGroup) values (?, ?)", "STORE", "FIELD")
+               sg.LoadAllRecords()
+               sg.DgvSubGroup.CurrentCell = sg.DgvSubGroup.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "STORE").Cells(0)
+               sg.btnDelete.PerformClick()
+               Assert.Equal({"SALES"}, Sql("select Groups from " & DFSubGroup).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
 
                Forms.Home.NationalityManagerToolStripMenuItem.PerformClick()
                Dim nm = Forms.NationalityManager
