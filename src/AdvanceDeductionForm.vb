@@ -525,11 +525,10 @@ Public Class AdvanceDeductionForm
         Try
             ' Cleared first so a failed load does not leave the previous staff member's photo.
             Rimage = Nothing
-            PictureBoxStaffImage.Image = Nothing
             Dim cn1 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + My.Settings.BackupDatabasePath + "\" + My.Settings.BackupDatabaseName + ".mdb; Jet OLEDB:Database Password=" + My.Settings.BackupDatabasePassword + ";")
             cn1.Open()
             Dim cmd As New OleDbCommand("select [IdCardNumber],[StaffImg] from " & ModuleIds.DFImagesTable & " where IdCardNumber=@id", cn1)
-            cmd.Parameters.AddWithValue("@id", txtIdCardNumber.Text)
+            cmd.Parameters.AddWithValue("@id", CStr(e.Argument))
             Dim dr As OleDbDataReader = cmd.ExecuteReader()
             ' With no image row, Read returns False, reading StaffImg throws, and the catch leaves
             ' the picture empty.
@@ -542,7 +541,7 @@ Public Class AdvanceDeductionForm
             Rimage = img
             cn1.Close()
         Catch ex As Exception
-            PictureBoxStaffImage.Image = Nothing
+            Rimage = Nothing
         End Try
     End Sub
     Private Sub BackgroundWorkerStaffImage_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorkerStaffImage.RunWorkerCompleted
@@ -567,7 +566,7 @@ Public Class AdvanceDeductionForm
                 Rimage = Nothing
                 PictureBoxStaffImage.Image = Nothing
             Else
-                BackgroundWorkerStaffImage.RunWorkerAsync()
+                PictureBoxStaffImage.Image = Nothing : BackgroundWorkerStaffImage.RunWorkerAsync(txtIdCardNumber.Text)
             End If
         End If
     End Sub

@@ -73,7 +73,7 @@ Partial Public Class AttendanceForm
                         PictureBoxStaffImage.Image = Nothing
 
                     Else
-                        BackgroundWorkerStaffImage.RunWorkerAsync()
+                        PictureBoxStaffImage.Image = Nothing : BackgroundWorkerStaffImage.RunWorkerAsync(txtIdCardNumber.Text)
 
                     End If
                 Else
@@ -173,7 +173,6 @@ Partial Public Class AttendanceForm
 
         Try
             Rimage = Nothing
-            PictureBoxStaffImage.Image = Nothing
 
             Dim backupConnection As OleDbConnection
             backupConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" _
@@ -183,7 +182,7 @@ Partial Public Class AttendanceForm
             ' Staff photos are read from the separate backup database, not from the attendance
             ' connection.
             Dim PictureCommand As New OleDbCommand("select [IdCardNumber],[StaffImg] from " & DFImagesTable & " where IdCardNumber=?", backupConnection)
-            PictureCommand.Parameters.AddWithValue("@IdCardNumber", txtIdCardNumber.Text)
+            PictureCommand.Parameters.AddWithValue("@IdCardNumber", CStr(e.Argument))
             Dim reader As OleDbDataReader = PictureCommand.ExecuteReader
             ' If no image row exists, or StaffImg is null, the cast below throws and the catch
             ' leaves no picture.
@@ -211,7 +210,7 @@ Partial Public Class AttendanceForm
 
         Catch ex As Exception
 
-            PictureBoxStaffImage.Image = Nothing
+            Rimage = Nothing
 
         End Try
     End Sub

@@ -170,7 +170,7 @@ Public Class AttendanceList
                     Rimage = Nothing
                     PictureBoxStaffImage.Image = Nothing
                 Else
-                    BackgroundWorkerStaffImage.RunWorkerAsync()
+                    PictureBoxStaffImage.Image = Nothing : BackgroundWorkerStaffImage.RunWorkerAsync(CStr(dgvAttendanceList.SelectedRows(0).Cells(0).Value))
                 End If
             Else
                 lblEmployeeDetails.Text = Nothing
@@ -257,10 +257,9 @@ Public Class AttendanceList
     Private Sub BackgroundWorkerStaffImage_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerStaffImage.DoWork
         Try
             Rimage = Nothing
-            PictureBoxStaffImage.Image = Nothing
 
             Dim cmdSi = New OleDbCommand("select [IdCardNumber],[StaffImg] from " & DFImagesTable & " where IdCardNumber=?", conDBM)
-            cmdSi.Parameters.AddWithValue("?", CStr(dgvAttendanceList.SelectedRows(0).Cells(0).Value))
+            cmdSi.Parameters.AddWithValue("?", CStr(e.Argument))
             Dim drd As OleDbDataReader
 
             ConnectOledb()
@@ -289,7 +288,7 @@ Public Class AttendanceList
         Catch ex As Exception
             ' The connection is closed on the failure path as well.
             DisConnectOledb()
-            PictureBoxStaffImage.Image = Nothing
+            Rimage = Nothing
         End Try
     End Sub
 #End Region

@@ -268,11 +268,10 @@ Public Class BasicSalaryManager
     Private Sub BackgroundWorkerStaffImage_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerStaffImage.DoWork
         Try
             Rimage = Nothing
-            PictureBoxStaffImage.Image = Nothing
             Dim conImages As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Settings.BackupDatabasePath & "\" & My.Settings.BackupDatabaseName & ".mdb; Jet OLEDB:Database Password=" & My.Settings.BackupDatabasePassword & ";")
             conImages.Open()
             Dim cmdImages As New OleDbCommand("select [IdCardNumber],[StaffImg] from " & DFImagesTable & " where IdCardNumber=@va1", conImages)
-            cmdImages.Parameters.AddWithValue("@va1", txtIdCardNumber.Text)
+            cmdImages.Parameters.AddWithValue("@va1", CStr(e.Argument))
             Dim drImages = cmdImages.ExecuteReader()
             drImages.Read()
             Dim byteImageStaff() As Byte
@@ -294,7 +293,7 @@ Public Class BasicSalaryManager
             Rimage = bmp
             conImages.Close()
         Catch ex As Exception
-            PictureBoxStaffImage.Image = Nothing
+            Rimage = Nothing
         End Try
     End Sub
 
@@ -813,7 +812,7 @@ Public Class BasicSalaryManager
                 PictureBoxStaffImage.Image = Nothing
                 Exit Sub
             Else
-                BackgroundWorkerStaffImage.RunWorkerAsync()
+                PictureBoxStaffImage.Image = Nothing : BackgroundWorkerStaffImage.RunWorkerAsync(txtIdCardNumber.Text)
             End If
         End If
     End Sub

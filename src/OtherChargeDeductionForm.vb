@@ -559,7 +559,6 @@ Public Class OtherChargeDeductionForm
     Private Sub BackgroundWorkerStaffImage_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerStaffImage.DoWork
         Try
             Rimage = Nothing
-            PictureBoxStaffImage.Image = Nothing
             Dim con As OleDbConnection
             con = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Settings.BackupDatabasePath & "\" & My.Settings.BackupDatabaseName & ".mdb; Jet OLEDB:Database Password=" & My.Settings.BackupDatabasePassword & ";")
             con.Open()
@@ -569,7 +568,7 @@ Public Class OtherChargeDeductionForm
             Dim ms As System.IO.MemoryStream
             Dim img As System.Drawing.Image
             cmd = New OleDbCommand("select [IdCardNumber],[StaffImg] from " & ModuleIds.DFImagesTable & " where IdCardNumber=@id", con)
-            cmd.Parameters.AddWithValue("@id", txtIdCardNumber.Text)
+            cmd.Parameters.AddWithValue("@id", CStr(e.Argument))
             dr = cmd.ExecuteReader()
             dr.Read()
             tmpImg = dr("StaffImg")
@@ -578,7 +577,7 @@ Public Class OtherChargeDeductionForm
             Rimage = img
             con.Close()
         Catch ex As Exception
-            PictureBoxStaffImage.Image = Nothing
+            Rimage = Nothing
         End Try
     End Sub
 
@@ -608,7 +607,7 @@ Public Class OtherChargeDeductionForm
                 Rimage = Nothing
                 PictureBoxStaffImage.Image = Nothing
             Else
-                BackgroundWorkerStaffImage.RunWorkerAsync()
+                PictureBoxStaffImage.Image = Nothing : BackgroundWorkerStaffImage.RunWorkerAsync(txtIdCardNumber.Text)
             End If
         End If
     End Sub
