@@ -393,7 +393,7 @@ Public Class AllImagesRecords
         End If
     End Sub
 
-    Private Sub PictureBoxStaff_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles PictureBoxEmployee.MouseDoubleClick
+    Private Sub PictureBoxEmployee_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles PictureBoxEmployee.MouseDoubleClick
         ' An empty box beeps and sends nothing to printing.
         If PictureBoxEmployee.Image Is Nothing Then Media.SystemSounds.Beep.Play() : Exit Sub
         If Printing.PrinterSettings.InstalledPrinters.Count = 0 Then

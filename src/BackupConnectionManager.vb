@@ -30,7 +30,7 @@ Public Class BackupConnectionManager
 
     End Sub
 
-    Private Sub btnDefault_Click(sender As Object, e As EventArgs) Handles btnBackupDefault.Click
+    Private Sub btnBackupDefault_Click(sender As Object, e As EventArgs) Handles btnBackupDefault.Click
         If CallSave = True Then
             txtBackupDbPath.Text = "C:\Program Files"
             txtBackupDatabase.Text = "EmployeeRecordsDb"

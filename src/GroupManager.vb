@@ -178,7 +178,7 @@ Public Class GroupManager
         Next
         Return False
     End Function
-    Private Sub txtSubGroup_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtGroup.KeyPress
+    Private Sub txtGroup_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtGroup.KeyPress
         ' Backspace (code 8) always passes. Otherwise only ASCII letters and space are kept, and
         ' CharacterCasing turns them upper case.
         If Asc(e.KeyChar) <> 8 Then
@@ -191,7 +191,7 @@ Public Class GroupManager
     ''' <summary>
     ''' Every change of the text queries the database again.
     ''' </summary>
-    Private Sub txtSubGroup_TextChanged(sender As Object, e As EventArgs) Handles txtGroup.TextChanged
+    Private Sub txtGroup_TextChanged(sender As Object, e As EventArgs) Handles txtGroup.TextChanged
         If txtGroup.Text.Length > 0 Then
             FilterGroupRecordsShow()
         Else
@@ -226,7 +226,7 @@ Public Class GroupManager
             End If
         End If
     End Sub
-    Private Sub txtSubGroup_KeyDown(sender As Object, e As KeyEventArgs) Handles txtGroup.KeyDown
+    Private Sub txtGroup_KeyDown(sender As Object, e As KeyEventArgs) Handles txtGroup.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter moves focus to the next control, like Tab.
             SendKeys.Send("{TAB}")
@@ -254,7 +254,7 @@ Public Class GroupManager
     Private Sub GroupBox3_MouseHover(sender As Object, e As EventArgs) Handles GroupBox3.MouseHover
         Me.Focus()
     End Sub
-    Private Sub txtSubGroup_MouseClick(sender As Object, e As MouseEventArgs) Handles txtGroup.MouseClick
+    Private Sub txtGroup_MouseClick(sender As Object, e As MouseEventArgs) Handles txtGroup.MouseClick
         Me.Focus()
     End Sub
     ''' <summary>

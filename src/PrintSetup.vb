@@ -681,7 +681,7 @@ Public Class PrintSetup
         btnRefreshPreview.PerformClick()
     End Sub
 
-    Private Sub ComboBoxPrintersName_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxPrintersNameS.SelectedIndexChanged
+    Private Sub ComboBoxPrintersNameS_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxPrintersNameS.SelectedIndexChanged
         LoadPaperSize()
     End Sub
 

@@ -157,7 +157,7 @@ Public Class SalaryIncrementList
         LoadRecords()
     End Sub
 
-    Private Sub dtpFrom_ValueChanged(sender As Object, e As EventArgs) Handles DTPFromDate.ValueChanged
+    Private Sub DTPFromDate_ValueChanged(sender As Object, e As EventArgs) Handles DTPFromDate.ValueChanged
         If DtAutoSet.Checked = True Then
             Try
                 DTPFromDate.MaxDate = Convert.ToDateTime("01/01/2100")

@@ -175,7 +175,7 @@ Public Class SubGroupManager
     ''' 100 ms. stv counts 0, 1, 2, so the first load runs on the third tick, about 300 ms after
     ''' Load, once the form is on screen.
     ''' </summary>
-    Private Sub TimerLoadForm_Tick(sender As Object, e As EventArgs) Handles TimerLoadBankForm.Tick
+    Private Sub TimerLoadBankForm_Tick(sender As Object, e As EventArgs) Handles TimerLoadBankForm.Tick
         If stv > 1 Then
             TimerLoadBankForm.Stop()
             LoadAllRecords()
@@ -278,7 +278,7 @@ Public Class SubGroupManager
         Me.Focus()
     End Sub
 
-    Private Sub DgvSectionList_MouseClick(sender As Object, e As MouseEventArgs) Handles DgvSubGroup.MouseClick
+    Private Sub DgvSubGroup_MouseClick(sender As Object, e As MouseEventArgs) Handles DgvSubGroup.MouseClick
         Me.Focus()
     End Sub
 
@@ -313,7 +313,7 @@ Public Class SubGroupManager
         FilterGroupRecords()
     End Sub
 
-    Private Sub TimerLoadForm_Tick_1(sender As Object, e As EventArgs) Handles TimerLoadForm.Tick
+    Private Sub TimerLoadForm_Tick(sender As Object, e As EventArgs) Handles TimerLoadForm.Tick
         TimerLoadForm.Stop()
         ' If the form is already showing, it is only focused. Otherwise it is loaded before being
         ' shown.

@@ -99,14 +99,14 @@ Public Class UserDetailsForm
         End If
     End Sub
 
-    Private Sub txtOtherInfo_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPassportLeftDays.KeyDown
+    Private Sub txtPassportLeftDays_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPassportLeftDays.KeyDown
         If e.KeyCode = Keys.Enter Then
             SendKeys.Send("{TAB}")
             e.SuppressKeyPress = True
         End If
     End Sub
 
-    Private Sub txtApprovalName_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtIdCardLeftDays.KeyDown
+    Private Sub txtIdCardLeftDays_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtIdCardLeftDays.KeyDown
         If e.KeyCode = Keys.Enter Then
             SendKeys.Send("{TAB}")
             e.SuppressKeyPress = True
