@@ -6,15 +6,15 @@ Public Class SubGroupManager
     Sub LoadAllRecords()
         Try
             ConnectOledb()
-            Dim cmd As New DataTable
-            cmd.Clear()
+            Dim Dt As New DataTable
+            Dt.Clear()
             DgvSubGroup.DataSource = Nothing
             ' The table name is concatenated because OLE DB parameters can only stand for values,
             ' not table names.
             Dim sda As New OleDbDataAdapter("select * FROM " & DFSubGroup & " ORDER BY SubGroup ASC", conDBM)
-            sda.Fill(cmd)
+            sda.Fill(Dt)
             DisConnectOledb()
-            DgvSubGroup.DataSource = cmd
+            DgvSubGroup.DataSource = Dt
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Section Name Load Error Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
@@ -23,15 +23,15 @@ Public Class SubGroupManager
     Sub FilterGroupRecords()
         Try
             ConnectOledb()
-            Dim cmd As New DataTable
-            cmd.Clear()
+            Dim Dt As New DataTable
+            Dt.Clear()
             DgvSubGroup.DataSource = Nothing
             ' Selecting a group shows only the sub-groups whose group equals it exactly.
             Dim sda As New OleDbDataAdapter("select * FROM " & DFSubGroup & " where Groups = @Va1 ORDER BY SubGroup ASC", conDBM)
             sda.SelectCommand.Parameters.AddWithValue("@Va1", ComboBoxGroup.Text)
-            sda.Fill(cmd)
+            sda.Fill(Dt)
             DisConnectOledb()
-            DgvSubGroup.DataSource = cmd
+            DgvSubGroup.DataSource = Dt
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Section Name Load Error Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
@@ -63,18 +63,18 @@ Public Class SubGroupManager
     Sub FilterSectionRecordsShow()
         Try
             ConnectOledb()
-            Dim cmd As New DataTable
-            cmd.Clear()
+            Dim Dt As New DataTable
+            Dt.Clear()
             DgvSubGroup.DataSource = Nothing
             ' The group is matched as a prefix and the typed text anywhere in the sub-group name.
             ' For example, "Ad" finds "Admin" and "Bad Debt".
             Dim sda As New OleDbDataAdapter("select * FROM " & DFSubGroup & " where Groups like @Va1 and SubGroup like @Va2 ORDER BY SubGroup ASC", conDBM)
             sda.SelectCommand.Parameters.AddWithValue("@Va1", ComboBoxGroup.Text & "%")
             sda.SelectCommand.Parameters.AddWithValue("@Va2", "%" & txtSubGroup.Text & "%")
-            sda.Fill(cmd)
+            sda.Fill(Dt)
             DisConnectOledb()
 
-            DgvSubGroup.DataSource = cmd
+            DgvSubGroup.DataSource = Dt
         Catch ex As Exception
             MessageBox.Show(ex.Message, " Filter Error ", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
@@ -111,7 +111,7 @@ Public Class SubGroupManager
 
     Sub DeleteSubGroup()
         Try
-            Dim cmd As New DataTable
+            Dim Dt As New DataTable
             ' OLE DB binds parameters by position, not by name, so they must be added in the same
             ' order as the placeholders in the SQL.
             Dim Dlt As New OleDbCommand("select * from " & DFRecordsTblName & " where Groups like @Va0 and SubGroup=@Va1 ", conDBM)
@@ -119,14 +119,14 @@ Public Class SubGroupManager
             ' with the selected text also count here.
             Dlt.Parameters.AddWithValue("@Va0", ComboBoxGroup.Text & "%")
             Dlt.Parameters.AddWithValue("@Va1", OleDbType.VarChar).Value = DltStringSubGroup
-            cmd.Clear()
+            Dt.Clear()
             ConnectOledb()
-            cmd.Load(Dlt.ExecuteReader)
+            Dt.Load(Dlt.ExecuteReader)
             DisConnectOledb()
             ' A sub-group still used by any staff record is never deleted. The number of such
             ' records is shown instead.
-            If cmd.Rows.Count > 0 Then
-                MessageBox.Show(cmd.Rows.Count & " Records Found!" & vbNewLine & "Please Update/Delete Staff Records First", "SubGroup Name Not Deleted", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If Dt.Rows.Count > 0 Then
+                MessageBox.Show(Dt.Rows.Count & " Records Found!" & vbNewLine & "Please Update/Delete Staff Records First", "SubGroup Name Not Deleted", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
                 ConnectOledb()
                 Dim dlte As New OleDbCommand
@@ -187,8 +187,8 @@ Public Class SubGroupManager
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         If txtSubGroup.Text.Length > 0 And ComboBoxGroup.Text.Length > 0 Then
-            Dim dt As String = MessageBox.Show("Do you want to save this record?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
-            If dt = vbYes Then
+            Dim Result As String = MessageBox.Show("Do you want to save this record?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
+            If Result = vbYes Then
                 InsertCashierName()
             End If
         End If
@@ -236,8 +236,8 @@ Public Class SubGroupManager
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
         If DgvSubGroup.RowCount > 0 Then
             DltStringSubGroup = DgvSubGroup.SelectedCells(1).Value.ToString
-            Dim dt As String = MessageBox.Show("Do you want to Delete this record? " & vbNewLine & DltStringSubGroup, "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
-            If dt = vbYes Then
+            Dim Result As String = MessageBox.Show("Do you want to Delete this record? " & vbNewLine & DltStringSubGroup, "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
+            If Result = vbYes Then
                 If DltStringSubGroup.Length > 0 Then
                     ' The setting is checked only after the user confirms, and before any database
                     ' work.
