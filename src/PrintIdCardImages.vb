@@ -337,7 +337,7 @@ Public Class PrintIdCardImages
                     ' In landscape Double mode one row holds a front and its back, so the divisor
                     ' is two card heights plus two gaps. ImgueHighTwo is the offset of the back
                     ' card below its front.
-                    Dim CalImgueHeight As Integer = CInt(Val(Val(ImgueHigh * 2) + ImgueHighTwoNo))
+                    Dim CalImgueHeight As Integer = ImgueHigh * 2 + ImgueHighTwoNo
                     ImgueCount = CInt(RoundDown(PaperHeight / Val(ImgueWidth + ImgueHighTwoNo)))
                     ImgueLine = CInt(RoundDown(PaperWidth / Val(CalImgueHeight + ImgueHighTwoNo)))
                     ImgueHighTwo = CInt(Val(ImgueHigh + ImgueHighTwoNo))
@@ -352,7 +352,6 @@ Public Class PrintIdCardImages
                     ImgueCount = CInt(RoundDown(PaperHeight / Val(ImgueWidth + ImgueHighTwoNo)))
                     ImgueLine = CInt(RoundDown(PaperWidth / Val(ImgueHigh + ImgueHighTwoNo)))
                 Else
-                    Dim CalImgueHeight As Integer = CInt(Val(Val(ImgueWidth * 2) + ImgueHighTwoNo))
                     ImgueCount = CInt(RoundDown(PaperHeight / Val(ImgueWidth + ImgueHighTwoNo)))
                     ImgueLine = CInt(RoundDown(PaperWidth / Val(ImgueHigh + ImgueHighTwoNo)))
                     ImgueHighTwo = CInt(Val(ImgueHigh + ImgueHighTwoNo))

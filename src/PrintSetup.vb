@@ -233,7 +233,7 @@ Public Class PrintSetup
                 Else
                     ' In double mode a row has to hold a front and a back copy, so its height
                     ' counts as two image heights plus spacing.
-                    Dim setImgHeight As Integer = Val(Val(ImgHeight * 2) + HorizontalSpace)
+                    Dim setImgHeight As Integer = ImgHeight * 2 + HorizontalSpace
                     NumberColumns = RoundDown(halfpage / Val(ImgWidth + HorizontalSpace))
 
                     NumberRows = RoundDown(halfpage2 / Val(setImgHeight + HorizontalSpace))
@@ -253,7 +253,6 @@ Public Class PrintSetup
 
                     NumberRows = RoundDown(halfpage2 / Val(ImgHeight + HorizontalSpace))
                 Else
-                    Dim setImgWidth As Integer = Val(Val(ImgWidth * 2) + HorizontalSpace)
                     NumberColumns = RoundDown(halfpage / Val(ImgWidth + HorizontalSpace))
 
                     NumberRows = RoundDown(halfpage2 / Val(ImgHeight + HorizontalSpace))

@@ -130,7 +130,7 @@ Partial Public Class StaffMoreInfo
 
                 ' Due is the net amount less paid advances and paid other charges. For example,
                 ' 265 - (50 + 15) = 200.
-                lblDueSalary.Text = Val(lblNetAmount.Text) - Val(Val(lblPaidAdvanceAmt.Text) + Val(lblPaidOtherCharge.Text))
+                lblDueSalary.Text = Val(lblNetAmount.Text) - (Val(lblPaidAdvanceAmt.Text) + Val(lblPaidOtherCharge.Text))
                 lblDueSalary.Text = Format(Val(lblDueSalary.Text), "0.000")
 
                 ' This is due salary minus salary already paid. With 200 due and 150 paid it shows
