@@ -1007,7 +1007,7 @@ Public Class AdvanceApprovalForm
         ' separator while the text has none yet. And binds tighter than Or, so the separator test
         ' applies only to the separator.
         Dim decimalSeparatorText As String = Application.CurrentCulture.NumberFormat.NumberDecimalSeparator
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or (Asc(e.KeyChar) = 8) Or ((e.KeyChar) = decimalSeparatorText) _
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or (Asc(e.KeyChar) = Keys.Back) Or ((e.KeyChar) = decimalSeparatorText) _
           And (sender.Text.IndexOf(decimalSeparatorText) = -1))
     End Sub
 

@@ -1341,7 +1341,7 @@ Public Class AdvanceDeductionForm
     ''' </summary>
     Private Sub txtDeductionAmount_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtDeductionAmount.KeyPress
         Dim decSep As String = System.Windows.Forms.Application.CurrentCulture.NumberFormat.NumberDecimalSeparator
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or
         (e.KeyChar = decSep And sender.Text.IndexOf(decSep) = -1))
     End Sub
 

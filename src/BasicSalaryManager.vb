@@ -1003,49 +1003,49 @@ Public Class BasicSalaryManager
     End Sub
     Private Sub txtSalary_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtSalary.KeyPress
         Dim SDK As String = Application.CurrentCulture.NumberFormat.NumberDecimalSeparator
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or
                          (e.KeyChar = SDK And sender.Text.IndexOf(SDK) = -1))
     End Sub
     Private Sub txtHouseRent_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtHouseRent.KeyPress
         ' Allows digits, backspace, and a minus (45) only as the first character of an empty box.
         ' No decimal point can be typed, though values such as "12.50" filled in by NormalShow
         ' still save as they are.
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or
                          (Asc(e.KeyChar) = 45 And sender.Text.IndexOf(e.KeyChar) = -1 And sender.Text.length = 0))
 
     End Sub
     Private Sub txtTransport_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtTransport.KeyPress
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or
                          (Asc(e.KeyChar) = 45 And sender.Text.IndexOf(e.KeyChar) = -1 And sender.Text.length = 0))
 
     End Sub
     Private Sub txtFlexiBenefit_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtFlexiBenefit.KeyPress
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or
                          (Asc(e.KeyChar) = 45 And sender.Text.IndexOf(e.KeyChar) = -1 And sender.Text.length = 0))
 
     End Sub
     Private Sub txtStautoryBonus_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtStautoryBonus.KeyPress
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or
                          (Asc(e.KeyChar) = 45 And sender.Text.IndexOf(e.KeyChar) = -1 And sender.Text.length = 0))
 
     End Sub
     Private Sub txtProvidentFunds_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtProvidentFunds.KeyPress
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or
                          (Asc(e.KeyChar) = 45 And sender.Text.IndexOf(e.KeyChar) = -1 And sender.Text.length = 0))
 
     End Sub
     Private Sub txtIncomeTax_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtIncomeTax.KeyPress
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or
                          (Asc(e.KeyChar) = 45 And sender.Text.IndexOf(e.KeyChar) = -1 And sender.Text.length = 0))
 
     End Sub
     Private Sub txtInsGoverment_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtInsGoverment.KeyPress
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or
                          (Asc(e.KeyChar) = 45 And sender.Text.IndexOf(e.KeyChar) = -1 And sender.Text.length = 0))
 
     End Sub
     Private Sub txtInsEmployee_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtInsEmployee.KeyPress
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or
                          (Asc(e.KeyChar) = 45 And sender.Text.IndexOf(e.KeyChar) = -1 And sender.Text.length = 0))
 
     End Sub

@@ -83,18 +83,18 @@ Public Class MasterSettings
         Dim seperator As String = Application.CurrentCulture.NumberFormat.NumberDecimalSeparator
         ' Allows only digits, backspace and one current-culture decimal separator. Other control
         ' keys such as Ctrl+V are blocked, unlike in the days and rounding boxes.
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or (e.KeyChar = seperator And
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or (e.KeyChar = seperator And
                         sender.Text.IndexOf(seperator) = -1))
     End Sub
     Private Sub txtOtMax_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtOtMax.KeyPress
         Dim seperator As String = Application.CurrentCulture.NumberFormat.NumberDecimalSeparator
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or (e.KeyChar = seperator And
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or (e.KeyChar = seperator And
                         sender.Text.IndexOf(seperator) = -1))
     End Sub
 
     Private Sub txtOtRate_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtOtRate.KeyPress
         Dim seperator As String = Application.CurrentCulture.NumberFormat.NumberDecimalSeparator
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or (e.KeyChar = seperator And
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or (e.KeyChar = seperator And
                         sender.Text.IndexOf(seperator) = -1))
     End Sub
 

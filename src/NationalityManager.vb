@@ -153,7 +153,7 @@ Public Class NationalityManager
     End Sub
 
     Private Sub txtNationalityName_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtNationalityName.KeyPress
-        If Asc(e.KeyChar) = 8 Then Exit Sub 'used for backspace
+        If Asc(e.KeyChar) = Keys.Back Then Exit Sub 'used for backspace
         ' Only backspace, space and the letters A to Z and a to z get through.
         ' CharacterCasing.Upper then stores letters as capitals. Any other key is turned into a
         ' null character and marked handled, so it never reaches the box.

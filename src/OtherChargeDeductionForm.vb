@@ -1389,7 +1389,7 @@ Public Class OtherChargeDeductionForm
     ''' </summary>
     Private Sub txtDeductionAmount_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtDeductionAmount.KeyPress
         Dim DecimalSeparator As String = Application.CurrentCulture.NumberFormat.NumberDecimalSeparator
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or
              (e.KeyChar = DecimalSeparator And
              sender.Text.IndexOf(DecimalSeparator) = -1))
     End Sub

@@ -865,7 +865,7 @@ Public Class OtherChargeEntryForm
         'Allow only digits, backspace and a single decimal separator
         Dim Res As String = System.Windows.Forms.Application.CurrentCulture.NumberFormat.NumberDecimalSeparator
         ' No minus sign is accepted, so this box never produces a negative amount.
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or e.KeyChar = Res And sender.Text().IndexOf(Res) = -1)
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back Or e.KeyChar = Res And sender.Text().IndexOf(Res) = -1)
     End Sub
 
     Private Sub txtApprovedBy_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtApprovedBy.KeyDown

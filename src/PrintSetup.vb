@@ -728,22 +728,22 @@ Public Class PrintSetup
     ''' </summary>
     Private Sub txtLeft_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtLeft.KeyPress
         Dim sptr As String = Application.CurrentCulture.NumberFormat.NumberDecimalSeparator
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 _
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back _
           Or (e.KeyChar = sptr And sender.Text.IndexOf(sptr) = -1))
     End Sub
     Private Sub txtBottom_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtBottom.KeyPress
         Dim sptr As String = Application.CurrentCulture.NumberFormat.NumberDecimalSeparator
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 _
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back _
           Or (e.KeyChar = sptr And sender.Text.IndexOf(sptr) = -1))
     End Sub
     Private Sub txtTop_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtTop.KeyPress
         Dim sptr As String = Application.CurrentCulture.NumberFormat.NumberDecimalSeparator
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 _
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back _
           Or (e.KeyChar = sptr And sender.Text.IndexOf(sptr) = -1))
     End Sub
     Private Sub txtRight_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtRight.KeyPress
         Dim sptr As String = Application.CurrentCulture.NumberFormat.NumberDecimalSeparator
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 _
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = Keys.Back _
           Or (e.KeyChar = sptr And sender.Text.IndexOf(sptr) = -1))
     End Sub
 

@@ -195,7 +195,7 @@ Public Class SubGroupManager
     End Sub
 
     Private Sub txtSubGroup_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtSubGroup.KeyPress
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             Exit Sub
         Else
             ' Only A-Z, a-z and space get through, plus backspace (8) above. Digits and
