@@ -314,7 +314,7 @@ Public Class PrintIdCardImages
 
     Private Sub printDoc_PrintPage(ByVal sender As [Object], ByVal e As Printing.PrintPageEventArgs) Handles printDoc.PrintPage
         Try
-            Dim PaperHeight As Integer = 0, PaperWidth As Integer = 0, ImgueWidth As Integer = 0, ImgueHigh As Integer = 0,
+            Dim PrintableWidth As Integer = 0, PrintableHeight As Integer = 0, ImgueWidth As Integer = 0, ImgueHigh As Integer = 0,
             ImgueHighTwo As Integer = 0, ImgueleftRight As Integer = CInt(My.Settings.LeftMarging), ImgueCount As Integer = 0, ImgueLine As Integer = 0, ImgueIndex As Integer = 0,
             OrgPaperWidth As Integer = 0, OrgPaperLine As Integer = 0, BottomMarging As Integer = 0, ImgueRightLeftdraw As Integer = 0,
             ImgueLinedraw As Integer = My.Settings.TopMarging + 10, ImgueCountout As Integer = 0, CountImgueOut As Integer = 0
@@ -322,38 +322,38 @@ Public Class PrintIdCardImages
             ImgueHigh = My.Settings.IdCardImageHeight
             ImgueHighTwo = 0
             Dim ImgueHighTwoNo As Integer = 10, ImgueLineCount As Integer = 1, MyImgueLineCount As Integer = 1, StringIndex As Integer = 1
-            ' PaperSize is in hundredths of an inch. PaperHeight holds the usable horizontal
-            ' extent and PaperWidth the vertical one; ImgueCount is cards per row and ImgueLine is
+            ' PaperSize is in hundredths of an inch. PrintableWidth and PrintableHeight are the
+            ' page's extents less its margins; ImgueCount is cards per row and ImgueLine is
             ' rows. Portrait example: 827 wide minus 40 of side margins is 787, and 787 / (340 +
             ' 10) is about 2.25 before RoundDown.
             If printDoc.DefaultPageSettings.Landscape = True Then
-                PaperHeight = CInt(printDoc.DefaultPageSettings.PaperSize.Height - Val(My.Settings.LeftMarging + My.Settings.RighMarging))
-                PaperWidth = CInt(printDoc.DefaultPageSettings.PaperSize.Width - Val(My.Settings.TopMarging + My.Settings.BottomMarging))
+                PrintableWidth = CInt(printDoc.DefaultPageSettings.PaperSize.Height - Val(My.Settings.LeftMarging + My.Settings.RighMarging))
+                PrintableHeight = CInt(printDoc.DefaultPageSettings.PaperSize.Width - Val(My.Settings.TopMarging + My.Settings.BottomMarging))
                 If ComboBoxSingleDouble.Text = "Single" Then
                     ImgueHighTwo = CInt(Val(ImgueWidth + ImgueHighTwoNo))
-                    ImgueCount = CInt(RoundDown(PaperHeight / Val(ImgueWidth + ImgueHighTwoNo)))
-                    ImgueLine = CInt(RoundDown(PaperWidth / Val(ImgueHigh + ImgueHighTwoNo)))
+                    ImgueCount = CInt(RoundDown(PrintableWidth / Val(ImgueWidth + ImgueHighTwoNo)))
+                    ImgueLine = CInt(RoundDown(PrintableHeight / Val(ImgueHigh + ImgueHighTwoNo)))
                 Else
                     ' In landscape Double mode one row holds a front and its back, so the divisor
                     ' is two card heights plus two gaps. ImgueHighTwo is the offset of the back
                     ' card below its front.
                     Dim CalImgueHeight As Integer = ImgueHigh * 2 + ImgueHighTwoNo
-                    ImgueCount = CInt(RoundDown(PaperHeight / Val(ImgueWidth + ImgueHighTwoNo)))
-                    ImgueLine = CInt(RoundDown(PaperWidth / Val(CalImgueHeight + ImgueHighTwoNo)))
+                    ImgueCount = CInt(RoundDown(PrintableWidth / Val(ImgueWidth + ImgueHighTwoNo)))
+                    ImgueLine = CInt(RoundDown(PrintableHeight / Val(CalImgueHeight + ImgueHighTwoNo)))
                     ImgueHighTwo = CInt(Val(ImgueHigh + ImgueHighTwoNo))
                 End If
             Else
-                PaperHeight = CInt(printDoc.DefaultPageSettings.PaperSize.Width - Val(My.Settings.LeftMarging + My.Settings.RighMarging))
+                PrintableWidth = CInt(printDoc.DefaultPageSettings.PaperSize.Width - Val(My.Settings.LeftMarging + My.Settings.RighMarging))
                 ' Portrait example continued: 1169 tall minus 60 of top and bottom margin is 1109,
                 ' and 1109 / (215 + 10) is about 4.9 before RoundDown.
-                PaperWidth = CInt(printDoc.DefaultPageSettings.PaperSize.Height - Val(My.Settings.TopMarging + My.Settings.BottomMarging))
+                PrintableHeight = CInt(printDoc.DefaultPageSettings.PaperSize.Height - Val(My.Settings.TopMarging + My.Settings.BottomMarging))
                 If ComboBoxSingleDouble.Text = "Single" Then
                     ImgueHighTwo = CInt(Val(ImgueWidth + ImgueHighTwoNo))
-                    ImgueCount = CInt(RoundDown(PaperHeight / Val(ImgueWidth + ImgueHighTwoNo)))
-                    ImgueLine = CInt(RoundDown(PaperWidth / Val(ImgueHigh + ImgueHighTwoNo)))
+                    ImgueCount = CInt(RoundDown(PrintableWidth / Val(ImgueWidth + ImgueHighTwoNo)))
+                    ImgueLine = CInt(RoundDown(PrintableHeight / Val(ImgueHigh + ImgueHighTwoNo)))
                 Else
-                    ImgueCount = CInt(RoundDown(PaperHeight / Val(ImgueWidth + ImgueHighTwoNo)))
-                    ImgueLine = CInt(RoundDown(PaperWidth / Val(ImgueHigh + ImgueHighTwoNo)))
+                    ImgueCount = CInt(RoundDown(PrintableWidth / Val(ImgueWidth + ImgueHighTwoNo)))
+                    ImgueLine = CInt(RoundDown(PrintableHeight / Val(ImgueHigh + ImgueHighTwoNo)))
                     ImgueHighTwo = CInt(Val(ImgueHigh + ImgueHighTwoNo))
                     ' Integer division rounds down, so 5 rows give 2 front-and-back rows and 3 rows
                     ' give 1.
@@ -380,15 +380,15 @@ Public Class PrintIdCardImages
                 Dim ImguecenterOne As Integer = 0
                 If ImgueTwoCount = 1 Then ImguecenterOne = 1 Else ImguecenterOne = ImgueCount
                 Dim ImgueDefaultWidth As Integer = CInt(ImgueWidth * ImguecenterOne)
-                Dim PaperDefaultWidth As Integer = PaperHeight
-                Dim PaperDefaultHeight As Integer = PaperWidth
+                Dim PaperDefaultWidth As Integer = PrintableWidth
+                Dim PaperDefaultHeight As Integer = PrintableHeight
                 Dim ImgueCalWidth As Integer = CInt(PaperDefaultWidth - ImgueDefaultWidth)
                 ImgueMarging = CInt(ImgueCalWidth / 2)
             End If
             Dim PreviewFont As New Font("Arial Round", 8, FontStyle.Regular)
             Dim MyCenterFormat As New StringFormat()
             MyCenterFormat.Alignment = StringAlignment.Far
-            Dim VerticalCenter As Integer = CInt(PaperWidth / 2)
+            Dim VerticalCenter As Integer = CInt(PrintableHeight / 2)
             Dim HorizontalCenter As Integer = printDoc.DefaultPageSettings.Margins.Right
             ' Static, so it hides the class field of the same name and keeps its value across
             ' PrintPage calls. It is the 1-based grid row for the current page, and it goes back
