@@ -173,8 +173,8 @@ Public Class PrintSetup
     ''' number and time. Widths, heights and margins share the page's hundredths-of-an-inch units.
     ''' </summary>
     Private Sub printDoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles printDoc.PrintPage
-        Dim halfpage As Integer = 0
-        Dim halfpage2 As Integer = 0
+        Dim PrintableWidth As Integer = 0
+        Dim PrintableHeight As Integer = 0
         Dim ImgWidth As Integer = 0
         Dim ImgHeight As Integer = 0
         ' The 10 added to the top margin keeps the first row below the header text drawn at y 7.
@@ -217,9 +217,9 @@ Public Class PrintSetup
             If printDoc.DefaultPageSettings.Landscape = True Then
                 ' PaperSize always reports portrait width and height, so in landscape Height is
                 ' the distance across the page. Sizes and margins are in hundredths of an inch: A4
-                ' is 827 wide, so with left and right margins of 20 halfpage is 787.
-                halfpage = printDoc.DefaultPageSettings.PaperSize.Height - Val(My.Settings.LeftMarging + My.Settings.RighMarging)
-                halfpage2 = printDoc.DefaultPageSettings.PaperSize.Width - Val(My.Settings.TopMarging + My.Settings.BottomMarging)
+                ' is 827 wide, so with left and right margins of 20 PrintableWidth is 787.
+                PrintableWidth = printDoc.DefaultPageSettings.PaperSize.Height - Val(My.Settings.LeftMarging + My.Settings.RighMarging)
+                PrintableHeight = printDoc.DefaultPageSettings.PaperSize.Width - Val(My.Settings.TopMarging + My.Settings.BottomMarging)
 
                 If ComboBoxSingleDouble.Text = "Single" Then
 
@@ -227,35 +227,35 @@ Public Class PrintSetup
 
                     ' A slot is the image plus 10 of spacing. With 787 across and ImgWidth 200,
                     ' 787 / 210 is about 3.75, which RoundDown reduces to the column count.
-                    NumberColumns = RoundDown(halfpage / Val(ImgWidth + HorizontalSpace))
+                    NumberColumns = RoundDown(PrintableWidth / Val(ImgWidth + HorizontalSpace))
 
-                    NumberRows = RoundDown(halfpage2 / Val(ImgHeight + HorizontalSpace))
+                    NumberRows = RoundDown(PrintableHeight / Val(ImgHeight + HorizontalSpace))
                 Else
                     ' In double mode a row has to hold a front and a back copy, so its height
                     ' counts as two image heights plus spacing.
                     Dim setImgHeight As Integer = ImgHeight * 2 + HorizontalSpace
-                    NumberColumns = RoundDown(halfpage / Val(ImgWidth + HorizontalSpace))
+                    NumberColumns = RoundDown(PrintableWidth / Val(ImgWidth + HorizontalSpace))
 
-                    NumberRows = RoundDown(halfpage2 / Val(setImgHeight + HorizontalSpace))
+                    NumberRows = RoundDown(PrintableHeight / Val(setImgHeight + HorizontalSpace))
 
                     ' Offset from a front copy to its back copy in double mode.
                     VerticalSpace = Val(ImgHeight + HorizontalSpace)
                 End If
             Else
-                halfpage = printDoc.DefaultPageSettings.PaperSize.Width - Val(My.Settings.LeftMarging + My.Settings.RighMarging)
-                halfpage2 = printDoc.DefaultPageSettings.PaperSize.Height - Val(My.Settings.TopMarging + My.Settings.BottomMarging)
+                PrintableWidth = printDoc.DefaultPageSettings.PaperSize.Width - Val(My.Settings.LeftMarging + My.Settings.RighMarging)
+                PrintableHeight = printDoc.DefaultPageSettings.PaperSize.Height - Val(My.Settings.TopMarging + My.Settings.BottomMarging)
 
                 If ComboBoxSingleDouble.Text = "Single" Then
 
                     VerticalSpace = Val(ImgWidth + HorizontalSpace)
 
-                    NumberColumns = RoundDown(halfpage / Val(ImgWidth + HorizontalSpace))
+                    NumberColumns = RoundDown(PrintableWidth / Val(ImgWidth + HorizontalSpace))
 
-                    NumberRows = RoundDown(halfpage2 / Val(ImgHeight + HorizontalSpace))
+                    NumberRows = RoundDown(PrintableHeight / Val(ImgHeight + HorizontalSpace))
                 Else
-                    NumberColumns = RoundDown(halfpage / Val(ImgWidth + HorizontalSpace))
+                    NumberColumns = RoundDown(PrintableWidth / Val(ImgWidth + HorizontalSpace))
 
-                    NumberRows = RoundDown(halfpage2 / Val(ImgHeight + HorizontalSpace))
+                    NumberRows = RoundDown(PrintableHeight / Val(ImgHeight + HorizontalSpace))
 
                     VerticalSpace = Val(ImgHeight + HorizontalSpace)
 
@@ -285,9 +285,9 @@ Public Class PrintSetup
                 TotalColumn = CInt(txtSinglePageQuantity.Value)
             End If
 
-            Dim VerticalMove As Integer = 0
+            Dim HorizontalMove As Integer = 0
 
-            ' When centering is on, VerticalMove is added to every x position. A single copy is
+            ' When centering is on, HorizontalMove is added to every x position. A single copy is
             ' centered on one image width; more copies are centered as a whole row of
             ' NumberColumns images.
             If CheckBoxCenterMarging.Checked = True Then
@@ -300,12 +300,12 @@ Public Class PrintSetup
                 End If
 
                 Dim TotalWidthSheet As Integer = ImgWidth * realWs
-                Dim PaperWidth1 As Integer = halfpage
-                Dim PaperHeigth1 As Integer = halfpage2
+                Dim PaperWidth1 As Integer = PrintableWidth
+                Dim PaperHeigth1 As Integer = PrintableHeight
 
                 If ComboBoxSingleDouble.Text = "Single" Then
                     Dim TotalTaperMove As Integer = PaperWidth1 - Val(TotalWidthSheet + (realWs - 1) * HorizontalSpace)
-                    VerticalMove = CInt(TotalTaperMove / 2)
+                    HorizontalMove = CInt(TotalTaperMove / 2)
 
                 Else
                     If printDoc.DefaultPageSettings.Landscape = True Then
@@ -313,14 +313,14 @@ Public Class PrintSetup
                         ' so the row width is the same as for the other images.
                         If ComboBoxDocumentName.Text = "Passport Front Image" Or ComboBoxDocumentName.Text = "Passport Back Image" Then
                             Dim TotalTaperMove As Integer = PaperWidth1 - Val(TotalWidthSheet + (realWs - 1) * HorizontalSpace)
-                            VerticalMove = CInt(TotalTaperMove / 2)
+                            HorizontalMove = CInt(TotalTaperMove / 2)
                         Else
                             Dim TotalTaperMove As Integer = PaperWidth1 - Val(TotalWidthSheet + (realWs - 1) * HorizontalSpace)
-                            VerticalMove = CInt(TotalTaperMove / 2)
+                            HorizontalMove = CInt(TotalTaperMove / 2)
                         End If
                     Else
                         Dim TotalTaperMove As Integer = PaperWidth1 - Val(TotalWidthSheet + (realWs - 1) * HorizontalSpace)
-                        VerticalMove = CInt(TotalTaperMove / 2)
+                        HorizontalMove = CInt(TotalTaperMove / 2)
                     End If
 
 
@@ -355,7 +355,7 @@ Public Class PrintSetup
             Dim font As Font = New Font("Arial Round", 8, FontStyle.Regular)
             Dim sf As New StringFormat
             sf.Alignment = StringAlignment.Far
-            Dim halfpagex As Integer = halfpage2 / 2
+            Dim halfpagex As Integer = PrintableHeight / 2
             Dim marginRight As Integer
             marginRight = printDoc.DefaultPageSettings.Margins.Right
             Dim ContentText As String = Nothing
@@ -405,33 +405,33 @@ Public Class PrintSetup
                         If ComboBoxDocumentName.Text = "Staff Image" Then
                             If ImgStaff Is Nothing = False Then
                                 Using bmp As New Bitmap(ImgStaff)
-                                    e.Graphics.DrawImage(bmp, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    e.Graphics.DrawImage(bmp, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                 End Using
                             End If
 
                         ElseIf ComboBoxDocumentName.Text = "Other Image" Then
                             If ImgOther Is Nothing = False Then
                                 Using bmpOther As New Bitmap(ImgOther)
-                                    e.Graphics.DrawImage(bmpOther, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    e.Graphics.DrawImage(bmpOther, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                 End Using
                             End If
                         ElseIf ComboBoxDocumentName.Text = "ID Card Front Image" Then                     'ID Card front Image
                             If ComboBoxSingleDouble.Text = "Single" Then
                                 If ImgFrontCard Is Nothing = False Then
                                     Using bmpF As New Bitmap(ImgFrontCard)
-                                        e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                        e.Graphics.DrawImage(bmpF, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                     End Using
                                 End If
                             Else
                                 If ImgFrontCard Is Nothing = False Then
                                     Using bmpF As New Bitmap(ImgFrontCard)
-                                        e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                        e.Graphics.DrawImage(bmpF, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                     End Using
                                 End If
 
                                 If ImgBackCard Is Nothing = False Then
                                     Using bmpB As New Bitmap(ImgBackCard)
-                                        e.Graphics.DrawImage(bmpB, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                        e.Graphics.DrawImage(bmpB, ColumnLeft + HorizontalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
                                     End Using
                                 End If
                             End If
@@ -439,20 +439,20 @@ Public Class PrintSetup
                             If ComboBoxSingleDouble.Text = "Single" Then
                                 If ImgBackCard Is Nothing = False Then
                                     Using bmpBc As New Bitmap(ImgBackCard)
-                                        e.Graphics.DrawImage(bmpBc, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                        e.Graphics.DrawImage(bmpBc, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                     End Using
                                 End If
                             Else
 
                                 If ImgFrontCard Is Nothing = False Then
                                     Using bmpF As New Bitmap(ImgFrontCard)
-                                        e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                        e.Graphics.DrawImage(bmpF, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                     End Using
                                 End If
 
                                 If ImgBackCard Is Nothing = False Then
                                     Using bmpB As New Bitmap(ImgBackCard)
-                                        e.Graphics.DrawImage(bmpB, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                        e.Graphics.DrawImage(bmpB, ColumnLeft + HorizontalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
                                     End Using
                                 End If
                             End If
@@ -461,13 +461,13 @@ Public Class PrintSetup
                             If ComboBoxSingleDouble.Text = "Single" Then
                                 If ImgPassportFront Is Nothing = False Then
                                     Using bmppf As New Bitmap(ImgPassportFront)
-                                        e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                        e.Graphics.DrawImage(bmppf, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                     End Using
                                 End If
                             Else
                                 If ImgPassportFront Is Nothing = False Then
                                     Using bmppf As New Bitmap(ImgPassportFront)
-                                        e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                        e.Graphics.DrawImage(bmppf, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                     End Using
                                 End If
                                 If printDoc.DefaultPageSettings.Landscape = True Then
@@ -477,13 +477,13 @@ Public Class PrintSetup
                                             ' the landscape back copy is drawn under the front copy
                                             ' in the same slot. With ImgHeight 200 it is drawn 210
                                             ' below the front copy.
-                                            e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                            e.Graphics.DrawImage(bmppb, ColumnLeft + HorizontalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
                                         End Using
                                     End If
                                 Else
                                     If ImgPassportBack Is Nothing = False Then
                                         Using bmppb As New Bitmap(ImgPassportBack)
-                                            e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                            e.Graphics.DrawImage(bmppb, ColumnLeft + HorizontalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
                                         End Using
                                     End If
                                 End If
@@ -494,13 +494,13 @@ Public Class PrintSetup
                             If ComboBoxSingleDouble.Text = "Single" Then
                                 If ImgPassportBack Is Nothing = False Then
                                     Using bmppb As New Bitmap(ImgPassportBack)
-                                        e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                        e.Graphics.DrawImage(bmppb, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                     End Using
                                 End If
                             Else
                                 If ImgPassportFront Is Nothing = False Then
                                     Using bmppf As New Bitmap(ImgPassportFront)
-                                        e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                        e.Graphics.DrawImage(bmppf, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                     End Using
                                 End If
                                 If printDoc.DefaultPageSettings.Landscape = True Then
@@ -509,13 +509,13 @@ Public Class PrintSetup
                                             ' Same placement as the Passport Front case: in landscape
                                             ' the back copy sits under the front copy in the same
                                             ' slot.
-                                            e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                            e.Graphics.DrawImage(bmppb, ColumnLeft + HorizontalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
                                         End Using
                                     End If
                                 Else
                                     If ImgPassportBack Is Nothing = False Then
                                         Using bmppb As New Bitmap(ImgPassportBack)
-                                            e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                            e.Graphics.DrawImage(bmppb, ColumnLeft + HorizontalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
                                         End Using
                                     End If
                                 End If
@@ -548,33 +548,33 @@ Public Class PrintSetup
                     If ComboBoxDocumentName.Text = "Staff Image" Then
                         If ImgStaff Is Nothing = False Then
                             Using bmp As New Bitmap(ImgStaff)
-                                e.Graphics.DrawImage(bmp, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                e.Graphics.DrawImage(bmp, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                             End Using
                         End If
 
                     ElseIf ComboBoxDocumentName.Text = "Other Image" Then
                         If ImgOther Is Nothing = False Then
                             Using bmpOther As New Bitmap(ImgOther)
-                                e.Graphics.DrawImage(bmpOther, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                e.Graphics.DrawImage(bmpOther, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                             End Using
                         End If
                     ElseIf ComboBoxDocumentName.Text = "ID Card Front Image" Then                     'ID Card front Image
                         If ComboBoxSingleDouble.Text = "Single" Then
                             If ImgFrontCard Is Nothing = False Then
                                 Using bmpF As New Bitmap(ImgFrontCard)
-                                    e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    e.Graphics.DrawImage(bmpF, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                 End Using
                             End If
                         Else
                             If ImgFrontCard Is Nothing = False Then
                                 Using bmpF As New Bitmap(ImgFrontCard)
-                                    e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    e.Graphics.DrawImage(bmpF, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                 End Using
                             End If
 
                             If ImgBackCard Is Nothing = False Then
                                 Using bmpB As New Bitmap(ImgBackCard)
-                                    e.Graphics.DrawImage(bmpB, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                    e.Graphics.DrawImage(bmpB, ColumnLeft + HorizontalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
                                 End Using
                             End If
                         End If
@@ -582,20 +582,20 @@ Public Class PrintSetup
                         If ComboBoxSingleDouble.Text = "Single" Then
                             If ImgBackCard Is Nothing = False Then
                                 Using bmpBc As New Bitmap(ImgBackCard)
-                                    e.Graphics.DrawImage(bmpBc, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    e.Graphics.DrawImage(bmpBc, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                 End Using
                             End If
                         Else
 
                             If ImgFrontCard Is Nothing = False Then
                                 Using bmpF As New Bitmap(ImgFrontCard)
-                                    e.Graphics.DrawImage(bmpF, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    e.Graphics.DrawImage(bmpF, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                 End Using
                             End If
 
                             If ImgBackCard Is Nothing = False Then
                                 Using bmpB As New Bitmap(ImgBackCard)
-                                    e.Graphics.DrawImage(bmpB, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                    e.Graphics.DrawImage(bmpB, ColumnLeft + HorizontalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
                                 End Using
                             End If
                         End If
@@ -604,13 +604,13 @@ Public Class PrintSetup
                         If ComboBoxSingleDouble.Text = "Single" Then
                             If ImgPassportFront Is Nothing = False Then
                                 Using bmppf As New Bitmap(ImgPassportFront)
-                                    e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    e.Graphics.DrawImage(bmppf, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                 End Using
                             End If
                         Else
                             If ImgPassportFront Is Nothing = False Then
                                 Using bmppf As New Bitmap(ImgPassportFront)
-                                    e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    e.Graphics.DrawImage(bmppf, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                 End Using
                             End If
                             If printDoc.DefaultPageSettings.Landscape = True Then
@@ -618,13 +618,13 @@ Public Class PrintSetup
                                     Using bmppb As New Bitmap(ImgPassportBack)
                                         ' As in the multi-row branch, the landscape back copy goes
                                         ' under the front copy in the same slot.
-                                        e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                        e.Graphics.DrawImage(bmppb, ColumnLeft + HorizontalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
                                     End Using
                                 End If
                             Else
                                 If ImgPassportBack Is Nothing = False Then
                                     Using bmppb As New Bitmap(ImgPassportBack)
-                                        e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                        e.Graphics.DrawImage(bmppb, ColumnLeft + HorizontalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
                                     End Using
                                 End If
                             End If
@@ -634,25 +634,25 @@ Public Class PrintSetup
                         If ComboBoxSingleDouble.Text = "Single" Then
                             If ImgPassportBack Is Nothing = False Then
                                 Using bmppb As New Bitmap(ImgPassportBack)
-                                    e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    e.Graphics.DrawImage(bmppb, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                 End Using
                             End If
                         Else
                             If ImgPassportFront Is Nothing = False Then
                                 Using bmppf As New Bitmap(ImgPassportFront)
-                                    e.Graphics.DrawImage(bmppf, ColumnLeft + VerticalMove, RowTop, ImgWidth, ImgHeight)
+                                    e.Graphics.DrawImage(bmppf, ColumnLeft + HorizontalMove, RowTop, ImgWidth, ImgHeight)
                                 End Using
                             End If
                             If printDoc.DefaultPageSettings.Landscape = True Then
                                 If ImgPassportBack Is Nothing = False Then
                                     Using bmppb As New Bitmap(ImgPassportBack)
-                                        e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                        e.Graphics.DrawImage(bmppb, ColumnLeft + HorizontalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
                                     End Using
                                 End If
                             Else
                                 If ImgPassportBack Is Nothing = False Then
                                     Using bmppb As New Bitmap(ImgPassportBack)
-                                        e.Graphics.DrawImage(bmppb, ColumnLeft + VerticalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
+                                        e.Graphics.DrawImage(bmppb, ColumnLeft + HorizontalMove, RowTop + VerticalSpace, ImgWidth, ImgHeight)
                                     End Using
                                 End If
                             End If
