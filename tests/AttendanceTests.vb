@@ -1,7 +1,7 @@
 Imports System.Text.RegularExpressions
 
 Public Class AttendanceTests
-    ' Staff rows as RecordManager (job 9) would have saved them.
+    ' Staff rows as RecordManager would have saved them.
     Private Shared Sub SeedStaff(name As String, idCard As String, group As String, subGroup As String, present As String, Optional idExpiry As Date = Nothing, Optional passport As String = Nothing, Optional passportExpiry As Date = Nothing)
         Sql("insert into EmployeeRecordsTable (StaffName, Nationality, FingerPrintId, Groups, SubGroup, IdCardNumber, Present, Gender, IdCardExpiryDate, PassportNo, PassportExpiryDate) values (?,?,?,?,?,?,?,?,?,?,?)",
             name, "Omani", "F" & idCard, group, subGroup, idCard, present, "MALE",
@@ -14,7 +14,7 @@ Public Class AttendanceTests
         End Get
     End Property
 
-    ' Job 17: monthly attendance entered for two staff from Home's menu; the program creates the
+    ' Monthly attendance entered for two staff from Home's menu; the program creates the
     ' month table on the first save; stepping between employees; the month list and its copy.
     <Fact>
     Public Sub MonthlyAttendanceEnterStepListAndCopy()
@@ -91,7 +91,7 @@ Public Class AttendanceTests
            End Sub)
     End Sub
 
-    ' Job 17 rules: a wrong cell value, or No for a staff who is not active, stops the save;
+    ' A wrong cell value, or No for a staff who is not active, stops the save;
     ' saving again replaces the employee's row; deleting asks for the admin delete password.
     <Fact>
     Public Sub AttendanceSaveRulesAndPasswordedDelete()
@@ -142,7 +142,7 @@ Public Class AttendanceTests
            End Sub)
     End Sub
 
-    ' Job 19: near-expiry lists from Home's menu, status filter, Excel export and print.
+    ' Near-expiry lists from Home's menu, status filter, Excel export and print.
     <Fact>
     Public Sub NearExpiryListsFilterExportAndPrint()
         Ui(Sub()
@@ -214,7 +214,7 @@ Public Class AttendanceTests
            End Sub)
     End Sub
 
-    ' Job 18: the per-employee sign-in sheet from Home's menu: group filter, preview, print.
+    ' The per-employee sign-in sheet from Home's menu: group filter, preview, print.
     <Fact>
     Public Sub SignInSheetsPrintOnePagePerTickedEmployee()
         Ui(Sub()
@@ -256,7 +256,7 @@ Public Class AttendanceTests
            End Sub)
     End Sub
 
-    ' Job 18: the group register: a default design is made for the section, edited and saved,
+    ' The group register: a default design is made for the section, edited and saved,
     ' previewed and printed; duplicate IDs of a section are removed from the designs.
     <Fact>
     Public Sub GroupRegisterDesignPrintAndDuplicateRemoval()
@@ -318,7 +318,7 @@ Public Class AttendanceTests
            End Sub)
     End Sub
 
-    ' Job 18: the register's second page goes on after the last staff of the first, when a
+    ' The register's second page goes on after the last staff of the first, when a
     ' sub-group heading finds no room left on the first page, or when an unticked staff comes
     ' before. (Mono prints at 100/72 scale, so the foot of each PDF page is cut off: only the top of
     ' the second page is read.)

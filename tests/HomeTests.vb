@@ -1,5 +1,5 @@
 Public Class HomeTests
-    ' Job 8: every menu item opens the screen of its own name (ProductDetails as a dialog).
+    ' Every menu item opens the screen of its own name (ProductDetails as a dialog).
     <Fact>
     Public Sub MenuOpensEveryScreen()
         Ui(Sub()
@@ -23,7 +23,7 @@ Public Class HomeTests
            End Sub)
     End Sub
 
-    ' Job 8: Enter in the ID-card or passport box opens RecordManager on that staff row with its
+    ' Enter in the ID-card or passport box opens RecordManager on that staff row with its
     ' dates; an unknown number opens nothing and says so.
     <Fact>
     Public Sub IdCardAndPassportBoxesOpenThatRecord()
@@ -59,7 +59,7 @@ Public Class HomeTests
            End Sub)
     End Sub
 
-    ' Job 8: the 7-day list shows an ID card expiring in 3 days, not one in 20, and drops the row
+    ' The 7-day list shows an ID card expiring in 3 days, not one in 20, and drops the row
     ' once its status is unticked in ExpiryRecordShowType.
     <Fact>
     Public Sub SevenDayListFollowsTickedStatuses()

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Payroll jobs 20 to 26: basic salary, increments, advances, other charges, ATM cards and banks,
+''' Payroll: basic salary, increments, advances, other charges, ATM cards and banks,
 ''' the monthly payroll preview with month close and save, and the saved payrolls.
 ''' </summary>
 Public Class PayrollTests
@@ -37,7 +37,7 @@ Public Class PayrollTests
         Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
     End Function
 
-    ' Job 20, and the mend of its delete: a salary is saved for a staff member, shown back, and
+    ' A salary is saved for a staff member, shown back, and
     ' deleted after the password.
     <Fact>
     Public Sub BasicSalaryIsSavedShownAndDeleted()
@@ -79,7 +79,7 @@ Public Class PayrollTests
            End Sub)
     End Sub
 
-    ' Job 21: an increment with its document is saved for this month and shown in the list.
+    ' An increment with its document is saved for this month and shown in the list.
     <Fact>
     Public Sub IncrementIsSavedAndListed()
         Ui(Sub()
@@ -107,7 +107,7 @@ Public Class PayrollTests
            End Sub)
     End Sub
 
-    ' Job 22, with the mend of the deduction screen's timer: an advance is given, the deduction
+    ' An advance is given, the deduction
     ' screen opened from the menu lists the employee's outstanding amount once (last month's 200
     ' plus today's 300), a deduction of 100 is saved and the list shows the balance.
     <Fact>
@@ -150,7 +150,7 @@ Public Class PayrollTests
            End Sub)
     End Sub
 
-    ' Job 23, with two mends: the deduction screen opened from the menu counts each positive charge
+    ' The deduction screen opened from the menu counts each positive charge
     ' of an earlier month once (200 + 30 + 50), and a double-click on a listed row of the entry screen opens
     ' that employee's entries.
     <Fact>
@@ -211,7 +211,7 @@ Public Class PayrollTests
            End Sub)
     End Sub
 
-    ' Job 24: a bank is added, an ATM card saved for a staff member with it, and the card listed.
+    ' A bank is added, an ATM card saved for a staff member with it, and the card listed.
     <Fact>
     Public Sub BankAndAtmCardAreSavedAndListed()
         Ui(Sub()
@@ -246,7 +246,7 @@ Public Class PayrollTests
            End Sub)
     End Sub
 
-    ' Job 25, with the mend of month close: the month's payroll is worked out from salary,
+    ' The month's payroll is worked out from salary,
     ' attendance, card and advance, the month is closed (the preview hides Month Close and the
     ' attendance screen shows the month posted and refuses Edit) and the payroll is saved with the
     ' staff photo.
@@ -307,7 +307,7 @@ Public Class PayrollTests
            End Sub)
     End Sub
 
-    ' Mend: a preview on a database without the advance table creates it.
+    ' A preview on a database without the advance table creates it.
     <Fact>
     Public Sub PreviewCreatesMissingAdvanceTable()
         Ui(Sub()
@@ -322,7 +322,7 @@ Public Class PayrollTests
            End Sub)
     End Sub
 
-    ' Job 26: a saved payroll is shown with its totals, exported to Excel, copied and its slip
+    ' A saved payroll is shown with its totals, exported to Excel, copied and its slip
     ' printed.
     <Fact>
     Public Sub SavedPayrollIsShownExportedCopiedAndPrinted()

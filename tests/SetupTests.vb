@@ -1,5 +1,5 @@
 Public Class SetupTests
-    ' Job 2: the login window refuses a wrong password; its connection window tests, saves and then
+    ' The login window refuses a wrong password; its connection window tests, saves and then
     ' creates the database with its tables, after which the login window passes.
     <Fact>
     Public Sub ConnectionWindowTestsSavesAndCreatesDatabase()
@@ -66,7 +66,7 @@ Public Class SetupTests
            End Sub)
     End Sub
 
-    ' Job 3: USER logs in within the trial and gets Home with the company in its title; the payment
+    ' USER logs in within the trial and gets Home with the company in its title; the payment
     ' link shows the payment method. ADMIN needs a row of AdminLoginRecordsTbl and the right password.
     <Fact>
     Public Sub LoginAsUserOrAdminOpensHome()
@@ -120,7 +120,7 @@ Public Class SetupTests
            End Sub)
     End Sub
 
-    ' Job 4: the activation window, opened by double-clicking the login logo six times, refuses a
+    ' The activation window, opened by double-clicking the login logo six times, refuses a
     ' wrong code and leaves the expiry date as it was.
     <Fact>
     Public Sub ProductActivationRefusesWrongCode()
@@ -146,7 +146,7 @@ Public Class SetupTests
            End Sub)
     End Sub
 
-    ' Job 5: product details from Home's menu show the renew and expiry dates and the days left.
+    ' Product details from Home's menu show the renew and expiry dates and the days left.
     <Fact>
     Public Sub ProductDetailsShowDatesAndDaysLeft()
         Ui(Sub()
@@ -165,7 +165,7 @@ Public Class SetupTests
            End Sub)
     End Sub
 
-    ' Job 6: Settings from Home's menu saves company, branch, printing, margins, barcode and
+    ' Settings from Home's menu saves company, branch, printing, margins, barcode and
     ' near-expiry days; stores and deletes the company logo; opens image sizes, expiry show type and
     ' master settings, each of which keeps its values.
     <Fact>
@@ -236,7 +236,7 @@ Public Class SetupTests
            End Sub)
     End Sub
 
-    ' Job 7: double-clicking a staff photo in StaffImagesForm (opened as RecordManager opens it)
+    ' Double-clicking a staff photo in StaffImagesForm (opened as RecordManager opens it)
     ' opens the print setup; printer, paper and copies are chosen, the preview is built and the page
     ' is printed to the PDF printer on the chosen paper.
     <Fact>

@@ -2,8 +2,8 @@ Imports System.Reflection
 Imports ClosedXML.Excel
 
 ''' <summary>
-''' Staff documents and their printouts: images (job 11), the all-records list (12), more info
-''' (13), details print (14), ID card and passport image prints (15), barcodes (16).
+''' Staff documents and their printouts: images, the all-records list, more info, details print,
+''' ID card and passport image prints, barcodes.
 ''' </summary>
 Public Class StaffDocumentTests
 
@@ -73,7 +73,7 @@ Public Class StaffDocumentTests
         Return reader.Decode(b)?.Text
     End Function
 
-    ' Job 11: images are added, replaced and deleted from the images screen opened from a staff
+    ' Images are added, replaced and deleted from the images screen opened from a staff
     ' record, printed through the print setup, browsed on the all-images screen and listed by ID.
     <Fact>
     Public Sub StaffImagesAddReplaceDeletePrintAndBrowse()
@@ -139,7 +139,7 @@ Public Class StaffDocumentTests
            End Sub)
     End Sub
 
-    ' Job 12: the list filters by name, copies with headers, and exports what the grid shows.
+    ' The list filters by name, copies with headers, and exports what the grid shows.
     <Fact>
     Public Sub AllRecordsFilterCopyAndExport()
         Ui(Sub()
@@ -179,7 +179,7 @@ Public Class StaffDocumentTests
            End Sub)
     End Sub
 
-    ' Job 13: opened from Home's menu the screen shows the last record (whatever record the record
+    ' Opened from Home's menu the screen shows the last record (whatever record the record
     ' screen shows) and its month summary; the advance pop-up lists the staff's advances; the print
     ' carries the ID card as a barcode; opened from the record screen it shows that record.
     <Fact>
@@ -239,7 +239,7 @@ Public Class StaffDocumentTests
            End Sub)
     End Sub
 
-    ' Job 14: one details sheet, with all its sections, is printed per staff the filter lists.
+    ' One details sheet, with all its sections, is printed per staff the filter lists.
     <Fact>
     Public Sub StaffDetailsPrintsOneSheetPerListedStaff()
         Ui(Sub()
@@ -271,7 +271,7 @@ Public Class StaffDocumentTests
            End Sub)
     End Sub
 
-    ' Job 15: ID card images and passport images print one page per listed staff.
+    ' ID card images and passport images print one page per listed staff.
     <Fact>
     Public Sub IdCardAndPassportImagesPrint()
         Ui(Sub()
@@ -298,7 +298,7 @@ Public Class StaffDocumentTests
            End Sub)
     End Sub
 
-    ' Job 16: a staff picked from the record list prints as a Code 39 label; stickers print one
+    ' A staff picked from the record list prints as a Code 39 label; stickers print one
     ' Code 128 page per listed staff. Both decode back to the staff's number.
     <Fact>
     Public Sub BarcodeLabelAndStickersDecodeToStaffNumber()

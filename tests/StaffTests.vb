@@ -34,7 +34,7 @@ Public Class StaffTests
         Return Sql("select IdCardNumber, Groups, Positions, Print from " & DFPositionTable)
     End Function
 
-    ' Job 9: a new staff row is saved with its dates and one attendance position, edited, then
+    ' A new staff row is saved with its dates and one attendance position, edited, then
     ' deleted with the delete password.
     <Fact>
     Public Sub StaffRecordSavedEditedAndDeleted()
@@ -105,7 +105,7 @@ Public Class StaffTests
            End Sub)
     End Sub
 
-    ' Job 9: search by passport and by ID card shows that row; a cancelled search shows the last
+    ' Search by passport and by ID card shows that row; a cancelled search shows the last
     ' record; First/Next browse by position.
     <Fact>
     Public Sub SearchByPassportAndIdCardThenCancel()
@@ -143,7 +143,7 @@ Public Class StaffTests
            End Sub)
     End Sub
 
-    ' Job 9: the shown record prints to the PDF printer after the print dialog's OK.
+    ' The shown record prints to the PDF printer after the print dialog's OK.
     <Fact>
     Public Sub PrintsShownRecord()
         Ui(Sub()
@@ -167,7 +167,7 @@ Public Class StaffTests
            End Sub)
     End Sub
 
-    ' Job 10: groups, sub-groups and nationalities are added on their screens and reach
+    ' Groups, sub-groups and nationalities are added on their screens and reach
     ' RecordManager's lists; a group in use by a staff row is not deleted, an unused one is.
     <Fact>
     Public Sub GroupsSubGroupsAndNationalities()

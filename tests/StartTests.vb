@@ -1,5 +1,5 @@
 Public Class StartTests
-    ' Job 1: the program's own start shows the login window; a first run asks for the company
+    ' The program's own start shows the login window; a first run asks for the company
     ' details, starts the trial and then reaches the login panel.
     <Fact>
     Public Sub FirstRunAsksForCompanyThenShowsLogin()
