@@ -101,9 +101,7 @@ Public Class MasterSettings
     Private Sub txtOtMin_KeyDown(sender As Object, e As KeyEventArgs) Handles txtOtMin.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
-            Dim otMin As Double
-            Double.TryParse(txtOtMin.Text, otMin)
-            txtOtMin.Text = Format(otMin, "0.000")
+            txtOtMin.Text = AmountText(txtOtMin.Text)
         End If
 
     End Sub
@@ -111,9 +109,7 @@ Public Class MasterSettings
     Private Sub txtOtMax_KeyDown(sender As Object, e As KeyEventArgs) Handles txtOtMax.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
-            Dim otMax As Double
-            Double.TryParse(txtOtMax.Text, otMax)
-            txtOtMax.Text = Format(otMax, "0.000")
+            txtOtMax.Text = AmountText(txtOtMax.Text)
         End If
 
     End Sub
@@ -121,9 +117,7 @@ Public Class MasterSettings
     Private Sub txtOtRate_KeyDown(sender As Object, e As KeyEventArgs) Handles txtOtRate.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
-            Dim otRate As Double
-            Double.TryParse(txtOtRate.Text, otRate)
-            txtOtRate.Text = Format(otRate, "0.000")
+            txtOtRate.Text = AmountText(txtOtRate.Text)
         End If
 
         ' Runs only on Enter, once the rate is complete. A failed conversion is ignored without a

@@ -129,6 +129,16 @@ Module ModuleIds
     End Sub
 
     ''' <summary>
+    ''' An amount typed in the current culture, shown with three decimals: "12.5" gives "12.500",
+    ''' and with a decimal comma "12,5" gives "12,500". Text that is not a number gives zero.
+    ''' </summary>
+    Function AmountText(ByVal Text As String) As String
+        Dim Amount As Double = 0
+        Double.TryParse(Text, Amount)
+        Return Format(Amount, "0.000")
+    End Function
+
+    ''' <summary>
     ''' Drops the fractional part of the number. Example: 12.75 becomes 12. Example: -3.7 becomes
     ''' -3, so negatives move toward zero.
     ''' </summary>

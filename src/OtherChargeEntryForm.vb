@@ -761,26 +761,20 @@ Public Class OtherChargeEntryForm
         End If
     End Sub
 
-    Private Function ParseAmountText(ByVal text As String) As Double
-        Dim amount As Double = 0
-        Double.TryParse(text, amount)
-        Return amount
-    End Function
-
     Private Sub txtOtherEntryAmount_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtOtherEntryAmount.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
             ' Formats the amount to three decimals on leaving the field, e.g. "12.5" becomes
             ' "12.500".
             If txtOtherEntryAmount.Text.Length > 0 Then
-                txtOtherEntryAmount.Text = Format(ParseAmountText(txtOtherEntryAmount.Text), "0.000")
+                txtOtherEntryAmount.Text = AmountText(txtOtherEntryAmount.Text)
             End If
             SendKeys.Send("{tab}")
         End If
         If e.KeyCode = Keys.Tab Then
             e.SuppressKeyPress = True
             If txtOtherEntryAmount.Text.Length > 0 Then
-                txtOtherEntryAmount.Text = Format(ParseAmountText(txtOtherEntryAmount.Text), "0.000")
+                txtOtherEntryAmount.Text = AmountText(txtOtherEntryAmount.Text)
             End If
             SendKeys.Send("{tab}")
         End If

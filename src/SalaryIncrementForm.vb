@@ -833,7 +833,7 @@ Public Class SalaryIncrementForm
             e.SuppressKeyPress = True
             If txtIncrementAmt.Text.Length > 0 Then
                 ' An entry such as 1234.5 becomes 1234.500. Assigning Text is not limited by MaxLength.
-                txtIncrementAmt.Text = FormatAmountText(txtIncrementAmt.Text)
+                txtIncrementAmt.Text = AmountText(txtIncrementAmt.Text)
             End If
             SendKeys.Send("{tab}")
 
@@ -841,17 +841,11 @@ Public Class SalaryIncrementForm
         If e.KeyCode = Keys.Tab Then
             e.SuppressKeyPress = True
             If txtIncrementAmt.Text.Length > 0 Then
-                txtIncrementAmt.Text = FormatAmountText(txtIncrementAmt.Text)
+                txtIncrementAmt.Text = AmountText(txtIncrementAmt.Text)
             End If
             SendKeys.Send("{tab}")
         End If
     End Sub
-
-    Private Function FormatAmountText(ByVal text As String) As String
-        Dim amount As Double = 0
-        Double.TryParse(text, amount)
-        Return Format(amount, "0.000")
-    End Function
 
     Private Sub dtpIncrementDate_KeyDown(sender As Object, e As KeyEventArgs) Handles dtpIncrementDate.KeyDown
         If e.KeyCode = Keys.Enter Then
