@@ -126,7 +126,7 @@ Public Class BasicSalaryManager
     Public Sub ShowDataBasicSalary(position As Integer)
         EditModeBasicSalary = False : NewModeBasicSalary = False : SearchModeBasicSalary = False : OldModeBasicSalary = True
         Try
-            If lblAllSerial.Text.Length > 0 Then
+            If Val(lblAllSerial.Text) > 0 Then
                 ClearForm()
 
                 ' Reads columns by position, assuming the table order matches the insert: 1
@@ -986,7 +986,7 @@ Public Class BasicSalaryManager
                         IndexBasicSalary = BasicSalaryTable.Rows.Count - 1
                         ShowDataBasicSalary(IndexBasicSalary)
                     Else
-                        ClearForm()
+                        ClearForm() : lblSerialNo.Text = 0
                     End If
                 Catch ex As Exception
                     MsgBox("Not Deleted!")

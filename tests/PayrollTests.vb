@@ -76,6 +76,13 @@ Public Class PayrollTests
                End Try
                Assert.True(typed)
                Assert.Equal(0, Sql("select * from BasicSalaryTable").Rows.Count)
+               ' With the only record gone, Edit and a cancelled New find nothing to show.
+               f.btnEdit.PerformClick()
+               Saw("Please add the first record")
+               f.btnNew.PerformClick()
+               f.btnCancel.PerformClick()
+               Assert.False(Said("ShowData Error"))
+               Assert.True(f.txtSalary.ReadOnly)
            End Sub)
     End Sub
 
