@@ -1017,6 +1017,7 @@ Public Class AdvanceDeductionForm
                             End If
                         Else
                             MessageBox.Show("No Advance Amount Showing ?", "The ID number is entered incorrectly", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Exit Sub
                         End If
                     Else
                         ' With an empty outstanding list the limit is 0, so any amount of 1 or
@@ -1380,11 +1381,13 @@ Public Class AdvanceDeductionForm
                     a2Monthday = a2Monthday.AddDays(7)
                     Dim cardExpireDate As Date = Convert.ToDateTime(reader("ExpiryDate"))
                     ' An active card must expire at least 7 days after today: with today the 10th,
-                    ' expiry on the 17th allows SALARY, and expiry on the 16th leaves the choice
-                    ' unchanged.
+                    ' expiry on the 17th allows SALARY, and expiry on the 16th forces CASH.
                     If cardExpireDate >= a2Monthday Then
                         ComboBoxReceivedBy.SelectedIndex = 0
                         ComboBoxReceivedBy.Enabled = True
+                    Else
+                        ComboBoxReceivedBy.SelectedIndex = 1
+                        ComboBoxReceivedBy.Enabled = False
                     End If
 
                 End If
@@ -1393,7 +1396,9 @@ Public Class AdvanceDeductionForm
                 ComboBoxReceivedBy.SelectedIndex = 1
                 ComboBoxReceivedBy.Enabled = False
             End If
+            reader.Close() : ModuleConnection.DisConnectOledb()
         Catch ex As Exception
+            ModuleConnection.DisConnectOledb()
             ComboBoxReceivedBy.SelectedIndex = 1
             ComboBoxReceivedBy.Enabled = False
         End Try

@@ -1436,10 +1436,13 @@ Public Class OtherChargeDeductionForm
                     Dim todayAfter5days = tmpToday.AddDays(7)
                     Dim xDate1 As DateTime = Convert.ToDateTime(reader("ExpiryDate"))
                     ' SALARY is offered only when the card expires at least 7 days after today. A
-                    ' card expiring sooner leaves the box as it was.
+                    ' card expiring sooner forces CASH.
                     If xDate1 >= todayAfter5days Then
                         ComboBoxPaidBy.SelectedIndex = 0
                         ComboBoxPaidBy.Enabled = True
+                    Else
+                        ComboBoxPaidBy.SelectedIndex = 1
+                        ComboBoxPaidBy.Enabled = False
                     End If
                 End If
             Else
@@ -1447,7 +1450,9 @@ Public Class OtherChargeDeductionForm
                 ComboBoxPaidBy.SelectedIndex = 1
                 ComboBoxPaidBy.Enabled = False
             End If
+            reader.Close() : ModuleConnection.DisConnectOledb()
         Catch ex As Exception
+            ModuleConnection.DisConnectOledb()
             ComboBoxPaidBy.SelectedIndex = 1
             ComboBoxPaidBy.Enabled = False
         End Try

@@ -154,6 +154,25 @@ Public Class PayrollTests
                Assert.Equal(1, list.DgvList.RowCount)
                Assert.Equal("500.000", list.lblTotalAmt.Text)
                Assert.Equal("400.000", list.lblPendingAmt.Text)
+
+               ' A card that runs out within the week pays in cash, and the card check frees the
+               ' connection.
+               Staff("1002", "Badr")
+               Sql("insert into AtmCardsTable (IdCardNumber, BankName, CardNumber, ExpiryDate, ActiveStatus) values (?, ?, ?, ?, ?)", "1002", "National Bank", "4000", Today.AddDays(3), "Yes")
+               cut.btnNew.PerformClick()
+               cut.txtIdCardNumber.Text = "1002"
+               Assert.Equal("CASH", cut.ComboBoxReceivedBy.Text)
+               Assert.Equal(ConnectionState.Closed, ConnectionNow())
+               cut.btnCancel.PerformClick()
+               ' A deduction of a staff member with no advance outstanding is not updated.
+               Sql("insert into AdvanceTable (IdCardNumber, AdvanceDate, AdvanceAmount, ApprovedBy, PaidBy) values (?, ?, ?, ?, ?)", "1002", Today, -50.0, "Boss", "CASH")
+               cut.ShowLastRecord()
+               cut.btnEdit.PerformClick()
+               cut.txtDeductionAmount.Text = "60"
+               cut.txtApprovedBy.Text = "Manager"
+               cut.btnSave.PerformClick()
+               Saw("No Advance Amount Showing")
+               Assert.Equal(-50.0, CDbl(Value("AdvanceTable", "AdvanceAmount", "where IdCardNumber=?", "1002")))
            End Sub)
     End Sub
 

@@ -190,6 +190,14 @@ Friend Module Kit
         Next
     End Sub
 
+    ''' <summary>
+    ''' The program's connection state. A test body must not name conDBM itself: Mono then builds
+    ''' the module's connection before NewDatabase has set the path.
+    ''' </summary>
+    Public Function ConnectionNow() As ConnectionState
+        Return conDBM.State
+    End Function
+
     ''' <summary>Runs SQL with positional parameters on the program's connection.</summary>
     Public Function Sql(text As String, ParamArray values() As Object) As DataTable
         ' The program's own OleDbCommand (stubs/) by its assembly, as System.Data holds the same name.
