@@ -1047,6 +1047,8 @@ Public Class AdvanceDeductionForm
                     ModuleConnection.DisConnectOledb()
                     MsgBox("Update Successfully")
                     CountRecords()
+                    ' A date moved out of the month leaves fewer rows, so the last one is shown.
+                    If IndexCutting >= CuttingsTable.Rows.Count Then IndexCutting = CuttingsTable.Rows.Count - 1
                     ShowDataCutting(IndexCutting)
                     WaitTotaladvTime = 5
                     If TimerWaitTotal.Tag = False Then

@@ -829,18 +829,20 @@ Public Class OtherChargeDeductionForm
     ''' </summary>
     Private Sub btnNew_Click(sender As Object, e As EventArgs) Handles btnNew.Click
         If EditModeOtherCharge = False And NewModeOtherCharge = False And SearchModeOtherCharge = False And OldModeOtherCharge = True Then
-            EditModeOtherCharge = False
-            NewModeOtherCharge = True
-            OldModeOtherCharge = False
-            SearchModeOtherCharge = False
-            ClearForm()
-            EditModeTrue()
+            ' The month is set before New mode, as its change shows that month's last record in
+            ' browse mode.
             Try
                 dtpMonthYear.Value = Today.Date
                 ' A new deduction defaults to today's date.
                 dtpDeductionDate.Value = dtpMonthYear.Value.Date
             Catch ex As Exception
             End Try
+            EditModeOtherCharge = False
+            NewModeOtherCharge = True
+            OldModeOtherCharge = False
+            SearchModeOtherCharge = False
+            ClearForm()
+            EditModeTrue()
             txtIdCardNumber.Focus()
             txtIdCardNumber.ReadOnly = False
             txtApprovedBy.Text = ModuleIds.AdminLoginName
@@ -1085,8 +1087,10 @@ Public Class OtherChargeDeductionForm
                 cmdUpdateExpense.ExecuteNonQuery()
                 ModuleConnection.DisConnectOledb()
                 MsgBox("Update Successfully")
-                ' Refreshes the month's deductions and stays on the same index after the update.
+                ' Refreshes the month's deductions and stays on the same index after the update, or
+                ' on the last one when the new date moved the record out of the month.
                 CountRecords()
+                If IndexOtherChargeCutting >= OtherChargeCuttingsTable.Rows.Count Then IndexOtherChargeCutting = OtherChargeCuttingsTable.Rows.Count - 1
                 ShowDataCutting(IndexOtherChargeCutting)
                 WaitTotalOtherChargeTime = 5
                 If TimerWaitTotal.Tag = False Then TimerWaitTotal.Start()

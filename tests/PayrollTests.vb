@@ -229,11 +229,33 @@ Public Class PayrollTests
                Saw("Saved Successfully")
                Assert.Equal(-70.0, CDbl(Value("OtherChrageTable", "DeductionAmount", "where DeductionAmount<0")))
 
+               ' New keeps its mode when the month picker held a time of day.
+               Messages.Clear()
+               cut.dtpMonthYear.Value = Now
+               cut.btnNew.PerformClick()
+               Assert.True(WaitUntil(Function() cut.dgvAllOtherChrageList.RowCount = 2, Slow))
+               cut.txtIdCardNumber.Text = "1002"
+               cut.txtDeductionAmount.Text = "20"
+               cut.txtApprovedBy.Text = "Manager"
+               cut.txtRemark.Text = "Monthly"
+               cut.btnSave.PerformClick()
+               Saw("Saved Successfully")
+               ' The month's last deduction moved to last month is saved, and the month's other
+               ' one is shown.
+               Assert.True(WaitUntil(Function() cut.dgvAllOtherChrageList.RowCount = 2, Slow))
+               cut.btnEdit.PerformClick()
+               cut.dtpDeductionDate.Value = Today.AddMonths(-1)
+               cut.txtApprovedBy.Text = "Manager"
+               cut.btnSave.PerformClick()
+               Saw("Update Successfully")
+               Assert.False(Said("Udating Error"))
+               Assert.Equal("1001", cut.txtIdCardNumber.Text)
+
                Menu(Function() Forms.Home.OtherExpenseListToolStripMenuItem, Function() Forms.OtherExpenseList)
                Dim list = Forms.OtherExpenseList
                Assert.Equal(2, list.DgvList.RowCount)
                Assert.Equal("330.000", list.lblTotalAmt.Text)
-               Assert.Equal("260.000", list.lblPendingAmt.Text)
+               Assert.Equal("240.000", list.lblPendingAmt.Text)
            End Sub)
     End Sub
 
