@@ -61,10 +61,11 @@ Public Class AdvanceDeductionForm
             TimerWaitTotal.Stop()
             WaitTotaladvTime = 5
             ' RunWorkerAsync on a busy worker throws InvalidOperationException. When the countdown
-            ' ends during a running load, the list and total are cleared instead of starting a
-            ' second run.
+            ' ends during a running load, the list and total are cleared and the countdown starts
+            ' again, so the selected month loads once that run ends.
             If BackgroundWorkerTotalAdvance.IsBusy = True Then
                 BackgroundWorkerTotalAdvance.Dispose()
+                TimerWaitTotal.Start()
                 dgvAllAdvanceList.Rows.Clear()
                 dgvAllAdvanceList.DataSource = Nothing
                 lblTotalAdvanceAmounts.Text = "0.000"

@@ -47,10 +47,11 @@ Public Class OtherChargeDeductionForm
         Else
             TimerWaitTotal.Stop()
             WaitTotalOtherChargeTime = 5
-            ' A still-running load is not restarted. The list is cleared instead and waits for the
-            ' next restart of the timer.
+            ' A still-running load is not restarted. The list is cleared and the countdown starts
+            ' again, so the picked month loads once that run ends.
             If BackgroundWorkerTotalOtherCharge.IsBusy = True Then
                 BackgroundWorkerTotalOtherCharge.Dispose()
+                TimerWaitTotal.Start()
                 dgvAllOtherChrageList.Rows.Clear()
                 dgvAllOtherChrageList.DataSource = Nothing
                 lblTotalOtherChargeAmounts.Text = "0.000"
