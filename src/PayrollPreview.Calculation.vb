@@ -550,8 +550,13 @@ Partial Public Class PayrollPreview
                     _advanceDeductionCmd.Parameters.AddWithValue("@Dt2", OleDbType.DBDate).Value = LastDayOfMonth(dtpMonthYear.Value)
                     _advanceDeductionCmd.Parameters.AddWithValue("@IdCardNumber", Convert.ToString(dgvSlipShow.Rows(i).Cells(1).Value))
                     _advanceDeductionReader = _advanceDeductionCmd.ExecuteReader()
-                    _advanceDeductionReader.Read()
-                    If _advanceDeductionReader.HasRows Then
+                    ' The month's entries include what was given, which is positive, so the first
+                    ' deduction is taken.
+                    Dim found As Boolean = _advanceDeductionReader.Read()
+                    Do While found AndAlso Convert.ToDouble(_advanceDeductionReader("AdvanceAmount")) >= 0
+                        found = _advanceDeductionReader.Read()
+                    Loop
+                    If found Then
                         dgvSlipShow.Rows(i).Cells(25).Value = Convert.ToDouble(_advanceDeductionReader("AdvanceAmount"))
                         ' For employees paid in cash, every advance is marked "CASH". An entry
                         ' that says "SALARY" for them is only logged as a hard error, not changed.
@@ -635,8 +640,13 @@ Partial Public Class PayrollPreview
                     _otherDeductionCmd.Parameters.AddWithValue("@Dt2", OleDbType.DBDate).Value = LastDayOfMonth(dtpMonthYear.Value)
                     _otherDeductionCmd.Parameters.AddWithValue("@IdCardNumber", Convert.ToString(dgvSlipShow.Rows(i).Cells(1).Value))
                     _otherDeductionReader = _otherDeductionCmd.ExecuteReader()
-                    _otherDeductionReader.Read()
-                    If _otherDeductionReader.HasRows Then
+                    ' The month's entries include what was given, which is positive, so the first
+                    ' deduction is taken.
+                    Dim found As Boolean = _otherDeductionReader.Read()
+                    Do While found AndAlso Convert.ToDouble(_otherDeductionReader("DeductionAmount")) >= 0
+                        found = _otherDeductionReader.Read()
+                    Loop
+                    If found Then
                         dgvSlipShow.Rows(i).Cells(29).Value = Convert.ToDouble(_otherDeductionReader("DeductionAmount"))
                         If dgvSlipShow.Rows(i).Cells(7).Value = "CASH" Then
                             dgvSlipShow.Rows(i).Cells(30).Value = "CASH"

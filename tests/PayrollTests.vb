@@ -313,6 +313,8 @@ Public Class PayrollTests
                Sql("insert into AtmCardsTable (IdCardNumber, BankName, CardNumber, ExpiryDate, ActiveStatus) values (?, ?, ?, ?, ?)", "1001", "National Bank", "4000", Today.AddYears(2), "Yes")
                Sql("insert into EmployeeImagesTable (IdCardNumber, StaffImg) values (?, ?)", "1001", Photo())
                Sql("insert into AdvanceTable (IdCardNumber, AdvanceDate, AdvanceAmount, ApprovedBy, PaidBy) values (?, ?, ?, ?, ?)", "1001", Today.AddMonths(-1), 500.0, "Boss", "ATM")
+               ' An advance given this month comes before the month's deduction, which still counts.
+               Sql("insert into AdvanceTable (IdCardNumber, AdvanceDate, AdvanceAmount, ApprovedBy, PaidBy) values (?, ?, ?, ?, ?)", "1001", Today, 50.0, "Boss", "CASH")
                Sql("insert into AdvanceTable (IdCardNumber, AdvanceDate, AdvanceAmount, ApprovedBy, PaidBy) values (?, ?, ?, ?, ?)", "1001", Today, -100.0, "Boss", "SALARY")
 
                Menu(Function() Forms.Home.PayrollPreviewToolStripMenuItem, Function() Forms.PayrollPreview)
