@@ -15,6 +15,8 @@ Partial Public Class PayrollPreview
     ''' Try silently skips the rest of that stage's rows, and the later stages still run.
     ''' </summary>
     Private Sub BackgroundWorkerDoc_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorkerDoc.DoWork
+        ' Every stage reads and fills the form's controls, so the work runs on the UI thread.
+        If InvokeRequired Then Invoke(New DoWorkEventHandler(AddressOf BackgroundWorkerDoc_DoWork), sender, e) : Return
         If doesTableExist(DFImagesTable) = False Then CreateMasterDbOledb()
         Try
             ' A connection that is already open is used as it is. Any failure to open ends the
