@@ -44,6 +44,8 @@ Partial Public Class PayrollPreview
         Catch exx As Exception
             lblShowActiveStaffs.Text = 0
             lblTotalActiveStaffs.Text = 0
+            ' The zero counts would pass the month close check, so the failure is a hard error.
+            ErorrComboHard.Items.Add("Active staff check | " & exx.Message)
         End Try
 
         Try
