@@ -631,7 +631,7 @@ Public Class PrintAttendance
 
                     Try
                         Dim NewStaffCode As String
-                        NewStaffCode = dgvSetupSerial.Rows(RowIdx).Cells(3).Value.ToString
+                        NewStaffCode = Convert.ToString(dgvSetupSerial.Rows(RowIdx).Cells(3).Value)
                         ' In Visual Basic, Nothing and "" compare equal, so a first row with an
                         ' empty SubGroup adds no heading line.
                         If LastStaffCode <> NewStaffCode Then
@@ -889,7 +889,7 @@ Public Class PrintAttendance
                     If Havetime = True Then
                         RowNumber = RowNumber + 1
                         Dim NewSGroupCode As String
-                        NewSGroupCode = dgvSetupSerial.Rows(H).Cells(3).Value.ToString
+                        NewSGroupCode = Convert.ToString(dgvSetupSerial.Rows(H).Cells(3).Value)
                         ' A heading is drawn whenever SubGroup differs from the previous printed
                         ' row. Rows of one SubGroup need adjacent Positions, or the group is
                         ' headed again.
@@ -921,7 +921,7 @@ Public Class PrintAttendance
                             ' RowSpace gaps do not advance it.
                             e.Graphics.DrawString(CStr(Val((IndexSerail))), BSNameFont, Brushes.Gray, leftMargin + 5, CmtTo, LeftAlignFormat)
 
-                            Dim NewSNameLength As Integer = dgvSetupSerial.Rows(H).Cells(1).Value.ToString.Length
+                            Dim NewSNameLength As Integer = Convert.ToString(dgvSetupSerial.Rows(H).Cells(1).Value).Length
                             ' Names longer than 19 characters are cut to 19 and followed by "..".
                             ' A 25-character name prints as its first 19 characters plus "..".
                             If NewSNameLength > 19 Then
@@ -930,7 +930,7 @@ Public Class PrintAttendance
                                 CutNewSName = CutNewSName.Substring(0, 19)
                                 e.Graphics.DrawString(CutNewSName & "..", BSNameFont, Brushes.Black, leftMargin + ColumIdNumberWidth, CmtTo, LeftAlignFormat)
                             Else
-                                e.Graphics.DrawString(dgvSetupSerial.Rows(H).Cells(1).Value.ToString, BSNameFont, Brushes.Black, leftMargin + ColumIdNumberWidth, CmtTo, LeftAlignFormat)
+                                e.Graphics.DrawString(Convert.ToString(dgvSetupSerial.Rows(H).Cells(1).Value), BSNameFont, Brushes.Black, leftMargin + ColumIdNumberWidth, CmtTo, LeftAlignFormat)
                             End If
 
 
@@ -1063,7 +1063,7 @@ Public Class PrintAttendance
                             End If
 
 
-                            e.Graphics.DrawString(dgvSetupSerial.Rows(H).Cells(2).Value.ToString, BSNameFont, Brushes.Black, leftMargin + ColumnfingerWidth + 5, CmtTo, LeftAlignFormat)
+                            e.Graphics.DrawString(Convert.ToString(dgvSetupSerial.Rows(H).Cells(2).Value), BSNameFont, Brushes.Black, leftMargin + ColumnfingerWidth + 5, CmtTo, LeftAlignFormat)
                             ' Once rotated 90 degrees, a string drawn at (x, y) lands on the page
                             ' at (-y, x). So the first argument below is the row's page Y, and
                             ' each negative second argument is a page X. These short dashes become

@@ -315,6 +315,14 @@ Public Class AttendanceTests
                dup.btnMatchDelete.PerformClick()
                Assert.Equal("1 Rows", dup.GroupBoxQty.Text)
                Assert.Equal(0, Sql("select * from PositionTableAttendance where IdCardNumber=?", "1003").Rows.Count)
+
+               ' A ticked staff member whose record is gone still previews, with a blank row.
+               Sql("delete from EmployeeRecordsTable where IdCardNumber=?", "1001")
+               f.ComboBoxSection.SelectedIndex = 1
+               f.ComboBoxSection.SelectedIndex = 0
+               f.btnPreview.PerformClick()
+               Pump(1500)
+               Assert.False(Said("Printing Attendance Error"), String.Join(" ; ", Messages))
            End Sub)
     End Sub
 
