@@ -18,6 +18,9 @@ Public Class PrintAttendance
 
     Private FinishRowsNo As Integer = 0
     Private IndexSerail As Integer = 1
+    ' The sub-group last headed. It carries over to the next page, as the page count heads each
+    ' sub-group once.
+    Private GLastStaffCode As String = Nothing
     Private PagePreivewNo As Integer = 1
     ''' <summary>
     ''' Toggles between two fixed periods: the 11th to the 25th, and the 26th to the 10th of the
@@ -601,8 +604,9 @@ Public Class PrintAttendance
 
     Private Sub printDoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles printDoc.PrintPage
         ' This is Static, so it survives between PrintPage calls. Each call draws one page, and
-        ' the For K loop below never runs more than once per call. This counter, FinishRowsNo and
-        ' IndexSerail go back to their starting values only after the last page.
+        ' the For K loop below never runs more than once per call. This counter, FinishRowsNo,
+        ' IndexSerail and GLastStaffCode go back to their starting values after the last page or
+        ' an error.
         Static i As Integer = 1
         Dim PrintPage As Integer
         Dim LastStaffCode As String
@@ -867,7 +871,6 @@ Public Class PrintAttendance
 
                 ''ALL STAFFS
 
-                Dim GLastStaffCode As String = Nothing
                 Dim ASNameFont As Font = New Font("Arial", 10, FontStyle.Italic)
                 Dim BSNameFont As Font = New Font("Arial Narrow", 10, FontStyle.Bold)
 
@@ -1136,6 +1139,7 @@ Public Class PrintAttendance
         Catch ex As Exception
             MsgBox("Printing Attendance Error Found!" & vbNewLine & ex.Message)
             Me.Enabled = True
+            i = 1 : FinishRowsNo = 0 : IndexSerail = 1 : GLastStaffCode = Nothing
             Exit Sub
         End Try
         ' This point is reached only after the last page. Resetting here lets the next preview or
@@ -1145,6 +1149,7 @@ Public Class PrintAttendance
         e.HasMorePages = False
         FinishRowsNo = 0
         IndexSerail = 1
+        GLastStaffCode = Nothing
         Me.Focus()
         Me.Select()
         ' Print is offered only after a preview has run to its last page.

@@ -356,6 +356,8 @@ Public Class AttendanceTests
                Dim second = texts.Split(vbFormFeed).Where(Function(p) p.Contains("Start Date")).Last()
                Dim expected = If(firstStatus = "Active", "Emp17 Emp18 Emp19 Emp20", "Emp18 Emp19 Emp20")
                Assert.Equal(expected, String.Join(" ", Regex.Matches(second, "Emp\d\d").Cast(Of Match).Select(Function(m) m.Value)))
+               ' A sub-group headed on the first page is not headed again.
+               Assert.Equal(firstStatus = "Active", second.Contains("Night"))
            End Sub)
     End Sub
 End Class
