@@ -264,6 +264,10 @@ Partial Class ImagesRecords
         Me.ATM.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.ATM.Width = 150
         '
+        'BackgroundWorkerImg
+        '
+        Me.BackgroundWorkerImg.WorkerSupportsCancellation = True
+        '
         'TimerImagesView
         '
         Me.TimerImagesView.Interval = 50

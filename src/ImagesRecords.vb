@@ -79,6 +79,8 @@ Public Class ImagesRecords
             End Try
 
         End If
+        ' A retrieve pressed during this load cancels it, so its record is not added to the new list.
+        e.Cancel = BackgroundWorkerImg.CancellationPending
     End Sub
 #End Region
 
@@ -88,6 +90,7 @@ Public Class ImagesRecords
     ''' the row added here. It must advance once per added row to stay in step.
     ''' </summary>
     Private Sub BackgroundWorkerImg_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerImg.RunWorkerCompleted
+        If e.Cancelled Then Exit Sub
         Try
             Dim ms As MemoryStream
 
@@ -201,6 +204,8 @@ Public Class ImagesRecords
             ImgIndexNumber = ImgIndexNumber + 1
             DgvImg.Refresh()
         Catch ex As Exception
+            ' An ID whose record could not be read keeps its row, so the next ID has its own.
+            ImgIndexNumber = ImgIndexNumber + 1
         End Try
     End Sub
 #End Region
