@@ -164,7 +164,7 @@ Public Class AttendanceList
                 ' of the records table.
                 lblEmployeeDetails.Text = Nametbl.Rows(0).Item(1) & " >> " & Nametbl.Rows(0).Item(8) & " >> " & Nametbl.Rows(0).Item(9) & " >> " & Nametbl.Rows(0).Item(10)
                 ' While a previous photo load is still running, no new load starts and the picture
-                ' is left empty.
+                ' is left empty until that load ends and starts this one.
                 If BackgroundWorkerStaffImage.IsBusy Then
                     BackgroundWorkerStaffImage.Dispose()
                     Rimage = Nothing
@@ -255,14 +255,18 @@ Public Class AttendanceList
 #End Region
 #Region "************* Background Worker Function for Show Staff Images  *************"
     Private Sub BackgroundWorkerStaffImage_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerStaffImage.DoWork
+        ' The worker has its own connection, as the UI thread opens and closes the shared one on
+        ' each selection. The ID is handed on so the completed handler can tell a stale photo.
+        Dim con As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + My.Settings.BackupDatabasePath & "\" & My.Settings.BackupDatabaseName & ".mdb; Jet OLEDB:Database Password=" + My.Settings.BackupDatabasePassword + ";")
+        e.Result = e.Argument
         Try
             Rimage = Nothing
 
-            Dim cmdSi = New OleDbCommand("select [IdCardNumber],[StaffImg] from " & DFImagesTable & " where IdCardNumber=?", conDBM)
+            Dim cmdSi = New OleDbCommand("select [IdCardNumber],[StaffImg] from " & DFImagesTable & " where IdCardNumber=?", con)
             cmdSi.Parameters.AddWithValue("?", CStr(e.Argument))
             Dim drd As OleDbDataReader
 
-            ConnectOledb()
+            con.Open()
             drd = cmdSi.ExecuteReader
             drd.Read()
             Dim brr() As Byte = drd("StaffImg")
@@ -284,10 +288,10 @@ Public Class AttendanceList
             ' The finished image is passed through Rimage and shown in RunWorkerCompleted.
             Rimage = bmp
 
-            DisConnectOledb()
+            con.Close()
         Catch ex As Exception
             ' The connection is closed on the failure path as well.
-            DisConnectOledb()
+            con.Close()
             Rimage = Nothing
         End Try
     End Sub
@@ -295,6 +299,8 @@ Public Class AttendanceList
 #Region "************* Background Worker Run Complete Function  *************"
     Private Sub BackgroundWorkerStaffImage_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerStaffImage.RunWorkerCompleted
         Try
+            ' A selection changed during the load gets its own photo, not this one.
+            If CStr(e.Result) <> CStr(dgvAttendanceList.SelectedRows(0).Cells(0).Value) Then ShowSelectedStaffName() : Exit Sub
             PictureBoxStaffImage.Image = Rimage
         Catch ex As Exception
             Rimage = Nothing
